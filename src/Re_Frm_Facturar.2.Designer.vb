@@ -1,0 +1,66 @@
+Partial Class Re_Frm_Facturar
+    Inherits PrilaTor.FrmClase
+
+    Friend WithEvents Dttrcd_fecha As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Txtrcd_establecimiento As System.Windows.Forms.TextBox
+    Friend WithEvents Txtrcd_puntoemision As System.Windows.Forms.TextBox
+    Friend WithEvents Txtrcd_nro_factura As System.Windows.Forms.TextBox
+    Friend WithEvents Txtcedruc As System.Windows.Forms.TextBox
+    Friend WithEvents Txtcedruc_nombre As System.Windows.Forms.TextBox
+    Friend WithEvents Btncedruc As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Grid1 As System.Windows.Forms.DataGridView
+    Friend WithEvents BtnBuscaItem As System.Windows.Forms.Button
+    Friend WithEvents txtrucEmp As System.Windows.Forms.TextBox
+    Friend WithEvents chkTerceraEdad As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtPorcen_descuento As System.Windows.Forms.TextBox
+    Friend WithEvents BtnQuitarItem As System.Windows.Forms.Button
+    Friend WithEvents BtnFormaPago As System.Windows.Forms.Button
+    Friend WithEvents Txtclaveacceso As System.Windows.Forms.TextBox
+    Friend WithEvents Txtfecha_autoriza As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRcd_valor_def As System.Windows.Forms.TextBox
+    Friend WithEvents Txtrcd_valor_coniva As System.Windows.Forms.TextBox
+    Friend WithEvents Txtrcd_valor_siniva As System.Windows.Forms.TextBox
+    Friend WithEvents Txtrcd_valor_noobjiva As System.Windows.Forms.TextBox
+    Friend WithEvents Txtrcd_valor_exentoiva As System.Windows.Forms.TextBox
+    Friend WithEvents Txtrcd_Descuento As System.Windows.Forms.TextBox
+    Friend WithEvents Txtrcd_valor_iva As System.Windows.Forms.TextBox
+    Friend WithEvents Txtrcd_valor As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents LblPorcentajeIVA As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TxtPorcentajeIVA As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents TxtDireccionFact As System.Windows.Forms.TextBox
+    Friend WithEvents TxtObraServicio As System.Windows.Forms.TextBox
+    Friend WithEvents PnlEfecDocum As System.Windows.Forms.Panel
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents TxtTotalDocum As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTotalEfect As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Txtrcd_detalle1 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnRegisDireccion As System.Windows.Forms.Button
+    Friend WithEvents BtnRegisObraServi As System.Windows.Forms.Button
+    Friend WithEvents BtnGenerarXML As System.Windows.Forms.Button
+    Friend WithEvents Txtrcd_id As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents chkvalidaTerDis As System.Windows.Forms.CheckBox
+    Friend WithEvents Pnlrcb_obser_anula As System.Windows.Forms.Panel
+    Friend WithEvents Txtrcd_obser_anula As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents BtnEditarDatos As System.Windows.Forms.Button
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+
+End Class

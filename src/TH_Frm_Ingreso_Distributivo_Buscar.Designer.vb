@@ -1,0 +1,75 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class TH_Frm_Ingreso_Distributivo_Buscar
+    Inherits PrilaTor.FrmClaseBuscar
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Grid1 = New System.Windows.Forms.DataGridView()
+        Me.TxtParametro = New System.Windows.Forms.TextBox()
+        Me.CntBuscaPor.SuspendLayout()
+        CType(Me.Grid1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        'CmdSalir
+        Me.CmdSalir.Location = New System.Drawing.Point(811, 443)
+        'LblTitulo
+        Me.LblTitulo.Location = New System.Drawing.Point(0, 0)
+        Me.LblTitulo.Size = New System.Drawing.Size(926, 23)
+        Me.LblTitulo.Text = "BUSCAR DISTRIBUTIVO"
+        'CntBuscaPor
+        Me.CntBuscaPor.Location = New System.Drawing.Point(12, 456)
+        'CmdAceptar
+        Me.CmdAceptar.Location = New System.Drawing.Point(734, 443)
+        'Grid1
+        Me.Grid1.AllowUserToAddRows = False
+        Me.Grid1.AllowUserToDeleteRows = False
+        Me.Grid1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.Grid1.Location = New System.Drawing.Point(12, 43)
+        Me.Grid1.Name = "Grid1"
+        Me.Grid1.ReadOnly = True
+        Me.Grid1.Size = New System.Drawing.Size(870, 394)
+        Me.Grid1.TabIndex = 9
+        'TxtParametro
+        Me.TxtParametro.Location = New System.Drawing.Point(500, 454)
+        Me.TxtParametro.Name = "TxtParametro"
+        Me.TxtParametro.Size = New System.Drawing.Size(100, 20)
+        Me.TxtParametro.TabIndex = 10
+        Me.TxtParametro.Text = "0"
+        Me.TxtParametro.Visible = False
+        'TH_Frm_Ingreso_Distributivo_Buscar
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.ClientSize = New System.Drawing.Size(910, 510)
+        Me.Controls.Add(Me.TxtParametro)
+        Me.Controls.Add(Me.Grid1)
+        Me.Name = "TH_Frm_Ingreso_Distributivo_Buscar"
+        Me.Text = "TITULO"
+        Me.Controls.SetChildIndex(Me.CmdSalir, 0)
+        Me.Controls.SetChildIndex(Me.LblTitulo, 0)
+        Me.Controls.SetChildIndex(Me.CntBuscaPor, 0)
+        Me.Controls.SetChildIndex(Me.CmdAceptar, 0)
+        Me.Controls.SetChildIndex(Me.Grid1, 0)
+        Me.Controls.SetChildIndex(Me.TxtParametro, 0)
+        Me.CntBuscaPor.ResumeLayout(False)
+        Me.CntBuscaPor.PerformLayout()
+        CType(Me.Grid1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Grid1 As System.Windows.Forms.DataGridView
+    Friend WithEvents TxtParametro As System.Windows.Forms.TextBox
+End Class
