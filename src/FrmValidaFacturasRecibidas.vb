@@ -440,7 +440,7 @@ Public Class FrmValidaFacturasRecibidas
 
                 Dim sSerieComprobante As String = Grid1.Rows(i).Cells("serie_comprobante").Value.ToString.Trim
                 Dim sTipoComprobante As String = Grid1.Rows(i).Cells("tipo_comprobante").Value.ToString.Trim
-                Dim RucProve As Object = VerificaExisteCiu(Grid1.Rows(i).Cells("ruc_emisor").Value.Trim, Grid1.Rows(i).Cells("razon_social_emisor").Value.Trim, sSerieComprobante)
+                Dim RucProve As Object = Funciones.VerificaExisteCiu(Grid1.Rows(i).Cells("ruc_emisor").Value.Trim, Grid1.Rows(i).Cells("razon_social_emisor").Value.Trim, sSerieComprobante)
                 ' Expects the form EEE-PPP-SSSSSSSSS, so "001-002-000000123" gives "001", "002"
                 ' and 123. A shorter value makes Substring throw.
                 Dim establecimiento = sSerieComprobante.ToString.Trim.Substring(0, 3)

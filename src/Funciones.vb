@@ -10,6 +10,12 @@ Imports System.Math
 Imports System.Windows.Forms
 
 Module Funciones
+    Public Enum VbMsg
+        avisoM = 0
+    End Enum
+    Public Enum TipoMsg
+        Informacion = 0
+    End Enum
 
     Function ObtenerIP(ByVal sHost As String)
         Dim objHost As System.Net.IPHostEntry
@@ -615,7 +621,7 @@ Module Funciones
         Return IIf(bValChecked, 1, 0)
     End Function
 
-    Function GetEmp(ByVal sCadena As String, Optional ByVal nNoBuscarAnio As Integer = 0, Optional ByVal nBuscarAnioAnterior As Integer = 0, Optional ByVal sPrefijoTab As String = "")
+    Function GetEmp(Optional ByVal sCadena As String = "", Optional ByVal nNoBuscarAnio As Integer = 0, Optional ByVal nBuscarAnioAnterior As Integer = 0, Optional ByVal sPrefijoTab As String = "")
         Dim nAnio As Double = vgAnio
         If nBuscarAnioAnterior <> 0 Then nAnio = nBuscarAnioAnterior
         Dim sResultado As String = ""

@@ -29,7 +29,7 @@ Public Class Genera_pdf
         x = 20
         y = 80
         'Se convierte la imágen cargada a formato de iTextSharp
-        imagen_pdf = iTextSharp.text.Image.GetInstance(imagen_vb, BaseColor.WHITE)
+        imagen_pdf = iTextSharp.text.Image.GetInstance(CType(New ImageConverter().ConvertTo(imagen_vb, GetType(Byte())), Byte()))
         'Las siguientes 2 líneas, se encargan de posicionarla y ponerle el tamaño
         imagen_pdf.SetAbsolutePosition(x, doc.PageSize.Height - y)
         ' The position set earlier is the image's lower-left corner, so with y = 80 and a 50-point

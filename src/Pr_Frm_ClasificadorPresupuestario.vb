@@ -116,13 +116,13 @@ Public Class Pr_Frm_ClasificadorPresupuestario
 
             RsTmp = Bdd.RetornaTabla(cad)
 
-            Me.TxtCuenta_p.Text = RsTmp(0)("cuenta_p").ToString.Trim
-            Me.TxtCuenta.Text = RsTmp(0)("cuenta").ToString.Trim
-            Me.Txtnom_cue.Text = RsTmp(0)("descrip").ToString.Trim
+            Me.TxtCuenta_p.Text = RsTmp.Rows(0)("cuenta_p").ToString.Trim
+            Me.TxtCuenta.Text = RsTmp.Rows(0)("cuenta").ToString.Trim
+            Me.Txtnom_cue.Text = RsTmp.Rows(0)("descrip").ToString.Trim
             Me.TxtPk.Text = Me.TxtCuenta.Text
-            Me.Txtniv_cue.Text = RsTmp(0)("nivel").ToString.Trim
+            Me.Txtniv_cue.Text = RsTmp.Rows(0)("nivel").ToString.Trim
             ' Here grp_sap is read as a number, and any nonzero value checks the box.
-            Me.ChkGrupoCSAP.Checked = IIf(RsTmp(0)("grp_sap") = 0, False, True)
+            Me.ChkGrupoCSAP.Checked = IIf(RsTmp.Rows(0)("grp_sap") = 0, False, True)
             Me.CmdNuevo.Enabled = True
             ' Level 4 is the lowest level in the filter, so CmdNuevo is disabled for it.
             If Val(Me.Txtniv_cue.Text) = 4 Then Me.CmdNuevo.Enabled = False

@@ -143,26 +143,26 @@ Public Class Pr_Frm_Plan_Presupuestario
 
             RsTmp = RetornaTabla(cad)
 
-            TxtCuenta_p.Text = RsTmp(0).Item("cuenta_p").ToString.Trim
+            TxtCuenta_p.Text = RsTmp.Rows(0).Item("cuenta_p").ToString.Trim
 
-            TxtCuenta.Text = RsTmp(0).Item("cuenta").ToString.Trim
-            Txtnom_cue.Text = RsTmp(0).Item("nom_cue").ToString.Trim
+            TxtCuenta.Text = RsTmp.Rows(0).Item("cuenta").ToString.Trim
+            Txtnom_cue.Text = RsTmp.Rows(0).Item("nom_cue").ToString.Trim
             ' TxtPk carries the selected code.
             TxtPk.Text = TxtCuenta.Text
 
-            Txtniv_cue.Text = RsTmp(0).Item("niv_cue").ToString.Trim
-            Txtult_cue.Text = RsTmp(0).Item("ult_cue").ToString.Trim
-            Dim ugs As String = RsTmp(0).Item("ugs_nombre").ToString.Trim
+            Txtniv_cue.Text = RsTmp.Rows(0).Item("niv_cue").ToString.Trim
+            Txtult_cue.Text = RsTmp.Rows(0).Item("ult_cue").ToString.Trim
+            Dim ugs As String = RsTmp.Rows(0).Item("ugs_nombre").ToString.Trim
 
             Txtniv_ug_nombre.Visible = True
             Lblniv_ug.Visible = True
             Cmbniv_ug.Visible = False
             Cmbniv_ug.Text = "..."
 
-            Txtniv_ug.Text = RsTmp(0).Item("niv_ug").ToString.Trim
+            Txtniv_ug.Text = RsTmp.Rows(0).Item("niv_ug").ToString.Trim
             ' The unit is editable only on the level where units are assigned (niv_ugtab = 1) or
             ' while the without-unit filter is on; elsewhere just its name is shown.
-            If Val(RsTmp(0).Item("niv_ugtab").ToString) = 1 Or ChkVerSinUG.Checked Then
+            If Val(RsTmp.Rows(0).Item("niv_ugtab").ToString) = 1 Or ChkVerSinUG.Checked Then
                 Cmbniv_ug.SelectedValue = Txtniv_ug.Text
                 Cmbniv_ug.Visible = True
                 Txtniv_ug_nombre.Visible = False
@@ -173,10 +173,10 @@ Public Class Pr_Frm_Plan_Presupuestario
                 Txtniv_ug_nombre.Visible = False
             End If
 
-            ChkPrt_tthh.Checked = IIf(Val(RsTmp(0).Item("prt_tthh").ToString) = 1, True, False)
+            ChkPrt_tthh.Checked = IIf(Val(RsTmp.Rows(0).Item("prt_tthh").ToString) = 1, True, False)
             BtnVerSaldo.Visible = False
             ' Only last-level items of type 1 offer the balance check.
-            If RsTmp(0).Item("ult_cue").ToString.Trim = "S" And nTipoPresu = 1 Then BtnVerSaldo.Visible = True
+            If RsTmp.Rows(0).Item("ult_cue").ToString.Trim = "S" And nTipoPresu = 1 Then BtnVerSaldo.Visible = True
 
         Catch ex As Exception
 

@@ -206,14 +206,14 @@ Partial Public Class Re_Frm_Facturar
         If RsCad.Rows.Count > 0 Then
             TxtPk.Text = nRcdId
             Txtrcd_id.Text = nRcdId
-            TxtEstado.Text = RsCad(0)("rcd_estado").ToString()
-            Dttrcd_fecha.Value = RsCad(0)("rcd_fecha").ToString()
-            Txtrcd_nro_factura.Text = RsCad(0)("rcd_nro_factura").ToString()
-            Txtcedruc.Text = RsCad(0)("cedruc").ToString()
+            TxtEstado.Text = RsCad.Rows(0)("rcd_estado").ToString()
+            Dttrcd_fecha.Value = RsCad.Rows(0)("rcd_fecha").ToString()
+            Txtrcd_nro_factura.Text = RsCad.Rows(0)("rcd_nro_factura").ToString()
+            Txtcedruc.Text = RsCad.Rows(0)("cedruc").ToString()
             Txtcedruc_nombre.Text = RetornaNombreCiu(Txtcedruc.Text.Trim())
-            Txtclaveacceso.Text = RsCad(0)("claveacceso").ToString()
-            Txtfecha_autoriza.Text = RsCad(0)("fecha_autoriza").ToString()
-            Txtrcd_detalle1.Text = RsCad(0)("rcd_detalle1").ToString()
+            Txtclaveacceso.Text = RsCad.Rows(0)("claveacceso").ToString()
+            Txtfecha_autoriza.Text = RsCad.Rows(0)("fecha_autoriza").ToString()
+            Txtrcd_detalle1.Text = RsCad.Rows(0)("rcd_detalle1").ToString()
             Txtrcd_obser_anula.Text = RsCad.Rows(0).Item("rcd_obser_anula").trim()
             If Txtrcd_obser_anula.Text.Trim().Length > 0 Then Pnlrcb_obser_anula.Visible = True
             'Placa
@@ -222,14 +222,14 @@ Partial Public Class Re_Frm_Facturar
             ' keep their own rate. Int drops any fraction, so 12.5 shows as "12%".
             Dim nPorcenIva As Integer = Int(Val(RsCad.Rows(0).Item("rcd_porceniva")))
             TxtPorcentajeIVA.Text = nPorcenIva.ToString() & "%"
-            TxtRcd_valor_def.Text = FormatoNumeroSepara(RsCad(0)("rcd_valor_def").ToString(), vgDecimales)
-            Txtrcd_valor_coniva.Text = FormatoNumeroSepara(RsCad(0)("rcd_valor_coniva").ToString(), vgDecimales)
-            Txtrcd_valor_siniva.Text = FormatoNumeroSepara(RsCad(0)("rcd_valor_siniva").ToString(), vgDecimales)
-            Txtrcd_valor_noobjiva.Text = FormatoNumeroSepara(RsCad(0)("rcd_valor_noobjiva").ToString(), vgDecimales)
-            Txtrcd_valor_exentoiva.Text = FormatoNumeroSepara(RsCad(0)("rcd_valor_exentoiva").ToString(), vgDecimales)
-            Txtrcd_Descuento.Text = FormatoNumeroSepara(RsCad(0)("rcd_descuento").ToString(), vgDecimales)
-            Txtrcd_valor_iva.Text = FormatoNumeroSepara(RsCad(0)("rcd_valor_iva").ToString(), vgDecimales)
-            Txtrcd_valor.Text = FormatoNumeroSepara(RsCad(0)("rcd_valor").ToString(), vgDecimales)
+            TxtRcd_valor_def.Text = FormatoNumeroSepara(RsCad.Rows(0)("rcd_valor_def").ToString(), vgDecimales)
+            Txtrcd_valor_coniva.Text = FormatoNumeroSepara(RsCad.Rows(0)("rcd_valor_coniva").ToString(), vgDecimales)
+            Txtrcd_valor_siniva.Text = FormatoNumeroSepara(RsCad.Rows(0)("rcd_valor_siniva").ToString(), vgDecimales)
+            Txtrcd_valor_noobjiva.Text = FormatoNumeroSepara(RsCad.Rows(0)("rcd_valor_noobjiva").ToString(), vgDecimales)
+            Txtrcd_valor_exentoiva.Text = FormatoNumeroSepara(RsCad.Rows(0)("rcd_valor_exentoiva").ToString(), vgDecimales)
+            Txtrcd_Descuento.Text = FormatoNumeroSepara(RsCad.Rows(0)("rcd_descuento").ToString(), vgDecimales)
+            Txtrcd_valor_iva.Text = FormatoNumeroSepara(RsCad.Rows(0)("rcd_valor_iva").ToString(), vgDecimales)
+            Txtrcd_valor.Text = FormatoNumeroSepara(RsCad.Rows(0)("rcd_valor").ToString(), vgDecimales)
         End If
         ' These reloads run even when no header row was found.
         llenaGrid()

@@ -285,7 +285,7 @@ Partial Public Class Re_Frm_Facturar
 			Insertar(RsDetMov, "srdetmovv")
 		Else
 			nOpc = 1
-			nSecuen = Val(RsDetMov(0)("secuen"))
+			nSecuen = Val(RsDetMov.Rows(0)("secuen"))
 		End If
 
 

@@ -211,11 +211,11 @@ Public Class Re_Frm_Genera_Cpbte_Ajuste
             Return 0
         End If
 
-        sCodCliente = RsCpbte(0)("cedruc").ToString.Trim
-        Dim nEstado As Double = Val(RsCpbte(0)("estado"))
+        sCodCliente = RsCpbte.Rows(0)("cedruc").ToString.Trim
+        Dim nEstado As Double = Val(RsCpbte.Rows(0)("estado"))
         ' A status of 3 or higher blocks changes. n_estado is the status text from tablas code 2.
         If nEstado >= 3 Then
-            Mensajes("El comprobante esta " & RsCpbte(0)("n_estado").ToString.Trim & ", no se puede modificar, por favor verifique", 0)
+            Mensajes("El comprobante esta " & RsCpbte.Rows(0)("n_estado").ToString.Trim & ", no se puede modificar, por favor verifique", 0)
             Return 0
         End If
 
@@ -315,9 +315,9 @@ Public Class Re_Frm_Genera_Cpbte_Ajuste
 
         Dim RsCpbte = RetornaTabla(cad)
 
-        Dim nEstado As Double = Val(RsCpbte(0)("estado"))
+        Dim nEstado As Double = Val(RsCpbte.Rows(0)("estado"))
         If nEstado >= 3 Then
-            Mensajes("El comprobante esta " & RsCpbte(0)("n_estado").ToString.Trim & ", no se puede quitar la Asociación, por favor verifique", 0)
+            Mensajes("El comprobante esta " & RsCpbte.Rows(0)("n_estado").ToString.Trim & ", no se puede quitar la Asociación, por favor verifique", 0)
             Exit Sub
         End If
 

@@ -123,40 +123,40 @@ Public Class Re_Frm_Ingreso_Rubros
             RsTmp = RetornaTabla(cad)
             ' TxtPk stays 0 until a record is loaded or created. Edit and the link buttons do
             ' nothing while it is 0.
-            TxtPk.Text = Val(RsTmp(0)("rbr_id").ToString().Trim())
-            TxtRbr_id.Text = RsTmp(0)("rbr_id").ToString().Trim()
-            TxtRbr_Nombre.Text = RsTmp(0)("rbr_nombre").ToString().Trim()
-            Txtrbr_valor.Text = RsTmp(0)("rbr_valor").ToString().Trim()
+            TxtPk.Text = Val(RsTmp.Rows(0)("rbr_id").ToString().Trim())
+            TxtRbr_id.Text = RsTmp.Rows(0)("rbr_id").ToString().Trim()
+            TxtRbr_Nombre.Text = RsTmp.Rows(0)("rbr_nombre").ToString().Trim()
+            Txtrbr_valor.Text = RsTmp.Rows(0)("rbr_valor").ToString().Trim()
             ' The fee is read as numeric(14,6), so it shows six decimals, for example 1.5 as
             ' "1.500000".
-            Txtrbr_tasa.Text = RsTmp(0)("rbr_tasa_d").ToString().Trim()
+            Txtrbr_tasa.Text = RsTmp.Rows(0)("rbr_tasa_d").ToString().Trim()
             ' If all three VAT flags are 0, no button ends up checked. Saving then writes 0 for
             ' all three, the same as choosing NINGUNO, which is never stored.
-            Rdbrbr_iva.Checked = IIf(Val(RsTmp(0)("rbr_iva").ToString()) = 1, True, False)
-            Rdbrbr_noobjiva.Checked = IIf(Val(RsTmp(0)("rbr_noobjiva").ToString()) = 1, True, False)
-            Rdbrbr_exentoiva.Checked = IIf(Val(RsTmp(0)("rbr_exentoiva").ToString()) = 1, True, False)
-            Chkrbr_inf_adi.Checked = IIf(Val(RsTmp(0)("rbr_inf_adi").ToString().Trim()) = 1, True, False)
-            Chkrbr_valida_td.Checked = IIf(Val(RsTmp(0)("rbr_valida_td").ToString().Trim()) = 1, True, False)
-            Chkrbr_valida_sp.Checked = IIf(Val(RsTmp(0)("rbr_valida_sp").ToString().Trim()) = 1, True, False)
-            Chkrbr_nosuma.Checked = IIf(Val(RsTmp(0)("rbr_nosuma").ToString().Trim()) = 1, True, False)
-            Chkrbr_cambia_val.Checked = IIf(Val(RsTmp(0)("rbr_cambia_val").ToString().Trim()) = 1, True, False)
-            Chkrbr_noanexo.Checked = IIf(Val(RsTmp(0)("rbr_noanexo").ToString().Trim()) = 1, True, False)
-            Chkrbr_imp_certifica.Checked = IIf(Val(RsTmp(0)("rbr_imp_certifica").ToString().Trim()) = 1, True, False)
+            Rdbrbr_iva.Checked = IIf(Val(RsTmp.Rows(0)("rbr_iva").ToString()) = 1, True, False)
+            Rdbrbr_noobjiva.Checked = IIf(Val(RsTmp.Rows(0)("rbr_noobjiva").ToString()) = 1, True, False)
+            Rdbrbr_exentoiva.Checked = IIf(Val(RsTmp.Rows(0)("rbr_exentoiva").ToString()) = 1, True, False)
+            Chkrbr_inf_adi.Checked = IIf(Val(RsTmp.Rows(0)("rbr_inf_adi").ToString().Trim()) = 1, True, False)
+            Chkrbr_valida_td.Checked = IIf(Val(RsTmp.Rows(0)("rbr_valida_td").ToString().Trim()) = 1, True, False)
+            Chkrbr_valida_sp.Checked = IIf(Val(RsTmp.Rows(0)("rbr_valida_sp").ToString().Trim()) = 1, True, False)
+            Chkrbr_nosuma.Checked = IIf(Val(RsTmp.Rows(0)("rbr_nosuma").ToString().Trim()) = 1, True, False)
+            Chkrbr_cambia_val.Checked = IIf(Val(RsTmp.Rows(0)("rbr_cambia_val").ToString().Trim()) = 1, True, False)
+            Chkrbr_noanexo.Checked = IIf(Val(RsTmp.Rows(0)("rbr_noanexo").ToString().Trim()) = 1, True, False)
+            Chkrbr_imp_certifica.Checked = IIf(Val(RsTmp.Rows(0)("rbr_imp_certifica").ToString().Trim()) = 1, True, False)
             '02/12/2020 se inicia la parametrizacion de los campos
-            Chkexonera_valor.Checked = IIf(Val(RsTmp(0)("exonera_valor").ToString().Trim()) = 1, True, False)
+            Chkexonera_valor.Checked = IIf(Val(RsTmp.Rows(0)("exonera_valor").ToString().Trim()) = 1, True, False)
             '02/12/2020 se inicia la parametrizacion de los campos
-            Chkrbr_ing_observa.Checked = IIf(Val(RsTmp(0)("rbr_ing_observa").ToString().Trim()) = 1, True, False)
-            Chkrbr_pide_placa.Checked = IIf(Val(RsTmp(0)("rbr_pide_placa").ToString().Trim()) = 1, True, False)
+            Chkrbr_ing_observa.Checked = IIf(Val(RsTmp.Rows(0)("rbr_ing_observa").ToString().Trim()) = 1, True, False)
+            Chkrbr_pide_placa.Checked = IIf(Val(RsTmp.Rows(0)("rbr_pide_placa").ToString().Trim()) = 1, True, False)
 
-            Txtrbr_cuenta.Text = RsTmp(0)("rbr_cuenta").ToString().Trim()
-            Txtrbr_contra_cta.Text = RsTmp(0)("rbr_contra_cta").ToString().Trim()
-            Txtrbr_cuenta_tasa.Text = RsTmp(0)("rbr_cuenta_tasa").ToString().Trim()
-            Txtrbr_contra_cta_tasa.Text = RsTmp(0)("rbr_contra_cta_tasa").ToString().Trim()
+            Txtrbr_cuenta.Text = RsTmp.Rows(0)("rbr_cuenta").ToString().Trim()
+            Txtrbr_contra_cta.Text = RsTmp.Rows(0)("rbr_contra_cta").ToString().Trim()
+            Txtrbr_cuenta_tasa.Text = RsTmp.Rows(0)("rbr_cuenta_tasa").ToString().Trim()
+            Txtrbr_contra_cta_tasa.Text = RsTmp.Rows(0)("rbr_contra_cta_tasa").ToString().Trim()
 
-            Txtid_rubtasa.Text = RsTmp(0)("id_rubtasa").ToString().Trim()
-            Txtid_rubprin.Text = RsTmp(0)("id_rubprin").ToString().Trim()
+            Txtid_rubtasa.Text = RsTmp.Rows(0)("id_rubtasa").ToString().Trim()
+            Txtid_rubprin.Text = RsTmp.Rows(0)("id_rubprin").ToString().Trim()
 
-            Chkrbr_activo.Checked = IIf(Val(RsTmp(0)("rbr_activo").ToString()) = 1, True, False)
+            Chkrbr_activo.Checked = IIf(Val(RsTmp.Rows(0)("rbr_activo").ToString()) = 1, True, False)
             Txtrbr_nombre_tasa.Text = ""
             Btnid_rubtasa.Visible = False
             Btnid_rubtasa_quita.Visible = False

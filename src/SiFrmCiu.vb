@@ -325,7 +325,7 @@ Public Class SiFrmCiu
             End If
         End If
 
-        If VerificaExisteCiu(sCedRuc) = 1 Then
+        If Bdd.VerificaExisteCiu(sCedRuc) = 1 Then
 
             Mensajes("El número ingresado ya existe, por favor verifique", 0)
             TxtCedRuc.Text = ""

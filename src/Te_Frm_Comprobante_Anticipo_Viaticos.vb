@@ -308,10 +308,10 @@ Public Class Te_Frm_Comprobante_Anticipo_Viaticos
                 Call Mensajes("No existe el Cpbte Ingresado", 0)
                 Return (0)
             End If
-            nEstado = Val(RsMae(0).Item("estado"))
+            nEstado = Val(RsMae.Rows(0).Item("estado"))
             ' A voucher in state 3 or above is refused and left unchanged.
             If nEstado >= 3 Then
-                Call Mensajes("El comprobante esta " & RsMae(0).Item("n_estado").ToString.Trim & ", no se puede modificar, por favor verifique", 0)
+                Call Mensajes("El comprobante esta " & RsMae.Rows(0).Item("n_estado").ToString.Trim & ", no se puede modificar, por favor verifique", 0)
                 Return (0)
             End If
 

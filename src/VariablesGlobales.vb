@@ -41,6 +41,7 @@ Module VariablesGlobales
     Public vgPorcentajeIva As Double
     Public vgDirectorioReporteExe As String
     Public vgPathPrilaTorV2 As String
+    Public vgPathCalvoNex As String
     Public vgParametrosRep As String
 
     'Variables para Conexión
