@@ -1,6 +1,6 @@
 Public Class FrmClase
-    Public bAprueba As Boolean = True
-    Public bDesaprueba As Boolean = True
+    Public bAprueba As Boolean
+    Public bDesaprueba As Boolean
 
     Private Sub FrmClase_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -14,8 +14,11 @@ Public Class FrmClase
     End Sub
 
     Private Sub FrmClase_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
-        ' The subclasses assign bAprueba / bDesaprueba in their own Load, after this class's.
-        AplicaPermisos()
+        ' The subclasses assign bAprueba / bDesaprueba in their own Load, after this class's:
+        ' Aprobar / Desaprobar are shown to whom they allow it, and hidden again for read-only users.
+        If bAprueba Then CmdAprobar.Visible = True
+        If bDesaprueba Then CmdDesaprobar.Visible = True
+        InicializaObjetosForm(Me, PnlControles)
     End Sub
 
     Public Sub HabilitarClass(ByVal bValor As Boolean)
@@ -33,13 +36,7 @@ Public Class FrmClase
         PnlNavegacion.Enabled = Not bValor
         CntBuscarPorAbc.Enabled = Not bValor
         CmdSalir.Enabled = Not bValor
-        AplicaPermisos()
 
-    End Sub
-
-    Private Sub AplicaPermisos()
-        If Not bAprueba Then CmdAprobar.Visible = False
-        If Not bDesaprueba Then CmdDesaprobar.Visible = False
     End Sub
 
     Public Sub RepresentaNroRegistros(Optional ByVal nNroRegistros As Double = 0)
