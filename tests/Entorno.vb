@@ -1,0 +1,129 @@
+Imports System.Reflection
+Imports Npgsql
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Lo que SiFrmMain_Load hace después del login y de la verificación del código de acceso, para
+''' el usuario sembrado, y lo que un usuario hace con el teclado: contestar los mensajes y los
+''' diálogos modales que el programa abre.
+''' </summary>
+Public Module Entorno
+    Public Const ClaveAdministrador As String = "admin123"
+    Private bIniciado As Boolean
+    Public MensajesVistos As New List(Of String)
+    Private Respuestas As New Queue(Of DialogResult)
+    Private Dialogos As New List(Of KeyValuePair(Of String, Action(Of Form)))
+    <ThreadStatic> Private Reloj As Timer
+
+    Public Sub Inicia(Optional sUsuario As String = "ADMINISTRADOR", Optional sClave As String = ClaveAdministrador)
+        Vigila()
+        MensajesVistos.Clear()
+        Respuestas.Clear()
+        Dialogos.Clear()
+        If bIniciado And vgNombreUsuario = sUsuario Then Exit Sub
+        ' Arranque sin parámetros de línea de comandos, como SiFrmMain_Load.
+        vgCodUsuParametro = "" : vgClaveParametro = "" : vgCodFormaParametro = ""
+        VariablesDeConexion()
+        Assert.Equal(1, Cnex.ValidaUsuario(sUsuario, sClave, vgConexBDD))
+        AsignacionDeVariables()
+        VerificaCambiosBaseDatos()
+        ActualizaMenus()
+        vgAnio = Year(Now)
+        bIniciado = True
+    End Sub
+
+    ''' <summary>Abre una opción del menú como EjecutarFormulario: forma por nombre, Tag = parametro.</summary>
+    Public Function AbreMenu(sCodigo As String) As Form
+        Dim Rs As DataTable = Consulta("select forma, parametro from si_menus where codigo = @p0", sCodigo)
+        vgCodSistema = Val(Left(sCodigo, 2))
+        vgCodigoMenuPrinSeleccionado = sCodigo
+        vgFormConsultaUser = VerificaFormularioConsultaPorUsuario(sCodigo)
+        Dim frm As Form = Activator.CreateInstance(GetType(SiFrmMain).Assembly.GetType("PrilaTor." & Rs.Rows(0)("forma").ToString.Trim))
+        frm.Tag = Rs.Rows(0)("parametro")
+        frm.Show()
+        Return frm
+    End Function
+
+    ''' <summary>La próxima caja de mensaje se contesta con esta respuesta (las demás con Sí/Aceptar).</summary>
+    Public Sub Responde(ParamArray r() As DialogResult)
+        For Each x In r : Respuestas.Enqueue(x) : Next
+    End Sub
+
+    ''' <summary>Cuando el programa abra modalmente la forma sNombre, se ejecuta la acción sobre ella.</summary>
+    Public Sub AlAbrir(sNombre As String, accion As Action(Of Form))
+        Dialogos.Add(New KeyValuePair(Of String, Action(Of Form))(sNombre, accion))
+    End Sub
+
+    Private Sub Vigila()
+        If Reloj IsNot Nothing Then Exit Sub
+        Reloj = New Timer With {.Interval = 100}
+        AddHandler Reloj.Tick, AddressOf Reloj_Tick
+        Reloj.Start()
+    End Sub
+
+    Private Sub Reloj_Tick(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If f.GetType.Name = "MessageBoxForm" Then
+                MensajesVistos.Add(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                f.DialogResult = If(Respuestas.Count > 0, Respuestas.Dequeue, DialogResult.Yes)
+            ElseIf f.Modal Then
+                Dim i = Dialogos.FindIndex(Function(d) d.Key = f.GetType.Name)
+                If i >= 0 Then
+                    Dim accion = Dialogos(i).Value
+                    Dialogos.RemoveAt(i)
+                    accion(f)
+                Else
+                    ' Un diálogo que la prueba no esperaba: se anota y se cierra.
+                    MensajesVistos.Add("forma: " & f.GetType.Name)
+                    f.Close()
+                End If
+            End If
+        Next
+    End Sub
+
+    Public Function Consulta(sSql As String, ParamArray valores() As Object) As DataTable
+        Cnex.RealizaConexion()
+        Using cmd As New NpgsqlCommand(sSql, cn)
+            For i = 0 To valores.Length - 1
+                cmd.Parameters.AddWithValue("p" & i, valores(i))
+            Next
+            Dim t As New DataTable
+            Using dr = cmd.ExecuteReader
+                t.Load(dr)
+            End Using
+            Return t
+        End Using
+    End Function
+
+    Public Function Valor(sSql As String, ParamArray valores() As Object) As Object
+        Dim t = Consulta(sSql, valores)
+        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
+    End Function
+
+    Public Sub Ejecuta(sSql As String, ParamArray valores() As Object)
+        Cnex.RealizaConexion()
+        Using cmd As New NpgsqlCommand(sSql, cn)
+            For i = 0 To valores.Length - 1
+                cmd.Parameters.AddWithValue("p" & i, valores(i))
+            Next
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>Control de una forma por nombre, donde esté (los de la clase base son Friend o Public).</summary>
+    Public Function Ctl(Of T As Control)(frm As Form, sNombre As String) As T
+        Return CType(frm.Controls.Find(sNombre, True)(0), T)
+    End Function
+
+    ''' <summary>Llama un método privado de la forma, como lo hacen sus propios eventos.</summary>
+    Public Function Llama(obj As Object, sMetodo As String, ParamArray args() As Object) As Object
+        Return obj.GetType.GetMethod(sMetodo, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.Static).Invoke(obj, args)
+    End Function
+
+    ''' <summary>Última línea que reportes.exe dejó en su registro.</summary>
+    Public Function UltimoReporte() As String
+        Dim sLog = IO.Path.Combine(vgDirectorioReporteExe.Replace("\", "/"), "reportes.log")
+        Return IO.File.ReadAllLines(sLog).Last
+    End Function
+End Module
