@@ -9,7 +9,7 @@ cp "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/"* "$T/"
 prepara_carpeta "$T"
 cd "$T"
 set +e
-xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe PrilaTor.Tests.dll -noshadow -xml resultados.xml "$@"
+xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe PrilaTor.Tests.dll -noshadow -noappdomain -xml resultados.xml "$@"
 rc=$?
 set -e
 python3 - <<'PY'

@@ -148,8 +148,8 @@ Module Mdl_EjeForm
                     opcTest = 1
             End Select
 
-            ' The form named SifrmUsuarios keeps all its controls visible.
-            If opcTest = 1 And frmFormulario.Name <> "SifrmUsuarios" Then
+            ' The form named Se_Frm_Usuarios keeps all its controls visible.
+            If opcTest = 1 And frmFormulario.Name <> "Se_Frm_Usuarios" Then
 
                 If TypeOf (cntr) Is Button Then
 
@@ -192,7 +192,7 @@ Module Mdl_EjeForm
                     opcTest = 1
             End Select
 
-            If opcTest = 1 And frmFormulario.Name <> "SifrmUsuarios" Then
+            If opcTest = 1 And frmFormulario.Name <> "Se_Frm_Usuarios" Then
 
                 If TypeOf (cntr) Is Button Then
 

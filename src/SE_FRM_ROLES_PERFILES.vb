@@ -560,14 +560,16 @@ Public Class Se_Frm_Roles_Perfiles
     Private Sub VerificaUsuarioAprobarDesaprobar(ByVal sSigTipSel As String)
         Dim nRetornoIdent
         Dim nUsuId As Double = Val(TxtCodUsu.Text)
-        cad = "select count(*) as retorna from cotipcom_usu where " & Funciones.GetEmp("", 0, 0, "") & " " &
-            "and sistema = " & VariablesGlobales.vgCodSistema & " " &
+        Dim nPerId As Double = Val(CmbAnio.Text)
+        Dim nSisId As Double = Val(CmbSistemas.SelectedValue)
+        cad = "select count(*) as retorna from cotipcom_usu where " & Funciones.GetEmp("", 0, nPerId, "") & " " &
+            "and sistema = " & nSisId & " " &
             "and cod_usu = " & nUsuId & " " &
             "and sig_tip = '" & Comillas(sSigTipSel) & "'"
         nRetornoIdent = retornaUnValor(cad)
 
         If nRetornoIdent = 0 Then
-            cad = "INSERT INTO cotipcom_usu(codemp, anio, sistema, cod_usu, sig_tip, aprueba, desaprueba) values('" & Comillas(VariablesGlobales.vgEmpresa) & "', " & VariablesGlobales.vgAnio & " , " & VariablesGlobales.vgCodSistema & " , " & nUsuId & ", '" & Comillas(sSigTipSel) & "', 0,0 )"
+            cad = "INSERT INTO cotipcom_usu(codemp, anio, sistema, cod_usu, sig_tip, aprueba, desaprueba) values('" & Comillas(VariablesGlobales.vgEmpresa) & "', " & nPerId & " , " & nSisId & " , " & nUsuId & ", '" & Comillas(sSigTipSel) & "', 0,0 )"
             ejecutarCadena(cad, 0)
         End If
 

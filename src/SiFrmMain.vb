@@ -370,9 +370,9 @@ Public Class SiFrmMain
         If RsTmp.Rows.Count > 0 Then
             ' Binding the combo selects its first row, which can fire
             ' CmbSistemas_SelectedIndexChanged and rebuild the menu. That handler ignores errors.
-            CmbSistemas.DataSource = RsTmp
             CmbSistemas.ValueMember = "codigo"
             CmbSistemas.DisplayMember = "opcion"
+            CmbSistemas.DataSource = RsTmp
         Else
             LlamaGenerarMenu(0)
         End If

@@ -14,6 +14,7 @@ Public Module Entorno
     Public MensajesVistos As New List(Of String)
     Private Respuestas As New Queue(Of DialogResult)
     Private Dialogos As New List(Of KeyValuePair(Of String, Action(Of Form)))
+    Private Atendiendo As New HashSet(Of Form)
     <ThreadStatic> Private Reloj As Timer
 
     Public Sub Inicia(Optional sUsuario As String = "ADMINISTRADOR", Optional sClave As String = ClaveAdministrador)
@@ -68,11 +69,22 @@ Public Module Entorno
                 MensajesVistos.Add(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
                 f.DialogResult = If(Respuestas.Count > 0, Respuestas.Dequeue, DialogResult.Yes)
             ElseIf f.Modal Then
+                If Atendiendo.Contains(f) Then Continue For
                 Dim i = Dialogos.FindIndex(Function(d) d.Key = f.GetType.Name)
                 If i >= 0 Then
                     Dim accion = Dialogos(i).Value
                     Dialogos.RemoveAt(i)
-                    accion(f)
+                    ' La acción corre fuera del tic del reloj (Mono no repite un tic mientras otro
+                    ' corre), así puede abrir otro diálogo o un mensaje que el reloj conteste.
+                    Dim dlg = f
+                    Atendiendo.Add(dlg)
+                    dlg.BeginInvoke(New Action(Sub()
+                                                   Try
+                                                       accion(dlg)
+                                                   Finally
+                                                       Atendiendo.Remove(dlg)
+                                                   End Try
+                                               End Sub))
                 Else
                     ' Un diálogo que la prueba no esperaba: se anota y se cierra.
                     MensajesVistos.Add("forma: " & f.GetType.Name)
