@@ -40,6 +40,19 @@ Public Class Pr_Frm_Estructura_Presu
         Dim nTieneSeleccionComp As Integer = 0
         Dim nTieneSeleccionProy As Integer = 0
 
+        ' The rows of an earlier build are removed first, so Grabar reads only the rows shown.
+        Dim ObjAnteriores As New List(Of Control)
+        For Each ObjControl As Control In Me.Controls
+            If ObjControl.Name.StartsWith("LblDato") OrElse ObjControl.Name.StartsWith("TxtDato") OrElse ObjControl.Name.StartsWith("CmbDato") Then ObjAnteriores.Add(ObjControl)
+        Next
+        For Each ObjControl As Control In ObjAnteriores
+            Me.Controls.Remove(ObjControl)
+            ObjControl.Dispose()
+        Next
+        PnlUG.Controls.Clear()
+        PnlComp.Controls.Clear()
+        PnlProy.Controls.Clear()
+
         ' Rows are ordered by niv_est because each row's position becomes its level number when
         ' saving.
         sql = "select *

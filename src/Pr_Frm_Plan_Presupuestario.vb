@@ -189,7 +189,7 @@ Public Class Pr_Frm_Plan_Presupuestario
     Private Sub CmdNuevo_Click(sender As Object, e As EventArgs) Handles CmdNuevo.Click
         Call Habilitar(True)
         SiFrmCreacionCuentas.Txtnivel.Text = Val(Txtniv_cue.Text)
-        SiFrmCreacionCuentas.TxtTipoDato.Text = 1
+        SiFrmCreacionCuentas.TxtTipoDato.Text = nTipoPresu
         SiFrmCreacionCuentas.TxtCuentaBase.Text = TxtCuenta.Text.Trim
         SiFrmCreacionCuentas.ShowDialog()
         ' The dialog returns the new code in its Tag; empty means nothing was created and the grid

@@ -746,7 +746,7 @@ Public Class Pr_Frm_Certificaciones_Presupuestarias
 
         Dim cSigTip As String = TxtSigTip.Text
         Dim nAcuTip As Double = Val(Txtacu_tip.Text)
-        Dim nPk As Double = Pr_Mdl_Certificaciones_Presupuestarias.AnularCertificacion(cSigTip, nAcuTip)
+        Dim nPk As Double = Pr_Mdl_Certificaciones_Presupuestarias.LiquidarCertificacion(cSigTip, nAcuTip)
 
         Buscar(nPk)
     End Sub

@@ -260,7 +260,7 @@ Module Pr_Mdl_Certificaciones_Presupuestarias
         from prcomcer
         where " & GetEmp("", 0, 0, "") & "
         and acu_tip_ce = " & nAcutip & " "
-        Dim nRes = Nvl(RetornaUnValor(cad), 0)
+        Dim nRes = Val(Nvl(RetornaUnValor(cad), 0))
         If nRes > 0 Then
             Funciones.Mensajes("No se puede desaprobar la Certificación porque está utilizada en el Compromiso " & nRes & "", 0)
             Return 0
