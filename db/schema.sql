@@ -385,7 +385,7 @@ CREATE TABLE codetspi_correos (
   fecha_informa character(10) default '',
   cedruc_para character(13) default '',
   correo_para character(200) default '',
-  cedruc_cc character(13) default '',
+  cedruc_cc character(500) default '',
   correo_cc character(500) default '',
   asunto character(200) default '',
   mensaje text default '',

@@ -12,6 +12,16 @@ VALUES ('0004', 'INSTITUCION PUBLICA DE PRUEBA', '9900000000001', 'CIUDAD DE PRU
 -- Fiscal year and periods
 INSERT INTO coejefis (codemp, anio, niv_aso) VALUES ('0004', 2026, 0);
 
+-- Chart of accounts structure (coestcta: level, name, digits; no form creates these rows, CoFrmEstructuraCtaContable
+-- only edits them; SiModCreaCuentas cuts account codes by lon_est, e.g. 1.1.2.01.05.01)
+INSERT INTO coestcta (codemp, anio, niv_est, des_est, lon_est, niv_aso) VALUES
+  ('0004', 2026, 1, 'GRUPO', 1, 0),
+  ('0004', 2026, 2, 'SUBGRUPO', 1, 0),
+  ('0004', 2026, 3, 'RUBRO', 1, 0),
+  ('0004', 2026, 4, 'CUENTA', 2, 0),
+  ('0004', 2026, 5, 'SUBCUENTA', 2, 0),
+  ('0004', 2026, 6, 'AUXILIAR', 2, 0);
+
 INSERT INTO copercon (codemp, anio, id_per, fec_ini, fec_fin, estado) VALUES
   ('0004', 2026, 1, '2026-01-01', '2026-01-31', 1),
   ('0004', 2026, 2, '2026-02-01', '2026-02-28', 1),
@@ -136,3 +146,13 @@ INSERT INTO cotipcom_usu (codemp, anio, sistema, cod_usu, sig_tip, aprueba, desa
   ('0004', 2026, 2, 2, 'CO', 1, 1),
   ('0004', 2026, 2, 2, 'CT', 1, 1),
   ('0004', 2026, 2, 2, 'CL', 1, 1);
+
+-- Payroll formula parameters (roformulas: one row per flag; read by TH_Frm_Ingreso_Distributivo, no form enters them)
+INSERT INTO roformulas (valor, sbu, es_fr, dias_habiles, valor_transporte, valor_alimentacion, porcen_sub_famil, porcen_sub_antig) VALUES
+  (482, 1, 0, 0, 0, 0, 0, 0),
+  (0.0833, 0, 1, 0, 0, 0, 0, 0),
+  (22, 0, 0, 1, 0, 0, 0, 0),
+  (1, 0, 0, 0, 1, 0, 0, 0),
+  (2, 0, 0, 0, 0, 1, 0, 0),
+  (0.04, 0, 0, 0, 0, 0, 1, 0),
+  (0.02, 0, 0, 0, 0, 0, 0, 1);
