@@ -104,7 +104,8 @@ Public Class CoFrmPlanCuentasBuscar
         End If
         ' Load resets Tag to "", so the caller reads an empty Tag as nothing chosen.
         Me.Tag = sCodRetorna
-        Me.Hide()
+        ' Close ends the modal dialog like Hide and keeps Tag; under Mono, Hide leaves the caller disabled.
+        Me.Close()
     End Sub
 
     Private Sub Grid1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.CellContentClick

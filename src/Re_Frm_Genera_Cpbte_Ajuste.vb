@@ -105,8 +105,9 @@ Public Class Re_Frm_Genera_Cpbte_Ajuste
 
         VerificaCuentasExistentes()
 
-        Dim nTotalDeb As Integer = 0
-        Dim nTotalCre As Integer = 0
+        ' Amounts keep their cents (Integer rounded each line and total to whole units).
+        Dim nTotalDeb As Double = 0
+        Dim nTotalCre As Double = 0
         For i As Integer = 0 To Grid2.Rows.Count - 1
             nTotalDeb = nTotalDeb + Val(Grid2.Rows(i).DataBoundItem("val_deb"))
             nTotalCre = nTotalCre + Val(Grid2.Rows(i).DataBoundItem("val_cre"))
@@ -171,8 +172,8 @@ Public Class Re_Frm_Genera_Cpbte_Ajuste
 
     Private Function GeneraReemplazaComprobante() As Object
         Dim sCodCta As String = ""
-        Dim nVal_Deb As Integer = 0
-        Dim nVal_Cre As Integer = 0
+        Dim nVal_Deb As Double = 0
+        Dim nVal_Cre As Double = 0
         Dim sPartida As String = ""
         Dim sCodCliente = ""
         Dim RsCpbte As DataTable

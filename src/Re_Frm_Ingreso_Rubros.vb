@@ -273,7 +273,7 @@ Public Class Re_Frm_Ingreso_Rubros
             cad = "Select CAST(max(rbr_id) As numeric(14)) As retorna 
             From rerubros     
             Where rbr_codemp = '" & vgEmpresa & "'"
-            vlRbr_id = RetornaUnValor(cad) + 1
+            vlRbr_id = Val(RetornaUnValor(cad)) + 1
             RsAdd.Rows.Add()
             RsAdd.Rows(0)("rbr_codemp") = vgEmpresa
             RsAdd.Rows(0)("rbr_id") = vlRbr_id

@@ -85,8 +85,8 @@ Public Class SiFrmBuscarCatalogo
                 Exit Sub
             End If
             Me.Tag = mResultado.Trim
-            ' Hide keeps the instance, so Tag stays readable after the dialog ends.
-            Me.Hide()
+            ' Close ends the modal dialog like Hide and keeps Tag; under Mono, Hide leaves the caller disabled.
+            Me.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

@@ -109,7 +109,8 @@ Public Class SiFrmCiuBuscar
         End If
 
         Me.Tag = TxtCedula.Text
-        Me.Hide()
+        ' Close ends the modal dialog like Hide and keeps Tag; under Mono, Hide leaves the caller disabled.
+        Me.Close()
     End Sub
 
     Private Sub Grid1_RowStateChanged(sender As Object, e As DataGridViewRowStateChangedEventArgs) Handles Grid1.RowStateChanged
