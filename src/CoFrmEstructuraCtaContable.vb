@@ -55,7 +55,6 @@ Public Class CoFrmEstructuraCtaContable
         If RsSql.Rows.Count > 0 Then
             ChkExistenDatos.Checked = True
             CmdNuevo.Visible = False
-            CmdEditar.Enabled = False
             TxtPk.Text = 1
         End If
 

@@ -184,13 +184,13 @@ Public Class CoFrmPlanDeCuentas
         Dim nNuevaFila As Integer
         Dim sCtaContable As String
 
-        If Grid1.Visible = True Then
+        If Grid1.Visible = False Then
             Exit Sub
         End If
 
         'BUSCAR EN LA GRILLA LA FILA
         For Each ColGrid As DataGridViewRow In Grid1.Rows
-            If ColGrid.Cells(1).Value = sDatoRetorna Then
+            If ColGrid.Cells(1).Value.ToString.Trim = sDatoRetorna Then
                 ColGrid.Selected = True
                 nNuevaFila = ColGrid.Index
                 Exit For
@@ -424,7 +424,7 @@ Public Class CoFrmPlanDeCuentas
         Dim sCtaContable As String
         Try
             If Grid1.Rows.Count > 0 Then
-                sCtaContable = Grid1.Rows(Grid1.CurrentRow.Index).DataBoundItem("cuenta")
+                sCtaContable = Grid1.Rows(Grid1.CurrentRow.Index).DataBoundItem("cuenta").ToString.Trim
                 RepresentaDatosCta(sCtaContable)
             End If
         Catch ex As Exception

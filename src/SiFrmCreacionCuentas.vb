@@ -307,8 +307,8 @@ Public Class SiFrmCreacionCuentas
         If bError = 0 Then
             Funciones.Mensajes("La Cuenta se creó correctamente", 0)
             Me.Tag = cValor.ToString.Trim
-            ' Hide instead of Close leaves Tag readable by the caller.
-            Me.Hide()
+            ' Close ends the modal dialog like Hide and keeps Tag; under Mono, Hide leaves the caller disabled.
+            Me.Close()
         Else
             Funciones.Mensajes("Error al tratar de crear la cuenta ", 0)
         End If
