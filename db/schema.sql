@@ -138,8 +138,8 @@ CREATE TABLE tablas (
   cupocre2 numeric(14,4) default 0,
   tipocli numeric(2) default 0,
   tipocta numeric(2) default 0,
-  cuentadb character(50) default '',
-  cuentacr character(50) default '',
+  cuentadb character varying(50) default '',
+  cuentacr character varying(50) default '',
   mod_por character(6) default '',
   fec_mod character(10) default '',
   PRIMARY KEY (codemp, codtab, codigo)

@@ -166,7 +166,8 @@ Module Mod_Procesos_Garantias
         ' The period status comes from the guarantee's emission date, not from today's date. The
         ' same value is stored in the header and in every detail line.
         Dim periodo = RetornaEstadoPeriodo(FormatoFecha(grn_fecha_emi))
-        If periodo = 2 Then
+        ' RetornaEstadoPeriodo gives 0 for a closed period (copercon.estado 2) and the month otherwise.
+        If periodo = 0 Then
             Mensajes("Periodo contable Cerrado, verifique por favor", 0)
             Exit Sub
         End If

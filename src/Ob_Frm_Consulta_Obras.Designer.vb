@@ -53,7 +53,6 @@ Partial Class Ob_Frm_Consulta_Obras
         Me.CntBuscaPor.Location = New System.Drawing.Point(12, 478)
         Me.CntBuscaPor.Controls.SetChildIndex(Me.TxtBuscaPor, 0)
         Me.CntBuscaPor.Controls.SetChildIndex(Me.LblBuscaPor, 0)
-        Me.CntBuscaPor.Controls.SetChildIndex(Me.LblNroRegistros, 0)
         Me.CntBuscaPor.Controls.SetChildIndex(Me.ChkBuscaPor, 0)
         Me.CntBuscaPor.Controls.SetChildIndex(Me.ChkLimite50, 0)
         Me.CntBuscaPor.Controls.SetChildIndex(Me.ChkFiltrarNroContrato, 0)
