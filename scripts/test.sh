@@ -8,13 +8,15 @@ T="$ROOT/tests/bin/Release/net48"
 cp "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/"* "$T/"
 prepara_carpeta "$T"
 cd "$T"
+rm -f resultados.xml
 set +e
-xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe PrilaTor.Tests.dll -noshadow -noappdomain -xml resultados.xml "$@"
-rc=$?
+timeout 3000 xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe PrilaTor.Tests.dll -noshadow -noappdomain -xml resultados.xml "$@"
 set -e
+# The result is the runner's report (Mono's WinForms may still crash finalizing forms at exit).
 python3 - <<'PY'
-import xml.etree.ElementTree as E
+import sys, xml.etree.ElementTree as E
 a = E.parse("resultados.xml").getroot().find("assembly")
-print(f"Tests: {a.get('passed')} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed, {a.get('skipped')} skipped")
+falla = int(a.get('failed')) + int(a.get('errors', 0))
+print(f"Tests: {a.get('passed')} passed, {falla} failed, {a.get('skipped')} skipped")
+sys.exit(1 if falla or int(a.get('total')) == 0 else 0)
 PY
-exit $rc

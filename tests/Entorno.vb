@@ -67,6 +67,8 @@ Public Module Entorno
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
             If f.GetType.Name = "MessageBoxForm" Then
                 MensajesVistos.Add(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                ' Mono no libera la caja: sin dueño, su finalizador no toca una forma ya finalizada.
+                f.Owner = Nothing
                 f.DialogResult = If(Respuestas.Count > 0, Respuestas.Dequeue, DialogResult.Yes)
             ElseIf f.Modal Then
                 If Atendiendo.Contains(f) Then Continue For
