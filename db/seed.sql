@@ -147,6 +147,14 @@ INSERT INTO cotipcom_usu (codemp, anio, sistema, cod_usu, sig_tip, aprueba, desa
   ('0004', 2026, 2, 2, 'CT', 1, 1),
   ('0004', 2026, 2, 2, 'CL', 1, 1);
 
+-- Warehouse entries (IB, IA_Frm_Ingreso_Bodega) of Inventarios (3) and Activos Fijos (5): counters and rights
+INSERT INTO cotipcom (codemp, anio, sistema, sig_tip, des_tip, acu_tip) VALUES
+  ('0004', 2026, 3, 'IB', 'INGRESO A BODEGA', 0),
+  ('0004', 2026, 5, 'IB', 'INGRESO A BODEGA', 0);
+INSERT INTO cotipcom_usu (codemp, anio, sistema, cod_usu, sig_tip, aprueba, desaprueba) VALUES
+  ('0004', 2026, 3, 2, 'IB', 1, 1),
+  ('0004', 2026, 5, 2, 'IB', 1, 1);
+
 -- Payroll formula parameters (roformulas: one row per flag; read by TH_Frm_Ingreso_Distributivo, no form enters them)
 INSERT INTO roformulas (valor, sbu, es_fr, dias_habiles, valor_transporte, valor_alimentacion, porcen_sub_famil, porcen_sub_antig) VALUES
   (482, 1, 0, 0, 0, 0, 0, 0),

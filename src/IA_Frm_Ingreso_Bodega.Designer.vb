@@ -91,11 +91,11 @@ Partial Class IA_Frm_Ingreso_Bodega
         '
         'CmdAprobar
         '
-        Me.CmdAprobar.Visible = True
+        Me.CmdAprobar.Visible = False
         '
         'CmdDesaprobar
         '
-        Me.CmdDesaprobar.Visible = True
+        Me.CmdDesaprobar.Visible = False
         '
         'PnlControles
         '

@@ -107,7 +107,6 @@ Public Class In_Frm_Ingreso_Caduc
                 RsAdd.Rows(0)("fecha") = FormatoFecha(Now)
                 RsAdd.Rows(0)("cre_por") = vgCodUsu
                 cad = Insertar(RsAdd, "incaduc_cabe")
-                EjecutarCadena(cad, 0)
             End If
         End If
     End Sub
@@ -183,7 +182,7 @@ Public Class In_Frm_Ingreso_Caduc
                 ' The maximum is filtered only by coditem, not by document or company.
                 cad = "select max(num_item) as retorna from incaduc_detall where coditem = '" & Replace(Trim(txtItem.Text), "'", "''") & "' "
 
-                num_item = RetornaUnValor(cad)
+                num_item = Val(RetornaUnValor(cad)) + 1
             End If
             Dim sqlCondicion As String = " where codemp='" & vgEmpresa & "' and anio=" & vgAnio & " and sig_tip = '" & Replace(Trim(txtsig_tip.Text), "'", "''") & "' and acu_tip = " & Val(TxtIB.Text) & " and coditem = '" & Replace(Trim(txtItem.Text), "'", "''") & "' and num_item =" & num_item & " "
             cad = "SELECT * From incaduc_detall " & sqlCondicion
