@@ -6,11 +6,15 @@ Public Class PresupuestoTests
 
     ' ---------- datos propios de las pruebas ----------
 
-    ''' <summary>Estructura de tres niveles (1, 2 y 3 dígitos) del año, si aún no tiene ninguna.</summary>
+    ''' <summary>
+    ''' Estructura de tres niveles (1, 2 y 3 dígitos) del año, si aún no tiene ninguna, y hasta el nivel
+    ''' de las partidas que otras pruebas dejaron en el plan del año (el plan no carga una partida de un
+    ''' nivel que la estructura no tiene).
+    ''' </summary>
     Private Shared Sub Estructura(nTipo As Integer)
         If CInt(Valor("select count(*) from prestcta where anio = @p0 and identifi = @p1", vgAnio, nTipo)) > 0 Then Exit Sub
         ' El segundo nivel es el de las unidades de gestión.
-        For n = 1 To 3
+        For n = 1 To Math.Max(3, CInt(Valor("select coalesce(max(niv_cue), 0) from prplacta where anio = @p0 and identifi = @p1", vgAnio, nTipo)))
             Ejecuta("insert into prestcta (codemp, anio, niv_est, identifi, ucodemp, uanio, des_est, lon_est, niv_ug) values (@p0, @p1, @p2, @p3, @p0, @p1, @p4, @p2, @p5)",
                     vgEmpresa, vgAnio, n, nTipo, "NIVEL " & n, If(n = 2, 1, 0))
         Next
