@@ -2,6 +2,15 @@ Imports System.Reflection
 Imports Npgsql
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+<Assembly: TestCollectionOrderer("PrilaTor.Tests.OrdenPorNombre", "PrilaTor.Tests")>
+
+''' <summary>Las clases de prueba corren siempre en el mismo orden (por nombre).</summary>
+Public Class OrdenPorNombre
+    Implements Xunit.Abstractions.ITestCollectionOrderer
+    Public Function OrderTestCollections(colecciones As IEnumerable(Of Xunit.Abstractions.ITestCollection)) As IEnumerable(Of Xunit.Abstractions.ITestCollection) Implements Xunit.Abstractions.ITestCollectionOrderer.OrderTestCollections
+        Return colecciones.OrderBy(Function(c) c.DisplayName)
+    End Function
+End Class
 
 ''' <summary>
 ''' Lo que SiFrmMain_Load hace después del login y de la verificación del código de acceso, para
