@@ -6,8 +6,8 @@ Imports Npgsql
 
 ''' <summary>Las clases de prueba corren siempre en el mismo orden (por nombre).</summary>
 Public Class OrdenPorNombre
-    Implements Xunit.Abstractions.ITestCollectionOrderer
-    Public Function OrderTestCollections(colecciones As IEnumerable(Of Xunit.Abstractions.ITestCollection)) As IEnumerable(Of Xunit.Abstractions.ITestCollection) Implements Xunit.Abstractions.ITestCollectionOrderer.OrderTestCollections
+    Implements ITestCollectionOrderer
+    Public Function OrderTestCollections(colecciones As IEnumerable(Of Xunit.Abstractions.ITestCollection)) As IEnumerable(Of Xunit.Abstractions.ITestCollection) Implements ITestCollectionOrderer.OrderTestCollections
         Return colecciones.OrderBy(Function(c) c.DisplayName)
     End Function
 End Class
