@@ -282,19 +282,6 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
-    ''' <summary>Clic en el botón de imprimir; devuelve lo que reportes.exe anotó en su registro después.</summary>
-    Private Shared Function Imprime(boton As Button) As String
-        Dim sLog = IO.Path.Combine(vgDirectorioReporteExe.Replace("\", "/"), "reportes.log")
-        Dim n = If(IO.File.Exists(sLog), IO.File.ReadAllLines(sLog).Length, 0)
-        boton.PerformClick()
-        For i = 1 To 100
-            Dim l = IO.File.ReadAllLines(sLog).Skip(n).Where(Function(x) x.Contains(vgConexODBC & "#")).ToArray
-            If l.Length > 0 Then Return l.Last
-            Threading.Thread.Sleep(100)
-        Next
-        Return ""
-    End Function
-
     Private Shared Function Cifras(grid As DataGridView) As Decimal()()
         Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) Enumerable.Range(1, 6).Select(Function(c) CDec(r.Cells(c).Value)).ToArray).ToArray
     End Function

@@ -144,9 +144,23 @@ Public Module Entorno
         Return obj.GetType.GetMethod(sMetodo, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.Static).Invoke(obj, args)
     End Function
 
-    ''' <summary>Última línea que reportes.exe dejó en su registro.</summary>
-    Public Function UltimoReporte() As String
+    ''' <summary>
+    ''' Hace lo que imprime y devuelve la línea nueva que reportes.exe (que corre aparte) anotó para
+    ''' esta base en su registro, o "" si no llega.
+    ''' </summary>
+    Public Function Imprime(accion As Action) As String
         Dim sLog = IO.Path.Combine(vgDirectorioReporteExe.Replace("\", "/"), "reportes.log")
-        Return IO.File.ReadAllLines(sLog).Last
+        Dim nAntes = If(IO.File.Exists(sLog), IO.File.ReadAllLines(sLog).Length, 0)
+        accion()
+        For i = 1 To 100
+            Dim sLinea = If(IO.File.Exists(sLog), IO.File.ReadAllLines(sLog).Skip(nAntes).LastOrDefault(Function(l) l.Contains(" " & vgConexODBC & "#")), Nothing)
+            If sLinea IsNot Nothing Then Return sLinea.Replace("'", "").Trim
+            Threading.Thread.Sleep(100)
+        Next
+        Return ""
+    End Function
+
+    Public Function Imprime(boton As Button) As String
+        Return Imprime(Sub() boton.PerformClick())
     End Function
 End Module

@@ -147,8 +147,7 @@ Public Class GarantiasTests
         frm.CmdBuscar.PerformClick()
         Assert.Equal("G1-" & u, frm.TxtGrnNumero.Text.Trim)
         Assert.False(frm.BtnGeneraCpbte.Enabled)
-        frm.CmdImprimir.PerformClick()
-        Assert.True(ObrasTests.Imprimio("802#" & nGrn1))
+        Assert.EndsWith("#802#" & nGrn1, Imprime(frm.CmdImprimir))
         frm.Close()
     End Sub
 
@@ -199,8 +198,7 @@ Public Class GarantiasTests
         ' Sin visor de PDF en esta máquina, Mono intenta ejecutar el archivo, que existe: "Access denied".
         Assert.Equal("Access denied", MensajesVistos.Last)
 
-        frm.BtnImprimir.PerformClick()
-        Assert.True(ObrasTests.Imprimio("801#0#" & sNombre.Replace(" ", "~") & "#0#0###0#0#"))
+        Assert.EndsWith("#801#0#" & sNombre.Replace(" ", "~") & "#0#0###0#0#", Imprime(frm.BtnImprimir))
         frm.Close()
     End Sub
 

@@ -35,19 +35,6 @@ Public Class NominaTests
         g.EndEdit()
     End Sub
 
-    ''' <summary>Pulsa el botón de imprimir y devuelve la línea que reportes.exe anotó para esta base.</summary>
-    Private Function Imprime(btn As Button) As String
-        Dim sLog = IO.Path.Combine(vgDirectorioReporteExe.Replace("\", "/"), "reportes.log")
-        Dim nAntes = If(IO.File.Exists(sLog), IO.File.ReadAllLines(sLog).Length, 0)
-        btn.PerformClick()
-        For i = 1 To 50
-            Threading.Thread.Sleep(100)
-            Dim sLinea = IO.File.ReadAllLines(sLog).Skip(nAntes).LastOrDefault(Function(l) l.Contains(vgConexODBC & "#"))
-            If sLinea IsNot Nothing Then Return sLinea.Replace("'", "").Trim
-        Next
-        Return ""
-    End Function
-
     Private Sub EligeFila(g As DataGridView, sColumna As String, sValor As String)
         For Each r As DataGridViewRow In g.Rows
             If r.Cells(sColumna).Value.ToString.Trim = sValor Then

@@ -36,15 +36,6 @@ Public Class ObrasTests
         Return nId
     End Function
 
-    ''' <summary>Si reportes.exe (que corre aparte) dejó en reportes.log, para esta base, la línea que termina en "#" + sCola.</summary>
-    Friend Shared Function Imprimio(sCola As String) As Boolean
-        For i = 1 To 100
-            If IO.File.ReadAllLines(IO.Path.Combine(vgDirectorioReporteExe.Replace("\", "/"), "reportes.log")).Any(Function(x) x.Contains(" " & vgConexODBC & "#") And x.EndsWith("#" & sCola)) Then Return True
-            Threading.Thread.Sleep(100)
-        Next
-        Return False
-    End Function
-
     <Fact>
     Public Sub IngresoDeObrasConConsedocBusquedaYPlanillas()
         Entorno.Inicia()
@@ -192,8 +183,7 @@ Public Class ObrasTests
         frm.CmdAceptar.PerformClick()
         Assert.Equal(nObr2, nVisto)
 
-        frm.BtnImprimir.PerformClick()
-        Assert.True(Imprimio("801#" & sNombre.Replace(" ", "~") & "#0#0"))
+        Assert.EndsWith("#801#" & sNombre.Replace(" ", "~") & "#0#0", Imprime(frm.BtnImprimir))
         frm.Close()
     End Sub
 

@@ -102,15 +102,7 @@ Public Class PresupuestoTests
     ''' (el registro lo comparten otras bases).
     ''' </summary>
     Private Shared Function Imprime(oBoton As Button, sParametros As String) As Boolean
-        Dim sLog = IO.Path.Combine(vgDirectorioReporteExe.Replace("\", "/"), "reportes.log")
-        Dim Cuenta = Function() If(IO.File.Exists(sLog), IO.File.ReadAllLines(sLog).Count(Function(l) l.Contains(" " & vgConexODBC & "#") And l.EndsWith("#" & sParametros)), 0)
-        Dim nAntes = Cuenta()
-        oBoton.PerformClick()
-        For i = 1 To 50
-            If Cuenta() > nAntes Then Return True
-            Threading.Thread.Sleep(100)
-        Next
-        Return False
+        Return Entorno.Imprime(oBoton).EndsWith("#" & sParametros)
     End Function
 
     ' ---------- 02.003.003 Certificaciones ----------

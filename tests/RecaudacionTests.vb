@@ -110,16 +110,8 @@ Public Class RecaudacionTests
 
     ''' <summary>Hace clic y espera en reportes.log una línea nueva de esta base con esos parámetros.</summary>
     Private Shared Function Imprime(sParametros As String, clic As Action) As Boolean
-        Dim sLog = IO.Path.Combine(vgDirectorioReporteExe.Replace("\", "/"), "reportes.log")
         Dim sLinea = " " & vgConexODBC & "#" & vgEmpresa & "#" & vgAnio & "#" & vgCodUsu.ToString.PadLeft(3, "0"c) & "#" & sParametros.Replace(" ", "~")
-        Dim Cuenta = Function() If(IO.File.Exists(sLog), IO.File.ReadAllLines(sLog).Count(Function(l) l.EndsWith(sLinea)), 0)
-        Dim nAntes = Cuenta()
-        clic()
-        For i = 1 To 50
-            If Cuenta() > nAntes Then Return True
-            Threading.Thread.Sleep(100)
-        Next
-        Return False
+        Return Entorno.Imprime(clic).EndsWith(sLinea)
     End Function
 
     ''' <summary>Elige en Re_Frm_Buscar_Factura la factura de ese número (aprobadas con bAprobadas).</summary>

@@ -13,24 +13,6 @@ Public Class TesoreriaTests
         Ejecuta("insert into coplacta (codemp, anio, cuenta, ucodemp, uanio, nom_cue, niv_cue, ult_cue) values ('0004', @p0, @p1, '0004', @p0, @p2, 6, 'S')", vgAnio, sCuenta, sNombre)
     End Sub
 
-    ''' <summary>Pulsa el botón de imprimir y devuelve la línea que reportes.exe anotó para esta base.</summary>
-    Private Function Imprime(btn As Button) As String
-        Return Imprime(Sub() btn.PerformClick())
-    End Function
-
-    ''' <summary>Hace lo que imprime y devuelve la línea que reportes.exe anotó para esta base.</summary>
-    Private Function Imprime(accion As Action) As String
-        Dim sLog = IO.Path.Combine(vgDirectorioReporteExe.Replace("\", "/"), "reportes.log")
-        Dim nAntes = If(IO.File.Exists(sLog), IO.File.ReadAllLines(sLog).Length, 0)
-        accion()
-        For i = 1 To 50
-            Threading.Thread.Sleep(100)
-            Dim sLinea = IO.File.ReadAllLines(sLog).Skip(nAntes).LastOrDefault(Function(l) l.Contains(vgConexODBC & "#"))
-            If sLinea IsNot Nothing Then Return sLinea.Replace("'", "").Trim
-        Next
-        Return ""
-    End Function
-
     Private Sub EligeFila(g As DataGridView, sColumna As String, sValor As String)
         For Each r As DataGridViewRow In g.Rows
             If r.Cells(sColumna).Value.ToString.Trim = sValor Then
