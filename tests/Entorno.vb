@@ -160,6 +160,26 @@ Public Module Entorno
         Return ""
     End Function
 
+    ''' <summary>El usuario escribe en el campo y pasa al siguiente (Leave, LostFocus).</summary>
+    Public Sub Escribe(txt As Control, sTexto As String)
+        txt.Focus()
+        Application.DoEvents()
+        txt.Text = sTexto
+        txt.FindForm.SelectNextControl(txt, True, True, True, True)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>El usuario pone el cursor en la fila cuya columna tiene ese valor.</summary>
+    Public Sub EligeFila(g As DataGridView, sColumna As String, sValor As String)
+        For Each r As DataGridViewRow In g.Rows
+            If r.Cells(sColumna).Value.ToString.Trim = sValor Then
+                g.CurrentCell = r.Cells(r.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible).ColumnIndex)
+                Exit Sub
+            End If
+        Next
+        Throw New Exception("No está " & sValor & " en " & sColumna)
+    End Sub
+
     Public Function Imprime(boton As Button) As String
         Return Imprime(Sub() boton.PerformClick())
     End Function

@@ -35,16 +35,6 @@ Public Class NominaTests
         g.EndEdit()
     End Sub
 
-    Private Sub EligeFila(g As DataGridView, sColumna As String, sValor As String)
-        For Each r As DataGridViewRow In g.Rows
-            If r.Cells(sColumna).Value.ToString.Trim = sValor Then
-                g.CurrentCell = r.Cells(r.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible).ColumnIndex)
-                Exit Sub
-            End If
-        Next
-        Throw New Exception("No está " & sValor & " en " & sColumna)
-    End Sub
-
     ''' <summary>Talento Humano crea el distributivo, lo procesa y lo graba (04.003.001).</summary>
     Private Function NuevoDistributivo(frm As TH_Frm_Ingreso_Distributivo) As Integer
         frm.CmdNuevo.PerformClick()

@@ -1,14 +1,5 @@
 Public Class SeguridadTests
 
-    ''' <summary>El usuario escribe en el campo y pasa al siguiente (Leave, LostFocus).</summary>
-    Private Shared Sub Escribe(txt As Control, sTexto As String)
-        txt.Focus()
-        Application.DoEvents()
-        txt.Text = sTexto
-        txt.FindForm.SelectNextControl(txt, True, True, True, True)
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>Un usuario nuevo con su clave en md5, como lo deja Se_Frm_Usuarios; devuelve su cod_usu.</summary>
     Private Shared Function NuevoUsuario(sNombre As String, sClave As String, Optional nEstado As Integer = 1, Optional nSistema As Integer = 2) As Decimal
         Dim nCodUsu As Decimal = Valor("select max(cod_usu) + 1 from usuarios")

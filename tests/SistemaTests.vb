@@ -130,15 +130,6 @@ Public Class SistemaTests
         Assert.Equal("grn_codemp = '0004'", Norm(GetEmp("", 1, 0, "grn_")))
     End Sub
 
-    ''' <summary>El usuario escribe en el campo y pasa al siguiente (Leave, LostFocus).</summary>
-    Private Shared Sub Escribe(txt As Control, sTexto As String)
-        txt.Focus()
-        Application.DoEvents()
-        txt.Text = sTexto
-        txt.FindForm.SelectNextControl(txt, True, True, True, True)
-        Application.DoEvents()
-    End Sub
-
     <Fact>
     Public Sub CiuValidaIngresaBuscaYModificaConHistorico()
         Entorno.Inicia()

@@ -13,16 +13,6 @@ Public Class TesoreriaTests
         Ejecuta("insert into coplacta (codemp, anio, cuenta, ucodemp, uanio, nom_cue, niv_cue, ult_cue) values ('0004', @p0, @p1, '0004', @p0, @p2, 6, 'S')", vgAnio, sCuenta, sNombre)
     End Sub
 
-    Private Sub EligeFila(g As DataGridView, sColumna As String, sValor As String)
-        For Each r As DataGridViewRow In g.Rows
-            If r.Cells(sColumna).Value.ToString.Trim = sValor Then
-                g.CurrentCell = r.Cells(r.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible).ColumnIndex)
-                Exit Sub
-            End If
-        Next
-        Throw New Exception("No está " & sValor & " en " & sColumna)
-    End Sub
-
     <Fact>
     Public Sub AnticipoDeViaticosGeneraYReemplazaComprobantesDePago()
         Entorno.Inicia()
