@@ -5,7 +5,7 @@ source "$(dirname "$0")/setup.sh"
 dotnet build "$ROOT/tests/PrilaTor.Tests.vbproj" -c Release -v q -nologo
 T="$ROOT/tests/bin/Release/net48"
 # The runner sits beside the tests, so the program's StartupPath is that folder.
-cp "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/"* "$T/"
+cp "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472/"* "$T/"
 prepara_carpeta "$T"
 cd "$T"
 rm -f resultados.xml
