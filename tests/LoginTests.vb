@@ -27,4 +27,20 @@ Public Class LoginTests
         Assert.Equal("ADMINISTRADOR", vgNombreUsuario)
     End Sub
 
+    <Fact>
+    Public Sub LoginDesdeV1TomaElUsuarioYLaClaveDeLosParametros()
+        Entorno.Inicia()
+        vgCodUsu = 0
+        vgCodUsuParametro = "ADMINISTRADOR" : vgClaveParametro = RetornaClaveEncriptada(ClaveAdministrador)
+        Try
+            Dim frm As New SiFrmLogin
+            frm.Show()
+            Application.DoEvents()
+            Assert.False(frm.Visible)
+            Assert.Equal(2, vgCodUsu)
+        Finally
+            vgCodUsuParametro = "" : vgClaveParametro = ""
+        End Try
+    End Sub
+
 End Class
