@@ -489,7 +489,7 @@ CREATE TABLE cotipcom (
 
 CREATE TABLE cotipcom_c (
   usu_cambio numeric(8) default 0,
-  fec_cambio character(19) default '',
+  fec_cambio character(30) default '',
   codemp character(4) default '',
   anio numeric(4) default 0,
   sistema numeric(2) default 0,

@@ -5,8 +5,10 @@
 set -euo pipefail
 ROOT=$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)
 DB=${PRILATOR_DB:-prilator}
-# The code keeps Windows paths (MONO_IOMAP) and writes numbers into SQL with ToString ('.').
-export MONO_IOMAP=all LANG=C.UTF-8 LC_ALL=C.UTF-8 DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
+# The code keeps Windows paths (MONO_IOMAP) and writes numbers into SQL with ToString: a Spanish
+# culture whose decimal separator is '.' and whose dates are dd/MM/yyyy (es-MX).
+unset LC_ALL
+export MONO_IOMAP=all LANG=es_MX.UTF-8 DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
 PKGS="mono-complete ca-certificates-mono xvfb xauth postgresql python3-aiosmtpd openssl"
 if ! dpkg -s $PKGS >/dev/null 2>&1; then
   apt-get update -qq
