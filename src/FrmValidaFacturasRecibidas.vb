@@ -465,7 +465,7 @@ Public Class FrmValidaFacturasRecibidas
                     ' is inserted before the next row is read, so rows in one run get consecutive
                     ' numbers.
                     cad = "select MAX(secuen) as retorna from srdetmov where anio = '" & nAnio & "' " & vbTab & "and mes = '" & sMes & "'"
-                    Dim nSecuen As Decimal = Decimal.Parse(RetornaUnValor(cad)) + Decimal.One
+                    Dim nSecuen As Decimal = Val(RetornaUnValor(cad)) + Decimal.One
                     Dim porcentajeIva As Double = vgPorcentajeIva
                     Dim serie As String = CmbSeries.Text.Trim
                     ' The series combo text is read with the same EEE-PPP layout, used as the

@@ -413,9 +413,9 @@ Public Class Gr_Frm_Ingreso_Garantias
 
         RsAdd.Rows(0)("grn_tipo") = Me.CmbTipo.SelectedValue
         RsAdd.Rows(0)("grn_clase") = Me.CmbClase.SelectedValue
-        RsAdd.Rows(0)("grn_emisor") = Me.TxtGrnEmisor.Text
+        RsAdd.Rows(0)("grn_emisor") = Val(Me.TxtGrnEmisor.Text)
         RsAdd.Rows(0)("grn_valor") = Val(Me.TxtGrdValor.Text.Replace(",", ""))
-        RsAdd.Rows(0)("grn_anticipo") = Me.TxtGrdrAnticipo.Text
+        RsAdd.Rows(0)("grn_anticipo") = Val(Me.TxtGrdrAnticipo.Text.Replace(",", ""))
         RsAdd.Rows(0)("grn_fecha_emi") = FormatoFecha(Me.DttFechaEmision.Value)
         RsAdd.Rows(0)("grn_fecha_ven") = FormatoFecha(Me.DttFechaVencimiento.Value)
 
@@ -432,7 +432,7 @@ Public Class Gr_Frm_Ingreso_Garantias
         RsAdd.Rows(0)("obr_id") = Val(Me.TxtObrId.Text)
 
         RsAdd.Rows(0)("grn_nro_contrato") = Me.TxtGrn_Contrato.Text.Trim
-        RsAdd.Rows(0)("grn_nro_ajuste_cont") = Me.TxtGrnAjuste_cont.Text.Trim
+        RsAdd.Rows(0)("grn_nro_ajuste_cont") = Val(Me.TxtGrnAjuste_cont.Text)
         RsAdd.Rows(0)("grn_fecha_ajuste") = FormatoFecha(Me.DttGrd_ajuste_fecha.Value)
         RsAdd.Rows(0)("grn_poliza") = Me.CmbGrn_poliza.SelectedValue
 

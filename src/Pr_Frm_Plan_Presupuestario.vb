@@ -12,7 +12,7 @@ Public Class Pr_Frm_Plan_Presupuestario
         ' The level at which type-1 items take a management unit; the without-unit filter shows
         ' only that level and deeper.
         cad = "select niv_est as retorna from prestcta  where anio = " & vgAnio & " and identifi = 1 and niv_ug = 1;"
-        nNivUG = RetornaUnValor(cad)
+        nNivUG = Val(RetornaUnValor(cad))
 
 
         If nTipoPresu = 1 Then

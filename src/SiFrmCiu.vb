@@ -285,7 +285,7 @@ Public Class SiFrmCiu
             RsAdd.Rows(0).Item("nombre_iden") = TxtNombre_Iden.Text.ToUpper.Trim
             RsAdd.Rows(0).Item("fechanac") = FormatoFecha(DtmFechaNac.Value)
             RsAdd.Rows(0).Item("discapacidad") = RetornaValorChecked(ChkDiscapacidad.Checked)
-            RsAdd.Rows(0).Item("porcen_disca") = TxtPorcenDisca.Text
+            RsAdd.Rows(0).Item("porcen_disca") = Val(TxtPorcenDisca.Text)
             RsAdd.Rows(0).Item("contesp_nrores") = TxtContEsp_NroRes.Text
             RsAdd.Rows(0).Item("obligado_conta") = RetornaValorChecked(ChkObligadoConta.Checked)
             RsAdd.Rows(0).Item("hiscli") = 0

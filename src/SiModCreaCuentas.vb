@@ -234,7 +234,7 @@ Module SiModCreaCuentas
 
         ' The new level is the parent's niv_cue plus one.
         sql = "select niv_cue as retorna from " & sTabla & " where " & GetEmp("", 0, 0, "") & " and cuenta = '" & TextoSql(sQuitaNivel) & "'"
-        Dim nNivelCue As Object = RetornaUnValor(sql) + 1
+        Dim nNivelCue As Object = Val(RetornaUnValor(sql)) + 1
         Dim sUltima As String = "N"
 
         ' limit 0 returns only the table schema, so the single added row is always Rows(0).

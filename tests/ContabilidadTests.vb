@@ -186,15 +186,17 @@ Public Class ContabilidadTests
     <Fact>
     Public Sub PlanDeCuentasCreaNivelesYGrabaCuentaBancariaYDeBalance()
         Entorno.Inicia()
-        Cuenta("9", "CUENTAS H11", "N")
-        Cuenta("9.1", "ACTIVOS H11", "N")
         Dim frm = CType(AbreMenu("01.002.001"), CoFrmPlanDeCuentas)
         Try
-            Expande(frm, "9", "9.1")
             Dim bVisible As Boolean
+            ' Desde el primer nivel: la cuenta 8 y sus hijas se crean en el diálogo.
             AlAbrir("SiFrmCreacionCuentas", Sub(f)
                                                 ' Sin gestor de ventanas en Xvfb nadie activa el diálogo; Activated arma los niveles.
                                                 Llama(f, "OnActivated", EventArgs.Empty)
+                                                Ctl(Of TextBox)(f, "TxtDato0").Text = "8"
+                                                Ctl(Of TextBox)(f, "TxtNom0").Text = "Cuentas h11"
+                                                Ctl(Of TextBox)(f, "TxtDato1").Text = "1"
+                                                Ctl(Of TextBox)(f, "TxtNom1").Text = "Activos h11"
                                                 Ctl(Of TextBox)(f, "TxtDato2").Text = "3"
                                                 Ctl(Of TextBox)(f, "TxtDato3").Text = "05"
                                                 Ctl(Of TextBox)(f, "TxtNom3").Text = "Banco h11 del pichincha"
@@ -209,22 +211,22 @@ Public Class ContabilidadTests
             frm.CmdNuevoLocal.PerformClick()
             Assert.True(bVisible)
             Assert.Equal({"1 Niveles no tienen Nombre, el sistema pondrá un nombre automáticamente. Desea Continuar",
-                          "Se creará la cuenta 9.1.3.05. Desea Continuar?", "La Cuenta se creó correctamente"}, MensajesVistos)
-            Dim t = Consulta("select cuenta, cuenta_p, nom_cue, niv_cue, ult_cue from coplacta where codemp = @p0 and anio = @p1 and cuenta like '9.1.3%' order by 1", vgEmpresa, vgAnio)
-            Assert.Equal({"9.1.3|9.1|BANCOS H11|3|N", "9.1.3.05|9.1.3|BANCO H11 DEL PICHINCHA|4|S"},
+                          "Se creará la cuenta 8.1.3.05. Desea Continuar?", "La Cuenta se creó correctamente"}, MensajesVistos)
+            Dim t = Consulta("select cuenta, cuenta_p, nom_cue, niv_cue, ult_cue from coplacta where codemp = @p0 and anio = @p1 and cuenta like '8%' order by 1", vgEmpresa, vgAnio)
+            Assert.Equal({"8||CUENTAS H11|1|N", "8.1|8|ACTIVOS H11|2|N", "8.1.3|8.1|BANCOS H11|3|N", "8.1.3.05|8.1.3|BANCO H11 DEL PICHINCHA|4|S"},
                          t.Rows.Cast(Of DataRow).Select(Function(x2) String.Join("|", x2.ItemArray.Select(Function(x) x.ToString.Trim))))
-            Assert.Equal("9.1.3.05", frm.TxtCuenta.Text)
+            Assert.Equal("8.1.3.05", frm.TxtCuenta.Text)
 
             frm.CmdEditar.PerformClick()
             frm.TxtNom_cue.Text = "Banco h11 del pichincha cta. cte."
             frm.ChkCtaBancaria.Checked = True
             frm.ChkNivelMayor.Checked = True
             frm.CmdGrabar.PerformClick()
-            Dim r = Consulta("select nom_cue, ban_cue, auxiliar, nivbal from coplacta where codemp = @p0 and anio = @p1 and cuenta = '9.1.3.05'", vgEmpresa, vgAnio).Rows(0)
+            Dim r = Consulta("select nom_cue, ban_cue, auxiliar, nivbal from coplacta where codemp = @p0 and anio = @p1 and cuenta = '8.1.3.05'", vgEmpresa, vgAnio).Rows(0)
             Assert.Equal("BANCO H11 DEL PICHINCHA CTA. CTE.|S|05|2", String.Join("|", r.ItemArray.Select(Function(x) x.ToString.Trim)))
-            r = Consulta("select nrocuent, descrip, estado, ctapag from cuentaco where codemp = @p0 and cuenta = '9.1.3.05'", vgEmpresa).Rows(0)
+            r = Consulta("select nrocuent, descrip, estado, ctapag from cuentaco where codemp = @p0 and cuenta = '8.1.3.05'", vgEmpresa).Rows(0)
             Assert.Equal("05|BANCO H11 DEL PICHINCHA CTA. CTE.|1|0", String.Join("|", r.ItemArray.Select(Function(x) x.ToString.Trim)))
-            Assert.Equal("BANCO H11 DEL PICHINCHA CTA. CTE.", Valor("select trim(nom_cue) from coctabal where cuenta = '9.1.3.05'"))
+            Assert.Equal("BANCO H11 DEL PICHINCHA CTA. CTE.", Valor("select trim(nom_cue) from coctabal where cuenta = '8.1.3.05'"))
             Assert.True(frm.ChkNivelMayor.Checked)
         Finally
             frm.Close()
@@ -488,6 +490,32 @@ Public Class ContabilidadTests
             frm.CmdAceptar.PerformClick()
             Assert.Equal("003-001-000000303:", Errores(frm.Grid1)(2))
             Assert.Equal("3|1", frm.TxtRegEncontrador.Text & "|" & frm.TxtRegError.Text)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ValidaFacturasRecibidasGeneraLaPrimeraCompraDelMes()
+        Entorno.Inicia()
+        Dim sFecha = "11/11/" & vgAnio
+        Ejecuta("insert into tablas (codemp, codtab, codigo, ucodemp, descrip) values (@p0, 63, 1, @p0, 'FACTURA') on conflict do nothing", vgEmpresa)
+        Ejecuta("insert into tablas (codemp, codtab, codigo, ucodemp, descrip, direcci) values (@p0, 60, 9311, @p0, 'NO SUJETO A RETENCION H11', '332') on conflict do nothing", vgEmpresa)
+        Dim sArchivo = ArchivoSri("RUC_EMISOR|RAZON_SOCIAL_EMISOR|TIPO_COMPROBANTE|SERIE_COMPROBANTE|CLAVE_ACCESO|FECHA_AUTORIZACION|FECHA_EMISION|IDENTIFICACION_RECEPTOR|VALOR_SIN_IMPUESTOS|IVA|IMPORTE_TOTAL|NUMERO_DOCUMENTO_MODIFICADO",
+                                  "1799000044001|PROVEEDOR CUATRO H18|Factura|004-001-000000404|CLAVE-H18-4|" & sFecha & " 09:00:00|" & sFecha & "|9900000000001|80.00|0.00|80.00|")
+        Dim frm = CType(AbreMenu("01.008.006"), FrmValidaFacturasRecibidas)
+        Try
+            frm.TxtAnio.Value = vgAnio
+            frm.CmbMes.Text = "NOVIEMBRE"
+            EligeArchivo(sArchivo)
+            frm.BtnBuscarTxt.PerformClick()
+            frm.CmdAceptar.PerformClick()
+            frm.Grid1.CurrentCell = frm.Grid1.Rows(0).Cells("ruc_emisor")
+            frm.Grid1.Rows(0).Selected = True
+            frm.CmbConceptoReten.Text = "332 - NO SUJETO A RETENCION H11"
+            frm.BtnGuardarFactura.PerformClick()
+            Assert.Contains("1 factura(s) Generada(s)", MensajesVistos)
+            Assert.Equal(1D, Valor("select secuen from srdetmov where codemp = @p0 and anio = @p1 and mes = 11 and idprov = '1799000044001'", vgEmpresa, vgAnio))
         Finally
             frm.Close()
         End Try

@@ -123,7 +123,6 @@ Public Class GarantiasTests
         frm.BtnNomEmisor.PerformClick()
         Assert.Equal("EMISOR " & u, frm.TxtNomEmisor.Text)
         frm.TxtGrdValor.Text = "5000"
-        frm.TxtGrnAjuste_cont.Text = "12"
         frm.CmbPorcentajes.SelectedIndex = 4
         frm.CmbTipo.SelectedValue = nTipo
         frm.CmbClase.SelectedValue = nClase
@@ -137,14 +136,17 @@ Public Class GarantiasTests
         Assert.Equal(0D, CDec(r("obr_id")))
         Assert.Equal(nEmisor, CDec(r("grn_emisor")))
 
-        ' Buscar la primera e imprimirla.
+        ' Buscar la primera (la segunda también está en la lista) e imprimirla.
+        Dim bListada As Boolean
         AlAbrir("Gr_Frm_Ingreso_Garantias_Buscar", Sub(f)
                                                        Dim b = CType(f, Gr_Frm_Ingreso_Garantias_Buscar)
                                                        b.TxtBuscaPor.Text = sNombre
+                                                       bListada = b.Grid1.Rows.Cast(Of DataGridViewRow).Any(Function(x) x.DataBoundItem IsNot Nothing AndAlso CDec(x.DataBoundItem("grn_id")) = CDec(r("grn_id")))
                                                        Selecciona(b.Grid1, nGrn1)
                                                        b.CmdAceptar.PerformClick()
                                                    End Sub)
         frm.CmdBuscar.PerformClick()
+        Assert.True(bListada)
         Assert.Equal("G1-" & u, frm.TxtGrnNumero.Text.Trim)
         Assert.False(frm.BtnGeneraCpbte.Enabled)
         Assert.EndsWith("#802#" & nGrn1, Imprime(frm.CmdImprimir))

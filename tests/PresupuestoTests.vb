@@ -634,6 +634,32 @@ Public Class PresupuestoTests
         PlanCreaPartidaBajoElGrupo("02.002.002", 2)
     End Sub
 
+    ''' <summary>Un año sin plan ni nivel de unidades de gestión: el plan abre y su primera partida es del primer nivel.</summary>
+    <Fact>
+    Public Sub PlanNuevoCreaSuPrimeraPartida()
+        Entorno.Inicia()
+        Dim nAnio = vgAnio
+        vgAnio = 2089
+        Try
+            Ejecuta("insert into prestcta (codemp, anio, niv_est, identifi, ucodemp, uanio, des_est, lon_est) values (@p0, @p1, 1, 1, @p0, @p1, 'GRUPO', 1)", vgEmpresa, vgAnio)
+            Dim frm = CType(AbreMenu("02.002.001"), Pr_Frm_Plan_Presupuestario)
+            AlAbrir("SiFrmCreacionCuentas", Sub(f)
+                                                Dim x = CType(f, SiFrmCreacionCuentas)
+                                                If Not x.ChkActivate.Checked Then Llama(x, "SiFrmCreacionCuentas_Activated", x, EventArgs.Empty)
+                                                Ctl(Of TextBox)(x, "TxtDato0").Text = "5"
+                                                Ctl(Of TextBox)(x, "TxtNom0").Text = "GASTOS"
+                                                x.BeginInvoke(Sub() x.CmdAceptar.PerformClick())
+                                            End Sub)
+            frm.CmdNuevo.PerformClick()
+            Assert.Equal("La Cuenta se creó correctamente", MensajesVistos.Last)
+            Dim r = Consulta("select cuenta_p, niv_cue, ult_cue from prplacta where anio = @p0 and cuenta = '5'", vgAnio).Rows(0)
+            Assert.Equal("|1|S", r(0).ToString.Trim & "|" & r(1) & "|" & r(2))
+            frm.Close()
+        Finally
+            vgAnio = nAnio
+        End Try
+    End Sub
+
     ' ---------- 02.002.003 Clasificador ----------
 
     <Fact>

@@ -155,9 +155,14 @@ Public Class SistemaTests
             Dim sBanco As String = frm.TxtBanco.Text
             frm.TabControl1.SelectedTab = frm.TabPage1
             Assert.NotEqual("", sBanco)
+            frm.TxtNumero_Iden.Text = "1712345678"
+            frm.TxtNombre_Iden.Text = "representante h10"
+            frm.DtmFechaNac.Value = New Date(1980, 5, 17)
             frm.CmdGrabar.PerformClick()
             Assert.Equal({"H10 CLIENTE UNO", sBanco}, Consulta("select trim(descrip), trim(banco) from ciu where cedruc = @p0 and codtab = 1", sCed1).Rows(0).ItemArray)
-            Assert.Equal(1L, Valor("select count(*) from ciu_adi where cedruc = @p0", sCed1))
+            ' Sus datos adicionales llegan enteros a ciu_adi, con la clave inicial.
+            Assert.Equal({"1712345678", "REPRESENTANTE H10", "1980-05-17", True},
+                         Consulta("select trim(numero_iden), trim(nombre_iden), trim(fechanac), clave = md5(cedruc) from ciu_adi where cedruc = @p0", sCed1).Rows.Cast(Of DataRow).Single.ItemArray)
 
             frm.CmdNuevo.PerformClick()
             Escribe(frm.TxtCedRuc, "2243816663")
