@@ -90,8 +90,8 @@ Public Class Pr_Frm_Proforma_Presupuestaria
         Actualizar(RsAdd, "prcabmov", " where " & GetEmp("", 0, 0, "") & " and sig_tip = '" & csigtip & "' and acu_tip = " & nacutip & " ")
         'realizamos la suma de valores al detalle
 
-        Dim ntotdeb As Integer = 0
-        Dim ntotcre As Integer = 0
+        Dim ntotdeb As Double = 0
+        Dim ntotcre As Double = 0
 
         ' When there are no detail rows the sums are null and become 0. The aggregate still
         ' returns one row.

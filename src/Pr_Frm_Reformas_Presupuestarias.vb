@@ -112,8 +112,8 @@ Public Class Pr_Frm_Reformas_Presupuestarias
                         "' and acu_tip = " & dAcuTip & " ")
 
         'calcula valores de cabecera en base al detalle
-        Dim dTotalDeb As Integer = 0
-        Dim dTotalCre As Integer = 0
+        Dim dTotalDeb As Double = 0
+        Dim dTotalCre As Double = 0
         '------------------------------------------------------------------
         VariablesGlobales.cad = "select 
         round(cast(case when sum(val_deb) is null then 0 else sum(val_deb) end as numeric(14,6)), 2) as val_deb, 

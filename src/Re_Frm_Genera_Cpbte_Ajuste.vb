@@ -263,7 +263,7 @@ Public Class Re_Frm_Genera_Cpbte_Ajuste
                 RsAdd.Rows(0)("fec_cre") = vgFecha
                 RsAdd.Rows(0)("des_det") = ""
                 RsAdd.Rows(0)("estado") = 2 ' estado de comprobante
-                RsAdd.Rows(0)("periodo") = Date.Parse(vgFecha).Day
+                RsAdd.Rows(0)("periodo") = Month(vgFecha)
                 RsAdd.Rows(0)("asociac") = 1
                 RsAdd.Rows(0)("secuuni") = i
                 RsAdd.Rows(0)("partida") = sPartida

@@ -295,7 +295,7 @@ Partial Public Class TH_Frm_Ingreso_Distributivo
             transporte = " & nTransporte & ", 
             alimentacion = " & nAlimentacion & ", 
             subs_familiar = " & nSubsFamiliar & " , 
-            subs_antiguedad = case when codigo_trabajo = 1 then ((suelunif * porcen_sub_antig) * nro_anios) * " & nMeses & " else 0 end,
+            subs_antiguedad = " & nAntigg & ",
             total = 0
             where anio = " & nAnio & "  
             and crg_id = " & nCargo & " 

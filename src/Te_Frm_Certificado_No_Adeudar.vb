@@ -343,9 +343,8 @@ Public Class Te_Frm_Certificado_No_Adeudar
     Me.Txtcrt_nro_dias.Text = RetornaParametrosCertificado(1)
     Me.Txtcrt_costo.Text = RetornaParametrosCertificado(2)
 
-    ' The sums are held as Integer, so decimal amounts are rounded to whole units.
-    Dim total_deb As Integer = 0
-    Dim total_cre As Integer = 0
+    Dim total_deb As Double = 0
+    Dim total_cre As Double = 0
 
     ' Only last-level accounts whose code, without dots, starts with 112 or 113 and contains the
     ' cédula are summed. An empty cédula gives the pattern '%%', which matches every such account.

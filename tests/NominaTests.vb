@@ -72,6 +72,10 @@ Public Class NominaTests
         Assert.Equal(10800D, CDec(Valor("select remunera_anual from ro_distributivo where codigo_dist = @p0 and crg_id = 1312", nCodigo)))
         EditaCelda(g, Fila(g, 1312), "nro_meses", "6")
         Assert.Equal(5400D, CDec(Valor("select remunera_anual from ro_distributivo where codigo_dist = @p0 and crg_id = 1312", nCodigo)))
+        ' Cambio de sueldo: la antigüedad sale del sueldo nuevo y las partes grabadas suman el total.
+        EditaCelda(g, Fila(g, 1312), "suelunif", "950")
+        Dim p = Consulta("select subs_antiguedad, remunera_anual + decimo13 + decimo14 + aporte_pat + valor_fr + transporte + alimentacion + subs_familiar + subs_antiguedad, total from ro_distributivo where codigo_dist = @p0 and crg_id = 1312", nCodigo).Rows(0)
+        Assert.Equal({Math.Round(950 * 0.02D * CDec(Valor("select anios_antiguedad from rodatper_v where cedruc = '9913100002'")) * 6, 2), CDec(p(2))}, {CDec(p(0)), CDec(p(1))})
 
         ' Cambio de cargo: ALVAREZ pasa al cargo vacante 1313.
         g.CurrentCell = g.Rows(Fila(g, 1311)).Cells("cedula")

@@ -213,7 +213,7 @@ Public Class PresupuestoTests
         Assert.Equal("1", frm.Txtacu_tip.Text)
         frm.Txtdes_cab.Text = "PROFORMA DEL AÑO"
         EligePartida(sIng) : frm.BtnBuscarPartidaIng.PerformClick()
-        frm.TxtValorIni.Text = "1500" : frm.BtnAgregar.PerformClick()
+        frm.TxtValorIni.Text = "1500.50" : frm.BtnAgregar.PerformClick()
         EligePartida(sG1) : frm.BtnBuscarPartidagas.PerformClick()
         frm.TxtValorIni.Text = "1000" : frm.BtnAgregar.PerformClick()
         EligePartida(sG2) : frm.BtnBuscarPartidagas.PerformClick()
@@ -221,13 +221,13 @@ Public Class PresupuestoTests
         frm.CmdGrabar.PerformClick()
         Assert.Equal(3, frm.Grid1.Rows.Count)
 
-        ' Descuadrada (1500 contra 1600): no se aprueba.
+        ' Descuadrada (1500.50 contra 1600): no se aprueba.
         frm.CmdAprobar.PerformClick()
         Assert.Equal("La Proforma Presupuestaria está descuadrada, no puede continuar", MensajesVistos.Last)
 
         frm.CmdEditar.PerformClick()
         EditaLinea(frm, "cuenta", sG2)
-        frm.TxtValorIni.Text = "500" : frm.BtnAgregar.PerformClick()
+        frm.TxtValorIni.Text = "500.50" : frm.BtnAgregar.PerformClick()
         frm.CmdGrabar.PerformClick()
 
         ' Fecha fuera de los períodos abiertos: no se aprueba.
@@ -242,8 +242,9 @@ Public Class PresupuestoTests
         Dim r = Cabecera("PR", 1)
         Assert.Equal(3, CInt(r("estado")))
         Assert.Equal(Today.Month, CInt(r("periodo")))
+        Assert.Equal({1500.5D, 1500.5D}, {CDec(r("tot_deb")), CDec(r("tot_cre"))})
         Assert.Equal(1, CInt(Valor("select count(*) from siaudito where tabla = 'prcabmov' and anio = @p0 and sig_tip = 'PR' and acu_tip = 1 and estado = 3", vgAnio)))
-        Assert.Equal(500, Pr_Mdl_Presupuesto.RetornaSaldoActualPre(sG2, 1))
+        Assert.Equal(500.5, Pr_Mdl_Presupuesto.RetornaSaldoActualPre(sG2, 1))
         Assert.False(frm.CmdEditar.Enabled)
 
         Assert.True(Imprime(frm.CmdImprimir, "227#1"))
@@ -279,18 +280,19 @@ Public Class PresupuestoTests
         Assert.Equal(2, CInt(Cabecera("RE", nRE)("estado")))
 
         frm.CmdEditar.PerformClick()
-        EditaLinea(frm, "cuenta", sSube) : frm.TxtValorAumento.Text = "300" : frm.BtnAgregar.PerformClick()
-        EditaLinea(frm, "cuenta", sBaja) : frm.TxtValorDisminucion.Text = "300" : frm.BtnAgregar.PerformClick()
+        EditaLinea(frm, "cuenta", sSube) : frm.TxtValorAumento.Text = "300.50" : frm.BtnAgregar.PerformClick()
+        EditaLinea(frm, "cuenta", sBaja) : frm.TxtValorDisminucion.Text = "300.50" : frm.BtnAgregar.PerformClick()
         frm.CmdGrabar.PerformClick()
-        Assert.Equal("300.00", frm.Txttot_deb.Text)
-        Assert.Equal("300.00", frm.Txttot_cre.Text)
+        Assert.Equal("300.50", frm.Txttot_deb.Text)
+        Assert.Equal("300.50", frm.Txttot_cre.Text)
+        Assert.Equal({300.5D, 300.5D}, {CDec(Cabecera("RE", nRE)("tot_deb")), CDec(Cabecera("RE", nRE)("tot_cre"))})
 
         FechaAprobacion(Today)
         frm.CmdAprobar.PerformClick()
         Assert.Equal("Reforma Aprobada", MensajesVistos.Last)
         Assert.Equal(3, CInt(Cabecera("RE", nRE)("estado")))
-        Assert.Equal(700, Pr_Mdl_Presupuesto.RetornaSaldoActualPre(sBaja, 1))
-        Assert.Equal(300, Pr_Mdl_Presupuesto.RetornaSaldoActualPre(sSube, 1))
+        Assert.Equal(699.5, Pr_Mdl_Presupuesto.RetornaSaldoActualPre(sBaja, 1))
+        Assert.Equal(300.5, Pr_Mdl_Presupuesto.RetornaSaldoActualPre(sSube, 1))
 
         Assert.True(Imprime(frm.CmdImprimir, "210#" & nRE))
 

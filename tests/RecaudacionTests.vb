@@ -1059,6 +1059,8 @@ Public Class RecaudacionTests
         Assert.Equal(225.7D, CDec(d.Rows(0)("deb")))
         Assert.Equal(225.7D, CDec(d.Rows(1)("cre")))
         Assert.Equal(3L, CLng(d.Rows(0)("n")))
+        ' Las líneas llevan el mes de la fecha del sistema como período.
+        Assert.Equal({CDec(Month(vgFecha))}, Consulta("select distinct periodo from codetmov where sig_tip = 'AJ' and acu_tip = @p0", nAj).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))))
         Dim t = Consulta("select codigo_proy, sig_tip, acu_tip from re_tabla_ajuste_det where codigo = @p0 order by 1", nCodigo)
         Assert.Equal({"AJ" & nAj, "AJ" & nAj, "0"}, t.Rows.Cast(Of DataRow).Select(Function(r) r("sig_tip").ToString.Trim & r("acu_tip").ToString).ToArray)
         frm.Close()

@@ -257,7 +257,7 @@ Public Class TesoreriaTests
         Ejecuta("delete from ciu where codemp = '0004' and codtab = 1 and codigo in (16211, 16212)")
         Ejecuta("insert into ciu (codemp, codtab, codigo, ucodemp, cedruc, descrip) values ('0004', 1, 16211, '0004', '9916200011', 'DEUDOR 162'), ('0004', 1, 16212, '0004', '9916200012', 'AL DIA 162')")
         Cuenta("1.1.2.81.9916200011", "CXC DEUDOR 162")
-        Ejecuta("update coplacta set sal_inid = 250 where codemp = '0004' and anio = @p0 and cuenta = '1.1.2.81.9916200011'", vgAnio)
+        Ejecuta("update coplacta set sal_inid = 87.40 where codemp = '0004' and anio = @p0 and cuenta = '1.1.2.81.9916200011'", vgAnio)
 
         frm = CType(AbreMenu("06.005.004"), Te_Frm_Certificado_No_Adeudar)
         Assert.True(frm.PnlControles.Visible)
@@ -278,7 +278,7 @@ Public Class TesoreriaTests
         Dim Crt = Consulta("select crt_nro_certificacion, trim(cedruc) as cedruc, cedruc_tesorero, crg_id_tesorero, crt_nro_dias, crt_costo, crt_saldo, crt_estado, crt_texto from cocert_tesoreria where crt_codemp = '0004' and crt_id = @p0", nId).Rows(0)
         Assert.Equal(CDec(Par("prm_secuen")) + 1, CDec(Crt("crt_nro_certificacion")))
         Assert.Equal("9916200011", Crt("cedruc"))
-        Assert.Equal({1621D, 15D, 2.5D, 250D, 2D}, {CDec(Crt("crg_id_tesorero")), CDec(Crt("crt_nro_dias")), CDec(Crt("crt_costo")), CDec(Crt("crt_saldo")), CDec(Crt("crt_estado"))})
+        Assert.Equal({1621D, 15D, 2.5D, 87.4D, 2D}, {CDec(Crt("crg_id_tesorero")), CDec(Crt("crt_nro_dias")), CDec(Crt("crt_costo")), CDec(Crt("crt_saldo")), CDec(Crt("crt_estado"))})
         Assert.Contains(" REGISTRA DEUDA ", Crt("crt_texto").ToString)
         Assert.DoesNotContain("NO REGISTRA", Crt("crt_texto").ToString)
         Assert.Contains("ALVAREZ 162 ANA", Crt("crt_texto").ToString)
