@@ -104,7 +104,6 @@ Public Class CoFrmPlanCuentasBuscar
         End If
         ' Load resets Tag to "", so the caller reads an empty Tag as nothing chosen.
         Me.Tag = sCodRetorna
-        ' Close ends the modal dialog like Hide and keeps Tag; under Mono, Hide leaves the caller disabled.
         Me.Close()
     End Sub
 

@@ -149,8 +149,6 @@ Public Class Ob_Frm_Ingreso_Planillas
         Dim nObrId As Decimal = CDec(Val(TxtPk.Text))
         Dim nSecuencia As Decimal = CDec(Val(TxtPln_secuencia.Text))
 
-        CalculaValores()
-
         If ChkNuevoEditar.Checked = False Then
             cad = "select coalesce(max(pln_secuencia), 0) + 1 as retorna
             from ob_planillas
@@ -241,21 +239,6 @@ Public Class Ob_Frm_Ingreso_Planillas
         Return nSecuencia
     End Function
 
-    ''' <summary>
-    ''' IVA = valor planilla x % IVA; total = valor planilla + IVA; IVA pagado = IVA - IVA
-    ''' retenido; impuesto a la renta = valor planilla x % IR. Example: 1,000.00 at 15% gives IVA
-    ''' 150.00 and total 1,150.00; with 1% IR the income tax is 10.00.
-    ''' </summary>
-    Private Sub CalculaValores()
-        Dim nValorPlanilla As Double = Val(Txtpln_valor_planilla.Text)
-        Dim nValorIva As Double = Funciones.Round(nValorPlanilla * Val(Txtpln_porcentaje_iva.Text) / 100, 2)
-
-        Txtpln_valor_iva.Text = Numero(nValorIva)
-        Txtpln_valor_total_planilla.Text = Numero(nValorPlanilla + nValorIva)
-        Txtpln_iva_pagado.Text = Numero(nValorIva - Val(Txtpln_iva_retenido.Text))
-        Txtpln_imp_renta.Text = Numero(Funciones.Round(nValorPlanilla * Val(Txtpln_porcentaje_ir.Text) / 100, 2))
-    End Sub
-
     Private Sub LimpiaObjetos()
         Funciones.LimpiaObjetosPanel(PnlDatos)
         TxtPln_secuencia.Text = "0"
@@ -292,7 +275,6 @@ Public Class Ob_Frm_Ingreso_Planillas
         End If
         LimpiaObjetos()
         Txtpln_porcentaje_iva.Text = Numero(vgPorcentajeIva)
-        CalculaValores()
         Habilitar(True)
     End Sub
 
@@ -338,13 +320,6 @@ Public Class Ob_Frm_Ingreso_Planillas
     Private Sub Grid1_SelectionChanged(sender As Object, e As EventArgs) Handles Grid1.SelectionChanged
         If Grid1.CurrentRow Is Nothing Then Exit Sub
         ConsultarDatos(Val(Grid1.CurrentRow.DataBoundItem("pln_secuencia").ToString))
-    End Sub
-
-    ''' <summary>
-    ''' The computed amounts are refreshed when focus leaves a value they depend on.
-    ''' </summary>
-    Private Sub Txtpln_valores_Leave(sender As Object, e As EventArgs) Handles Txtpln_valor_planilla.Leave, Txtpln_porcentaje_iva.Leave, Txtpln_iva_retenido.Leave, Txtpln_porcentaje_ir.Leave
-        CalculaValores()
     End Sub
 
 End Class

@@ -105,7 +105,6 @@ Public Class Re_Frm_Genera_Cpbte_Ajuste
 
         VerificaCuentasExistentes()
 
-        ' Amounts keep their cents (Integer rounded each line and total to whole units).
         Dim nTotalDeb As Double = 0
         Dim nTotalCre As Double = 0
         For i As Integer = 0 To Grid2.Rows.Count - 1

@@ -118,8 +118,6 @@ Public Class Re_Frm_Ingreso_Vehiculos
         Txtvhc_nro_motor.Text = ""
         Txtvhc_nro_chasis.Text = ""
         Cmbvhc_color01.SelectedValue = 0
-        ' Decimal like the combo's codigo values: colour 2 is optional and is saved as chosen here
-        ' (an Integer 0 selects no row under Mono, and the save then fails on a null).
         Cmbvhc_color02.SelectedValue = 0D
         Txtvhc_observacion.Text = ""
 

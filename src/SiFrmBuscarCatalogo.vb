@@ -85,7 +85,7 @@ Public Class SiFrmBuscarCatalogo
                 Exit Sub
             End If
             Me.Tag = mResultado.Trim
-            ' Close ends the modal dialog like Hide and keeps Tag; under Mono, Hide leaves the caller disabled.
+            ' Close keeps Tag readable after the dialog ends.
             Me.Close()
         Catch ex As Exception
             MsgBox(ex.Message)

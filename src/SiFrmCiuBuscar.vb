@@ -109,7 +109,6 @@ Public Class SiFrmCiuBuscar
         End If
 
         Me.Tag = TxtCedula.Text
-        ' Close ends the modal dialog like Hide and keeps Tag; under Mono, Hide leaves the caller disabled.
         Me.Close()
     End Sub
 

@@ -307,7 +307,7 @@ Public Class SiFrmCreacionCuentas
         If bError = 0 Then
             Funciones.Mensajes("La Cuenta se creó correctamente", 0)
             Me.Tag = cValor.ToString.Trim
-            ' Close ends the modal dialog like Hide and keeps Tag; under Mono, Hide leaves the caller disabled.
+            ' Close keeps Tag readable by the caller.
             Me.Close()
         Else
             Funciones.Mensajes("Error al tratar de crear la cuenta ", 0)

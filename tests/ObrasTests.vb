@@ -129,15 +129,16 @@ Public Class ObrasTests
             frm.CmdNuevo.PerformClick()
             frm.Txtpln_descripcion.Text = "PLANILLA " & nValor
             frm.Txtpln_valor_planilla.Text = nValor
-            frm.Txtpln_porcentaje_ir.Text = "1"
             frm.CmdGrabar.PerformClick()
         Next
         Assert.Equal(2, frm.Grid1.Rows.Count)
 
-        ' Editar la primera: 2000 al 15% de IVA.
+        ' Editar la primera: 2000, con el IVA y el total que el usuario escribe.
         frm.Grid1.CurrentCell = frm.Grid1.Rows(0).Cells(0)
         frm.CmdEditar.PerformClick()
         frm.Txtpln_valor_planilla.Text = "2000"
+        frm.Txtpln_valor_iva.Text = "300"
+        frm.Txtpln_valor_total_planilla.Text = "2300"
         frm.CmdGrabar.PerformClick()
         ' Eliminar la segunda.
         frm.Grid1.CurrentCell = frm.Grid1.Rows(1).Cells(0)
@@ -150,7 +151,6 @@ Public Class ObrasTests
         Assert.Equal(15D, CDec(t.Rows(0)("pln_porcentaje_iva")))
         Assert.Equal(300D, CDec(t.Rows(0)("pln_valor_iva")))
         Assert.Equal(2300D, CDec(t.Rows(0)("pln_valor_total_planilla")))
-        Assert.Equal(20D, CDec(t.Rows(0)("pln_imp_renta")))
         Assert.Equal(1, frm.Grid1.Rows.Count)
         frm.Close()
     End Sub
