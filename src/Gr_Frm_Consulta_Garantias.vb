@@ -273,6 +273,7 @@ Public Class Gr_Frm_Consulta_Garantias
             Exit Sub
         End If
 
+        TagV = RetornaTablaParametros("select cedruc from tablas where codemp = @codemp and codtab = 80 and codigo = @codigo", New Npgsql.NpgsqlParameter("@codemp", vgEmpresa), New Npgsql.NpgsqlParameter("@codigo", CDec(Val(TagV)))).Rows(0)("cedruc").ToString.Trim
         Me.TxtFiltrarEmisor.Text = TagV
         Me.TxtFiltrarNomEmisor.Text = Bdd.RetornaNombreTablas(80, 0, TagV)
 

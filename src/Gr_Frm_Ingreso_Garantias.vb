@@ -475,7 +475,7 @@ Public Class Gr_Frm_Ingreso_Garantias
         ' 0 means the catalogue search was cancelled.
         If Val(vRetorno) = 0 Then Exit Sub
 
-        Me.TxtGrnEmisor.Text = vRetorno
+        Me.TxtGrnEmisor.Text = RetornaTablaParametros("select cedruc from tablas where codemp = @codemp and codtab = 80 and codigo = @codigo", New NpgsqlParameter("@codemp", vgEmpresa), New NpgsqlParameter("@codigo", CDec(Val(vRetorno)))).Rows(0)("cedruc").ToString.Trim
         ' The emitter is kept as a number. ConsultarDatos matches it against catalogue 80's cedruc
         ' cast to numeric.
         Me.TxtNomEmisor.Text = RetornaNombreTablas(80, Val(Me.TxtGrnEmisor.Text), Me.TxtGrnEmisor.Text)

@@ -1,9 +1,9 @@
 Public Class GarantiasTests
 
-    ''' <summary>Una fila de catálogo; 123 lleva las cuentas que lee GeneraCpbte (ninguna forma las escribe), 80 su código en cedruc.</summary>
+    ''' <summary>Una fila de catálogo; 123 lleva las cuentas que lee GeneraCpbte (ninguna forma las escribe), 80 su código propio en cedruc ("9" y el de la fila).</summary>
     Private Shared Function Catalogo(nCodTab As Integer, sDescrip As String, Optional sCtaDb As String = "", Optional sCtaCr As String = "") As Decimal
         Dim n As Decimal = Valor("select coalesce(max(codigo), 0) + 1 from tablas where codemp = '0004' and codtab = @p0", CDec(nCodTab))
-        Ejecuta("insert into tablas (codemp, codtab, codigo, ucodemp, descrip, cuentadb, cuentacr, cedruc) values ('0004', @p0, @p1, '0004', @p2, @p3, @p4, @p5)", CDec(nCodTab), n, sDescrip, sCtaDb, sCtaCr, If(nCodTab = 80, n.ToString, ""))
+        Ejecuta("insert into tablas (codemp, codtab, codigo, ucodemp, descrip, cuentadb, cuentacr, cedruc) values ('0004', @p0, @p1, '0004', @p2, @p3, @p4, @p5)", CDec(nCodTab), n, sDescrip, sCtaDb, sCtaCr, If(nCodTab = 80, "9" & n, ""))
         Return n
     End Function
 
@@ -11,7 +11,7 @@ Public Class GarantiasTests
     Private Shared Function GarantiaGrabada(sCedRuc As String, sNumero As String, nValor As Double) As Decimal
         Dim nId As Decimal = Valor("select coalesce(max(grn_id), 0) + 1 from grgaran")
         Ejecuta("insert into grgaran (grn_codemp, grn_id, grn_numero, cedruc, grn_detalle, grn_valor, grn_anticipo, grn_fecha_emi, grn_fecha_ven, grn_provincia, grn_emisor) values ('0004', @p0, @p1, @p2, @p3, @p4, @p5, @p7, @p8, '01', @p6)",
-                nId, sNumero, sCedRuc, "GARANTIA " & sNumero, CDec(nValor), CDec(nValor / 10), Catalogo(80, "EMISOR " & sNumero), FormatoFecha(Today), FormatoFecha(Today.AddYears(1)))
+                nId, sNumero, sCedRuc, "GARANTIA " & sNumero, CDec(nValor), CDec(nValor / 10), CDec("9" & Catalogo(80, "EMISOR " & sNumero)), FormatoFecha(Today), FormatoFecha(Today.AddYears(1)))
         Return nId
     End Function
 
@@ -135,7 +135,8 @@ Public Class GarantiasTests
         Assert.Equal(5000D, CDec(r("grn_valor")))
         Assert.Equal(1000D, CDec(r("grn_anticipo")))
         Assert.Equal(0D, CDec(r("obr_id")))
-        Assert.Equal(nEmisor, CDec(r("grn_emisor")))
+        ' Se guarda el código propio del emisor (cedruc), con el que lo unen la forma y las listas.
+        Assert.Equal(CDec("9" & nEmisor), CDec(r("grn_emisor")))
 
         ' Buscar la primera e imprimirla.
         AlAbrir("Gr_Frm_Ingreso_Garantias_Buscar", Sub(f)
@@ -199,6 +200,16 @@ Public Class GarantiasTests
         Assert.Equal("Access denied", MensajesVistos.Last)
 
         Assert.EndsWith("#801#0#" & sNombre.Replace(" ", "~") & "#0#0###0#0#", Imprime(frm.BtnImprimir))
+
+        ' Filtrada por el emisor de la primera: solo ella, con el nombre de su emisor.
+        frm.ChkFiltrarEmisor.Checked = True
+        AlAbrir("SiFrmBuscarCatalogo", Sub(f)
+                                           CType(f, SiFrmBuscarCatalogo).TxtBuscaPor.Text = "EMISOR C1-" & u
+                                           CType(f, SiFrmBuscarCatalogo).CmdAceptar.PerformClick()
+                                       End Sub)
+        frm.BtnFiltrarEmisor.PerformClick()
+        Assert.Equal("EMISOR C1-" & u, frm.TxtFiltrarNomEmisor.Text)
+        Assert.Equal({"EMISOR C1-" & u}, frm.Grid1.Rows.Cast(Of DataGridViewRow).Select(Function(x) x.DataBoundItem("emisor").ToString.Trim))
         frm.Close()
     End Sub
 
