@@ -1070,6 +1070,7 @@ CREATE TABLE acplacta (
   idmarca numeric(6) default 0,
   modelo character(100) default '',
   estadoac numeric(2) default 0,
+  embalaje numeric(6) default 0,
   PRIMARY KEY (codemp, anio, cuenta)
 );
 

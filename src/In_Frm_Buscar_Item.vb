@@ -90,7 +90,7 @@ Public Class In_Frm_Buscar_Item
         '----finaliza dduando por saldo de bodega
         If iEsElvitiaSA = 0 Then
             cad = "select a.cuenta, a.nom_cue as nombre, c.descrip as umedida, a.cuenta as retorna, " & retornaSaldo & " as saldo, " & retornaCodUsu & " as cod_usu "
-            cad = cad & "from inplacta a "
+            cad = cad & "from " & RetornaTablaModulo(1) & " a "
             cad = cad & unionTabla
             cad = cad & "left join tablas c on a.codemp = c.codemp and c.codtab = 31 and c.codigo > 0 and a.embalaje = c.codigo "
             cad = cad & unionTB
@@ -102,7 +102,7 @@ Public Class In_Frm_Buscar_Item
             cad = cad & "order by 1 " & strLimite
         Else
             cad = "select a.cuenta, a.nom_cue as nombre, c.descrip as umedida, a.cuenta as retorna, " & retornaSaldo & " as saldo, " & retornaCodUsu & " as cod_usu "
-            cad = cad & "from inplacta a "
+            cad = cad & "from " & RetornaTablaModulo(1) & " a "
             cad = cad & unionTabla
             cad = cad & "left join tablas c on a.codemp = c.codemp and c.codtab = 31 and c.codigo > 0 and a.embalaje = c.codigo "
             cad = cad & unionTB

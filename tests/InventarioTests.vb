@@ -1,8 +1,8 @@
 Public Class InventarioTests
 
-    ''' <summary>Un item de inplacta (último nivel) con su saldo en la bodega; no hay forma que los cree aquí.</summary>
-    Private Shared Function Item(sCuenta As String, sNombre As String, nBodega As Integer, nSaldo As Double) As String
-        Ejecuta("insert into inplacta (codemp, anio, cuenta, nom_cue, niv_cue, ult_cue) values ('0004', @p0, @p1, @p2, 2, 'S')", CDec(vgAnio), sCuenta, sNombre)
+    ''' <summary>Un item del plan del módulo (inplacta, o acplacta en Activos Fijos), de último nivel, con su saldo en la bodega; no hay forma que los cree aquí.</summary>
+    Private Shared Function Item(sCuenta As String, sNombre As String, nBodega As Integer, nSaldo As Double, Optional sTabla As String = "inplacta") As String
+        Ejecuta("insert into " & sTabla & " (codemp, anio, cuenta, nom_cue, niv_cue, ult_cue) values ('0004', @p0, @p1, @p2, 2, 'S')", CDec(vgAnio), sCuenta, sNombre)
         Ejecuta("insert into saldo_act_in (codemp, anio, bodega, cuenta, saldo) values ('0004', @p0, @p1, @p2, @p3)", CDec(vgAnio), CDec(nBodega), sCuenta, CDec(nSaldo))
         Return sCuenta
     End Function
@@ -216,8 +216,8 @@ Public Class InventarioTests
         Entorno.Inicia()
         Dim u = Now.Ticks.ToString.Substring(8)
         Dim nBod = Bodega("BODEGA AF " & u)
-        Dim sItem1 = Item("96" & u, "ESCRITORIO " & u, nBod, 0)
-        Dim sItem2 = Item("97" & u, "SILLA " & u, nBod, 0)
+        Dim sItem1 = Item("96" & u, "ESCRITORIO " & u, nBod, 0, "acplacta")
+        Dim sItem2 = Item("97" & u, "SILLA " & u, nBod, 0, "acplacta")
         Dim frm = CType(AbreMenu("05.003.002"), IA_Frm_Ingreso_Bodega)
         Assert.False(frm.BtnCaducidad.Visible)
         Dim nIB = NuevoIngreso(frm, nBod, ObrasTests.Contratista("PROVEEDOR AF " & u), "ACTIVOS " & u, {(sItem1, 2.0, 150.0), (sItem2, 4.0, 40.0)})
@@ -233,7 +233,7 @@ Public Class InventarioTests
                                       End Sub)
         frm.CmdBuscar.PerformClick()
         Assert.Equal(nIB.ToString, frm.TxtPk.Text)
-        Assert.Equal(2, frm.Grid1.Rows.Count)
+        Assert.Equal({"ESCRITORIO " & u, "SILLA " & u}, frm.Grid1.Rows.Cast(Of DataGridViewRow).Select(Function(x) x.Cells("nom_cue").Value.ToString.Trim))
         frm.CmdAprobar.PerformClick()
         Assert.Equal(3D, CDec(Valor("select estado from accabmov where codemp = '0004' and anio = @p0 and sig_tip = 'IB' and acu_tip = @p1", CDec(vgAnio), CDec(nIB))))
         frm.CmdDesaprobar.PerformClick()
