@@ -29,7 +29,7 @@ Module VariablesGlobales
     Public vgNombreEmpresa As String
     Public vgRUCEmpresa As String
     Public vgCiudadEmpresa As String
-    Public vgLogotipoEmpresa As String
+    Public vgLogotipoEmpresa As String = ""
     Public vgAnio As Double
     Public vgFecha As String
     Public vgDirImagenes As String

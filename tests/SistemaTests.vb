@@ -39,6 +39,8 @@ Public Class SistemaTests
         Try
             frm.Show()
             frm.Paso("DatosInstitucionGenerales")
+            ' La institución sembrada no tiene logotipo: el título es su nombre.
+            Assert.Equal("INSTITUCION PUBLICA DE PRUEBA", frm.LblTitulo.Text)
             frm.Paso("CrearAccesoModulos")
             Assert.Contains("Existen Advertencias en el Módulo de Garantías", MensajesVistos)
             Assert.True(frm.LblMensajeGarantias.Visible)
