@@ -56,9 +56,10 @@ Module Mdl_Procesos_Menu
         CrearMenuPrinicipal(Codigo & ".001", Codigo, "Datos de la Empresa", Sistema, "SiFrmEmpresa", 3)
         CrearMenuPrinicipal(Codigo & ".002", Codigo, "Ejercicio Fiscal", Sistema, "CoFrmEjercicioFiscal", 3)
         CrearMenuPrinicipal(Codigo & ".003", Codigo, "Estructura Plan de Cuentas", Sistema, "CoFrmEstructuraCtaContable", 3)
-        CrearMenuPrinicipal(Codigo & ".004", Codigo, "Tipos de Comprobantes", Sistema, "SiFrmTiposComprobantes", 3)
+        CrearMenuPrinicipal(Codigo & ".004", Codigo, "Tipos de Comprobantes", Sistema, "Si_Frm_Tipos_Comprobantes", 3)
         CrearMenuPrinicipal(Codigo & ".005", Codigo, "Tablas Generales", Sistema, "SiFrmTablasGenerales", 3)
         CrearMenuPrinicipal(Codigo & ".006", Codigo, "Definir Ctas. pasan a Tesorería", Sistema, "CoFrmCtasPasanTesoreria", 3)
+        CrearMenuPrinicipal(Codigo & ".007", Codigo, "Tipos de Comprobantes", Sistema, "SiFrmTiposComprobantes", 3)
 
         Codigo = Modulo & ".002"
         CrearMenuPrinicipal(Codigo, Modulo, "Catálogos", Sistema, "", 2)
@@ -365,11 +366,6 @@ Module Mdl_Procesos_Menu
             If sCodigo = "01.002.001" Then
                 cad = "update si_menus set forma = 'CoFrmPlanDeCuentas' where codigo = '" & sCodigo & "' and forma = 'CoFrmPlanCuentas' "
                 EjecutarCadena(cad, 0)
-            End If
-
-            If sCodigo = "01.001.004" Then
-                cad = "update si_menus set forma = @forma where codigo = @codigo and forma = @forma_ant"
-                EjecutarCadenaParametros(cad, New Npgsql.NpgsqlParameter("@forma", "SiFrmTiposComprobantes"), New Npgsql.NpgsqlParameter("@codigo", sCodigo), New Npgsql.NpgsqlParameter("@forma_ant", "Si_Frm_Tipos_Comprobantes"))
             End If
 
             ' Gives this entry parametro 1 to match the value its call now passes. Only rows still

@@ -109,12 +109,12 @@ Public Class SeguridadTests
             frm.BtnAceptarLocal.PerformClick()
             Nodo(frm.TreeView01.Nodes, "01.002.002").Checked = True
             Nodo(frm.TreeView01.Nodes, "01.001").Checked = True
-            Assert.Equal("01:0,01.001:0,01.001.001:0,01.001.002:0,01.001.003:0,01.001.004:0,01.001.005:0,01.001.006:0,01.002:0,01.002.002:0", Roles(nUsu))
+            Assert.Equal("01:0,01.001:0,01.001.001:0,01.001.002:0,01.001.003:0,01.001.004:0,01.001.005:0,01.001.006:0,01.001.007:0,01.002:0,01.002.002:0", Roles(nUsu))
             Nodo(frm.TreeView01.Nodes, "01.001.004").Checked = False
             Nodo(frm.TreeView01.Nodes, "01.002.002").Checked = False
             frm.TreeView01.SelectedNode = Nodo(frm.TreeView01.Nodes, "01.001.005")
             frm.ChkOpcionConsulta.Checked = True
-            Assert.Equal("01:0,01.001:0,01.001.001:0,01.001.002:0,01.001.003:0,01.001.005:1,01.001.006:0", Roles(nUsu))
+            Assert.Equal("01:0,01.001:0,01.001.001:0,01.001.002:0,01.001.003:0,01.001.005:1,01.001.006:0,01.001.007:0", Roles(nUsu))
             frm.BtnAceptarLocal.PerformClick()
 
             ' La ventana principal está en el módulo de Presupuesto; las aprobaciones que se marcan son las de Contabilidad.
