@@ -1189,6 +1189,8 @@ CREATE TABLE rodatper (
   email1 character(100) default '',
   telefon1 character(30) default '',
   fax1 character(30) default '',
+  cargas_famil numeric(3) default 0,
+  cargas_famil2 numeric(3) default 0,
   PRIMARY KEY (codemp, cedruc)
 );
 
@@ -1738,8 +1740,8 @@ SELECT * FROM rerubros;
 
 CREATE VIEW rodatper_v AS
 SELECT a.codemp, a.cedruc,
-  0 AS cargas_famil,
-  0 AS cargas_famil2,
+  a.cargas_famil,
+  a.cargas_famil2,
   CASE WHEN a.fec_ini ~ '^[0-9]{4}-[0-9]{2}-[0-9]{2}'
     THEN date_part('year', age(current_date, cast(a.fec_ini as date))) ELSE 0 END AS anios_antiguedad
 FROM rodatper a;

@@ -50,16 +50,19 @@ Public Class NominaTests
     Public Sub DistributivoSeProcesaEditaYCierraParaPresupuesto()
         Entorno.Inicia()
         DatosDistributivo(131)
+        Ejecuta("update rodatper set cargas_famil = 2, cargas_famil2 = 1 where cedruc = '9913100001'")
         Dim frm = CType(AbreMenu("04.003.001"), TH_Frm_Ingreso_Distributivo)
         Dim nCodigo = NuevoDistributivo(frm)
         Assert.True(nCodigo > 0)
         Assert.Equal("DISTRIBUTIVO " & nCodigo, Valor("select trim(observacion) from ro_distributivo_cab where codigo_dist = @p0", nCodigo))
 
         ' Ocupados desde rodatper, vacante desde rocargos; aporte patronal 800 * 0.1115 * 12, fondo de
-        ' reserva 9600 * 0.0833, décimo cuarto el SBU y transporte 22 días * 1 * 12 (roformulas).
-        Dim Rs = Consulta("select crg_id, trim(cedruc) as cedruc, suelunif, remunera_anual, aporte_pat, valor_fr, decimo14, transporte from ro_distributivo where codigo_dist = @p0 and crg_id between 1311 and 1319 order by 1", nCodigo)
+        ' reserva 9600 * 0.0833, décimo cuarto el SBU y transporte 22 días * 1 * 12 (roformulas); las
+        ' cargas familiares de rodatper.
+        Dim Rs = Consulta("select crg_id, trim(cedruc) as cedruc, suelunif, remunera_anual, aporte_pat, valor_fr, decimo14, transporte, nro_cargas, nro_cargas_d from ro_distributivo where codigo_dist = @p0 and crg_id between 1311 and 1319 order by 1", nCodigo)
         Assert.Equal(3, Rs.Rows.Count)
         Assert.Equal("9913100001", Rs.Rows(0)("cedruc"))
+        Assert.Equal({2D, 1D}, {CDec(Rs.Rows(0)("nro_cargas")), CDec(Rs.Rows(0)("nro_cargas_d"))})
         Assert.Equal(9600D, CDec(Rs.Rows(0)("remunera_anual")))
         Assert.Equal({1070.4D, 799.68D, 482D, 264D}, {CDec(Rs.Rows(0)("aporte_pat")), CDec(Rs.Rows(0)("valor_fr")), CDec(Rs.Rows(0)("decimo14")), CDec(Rs.Rows(0)("transporte"))})
         Assert.Equal("", Rs.Rows(2)("cedruc"))
@@ -67,6 +70,7 @@ Public Class NominaTests
 
         ' Meses fuera de 1..12: aviso, y se toma 12; luego 6 meses.
         Dim g = frm.GridView1
+        Assert.Equal(2.0, Val(g.Rows(Fila(g, 1311)).Cells("nro_cargas").Value & ""))
         EditaCelda(g, Fila(g, 1312), "nro_meses", "15")
         Assert.Contains("El Nro. de Meses debe ser entre 1 y 12", MensajesVistos)
         Assert.Equal(10800D, CDec(Valor("select remunera_anual from ro_distributivo where codigo_dist = @p0 and crg_id = 1312", nCodigo)))
