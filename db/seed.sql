@@ -1,5 +1,5 @@
 -- PrilaTor seed data: one fictitious institution (codemp 0004, RUC 9900000000001, not on the program's licence list),
--- fiscal year 2026 with its open periods, catalogue rows and document counters.
+-- fiscal year of the run (the year of current_date) with its open periods, catalogue rows and document counters.
 -- Users (usuarios.clave holds md5 of the password, as Funciones.RetornaClaveEncriptada computes it):
 --   cod_usu 2  ADMINISTRADOR  password admin123    (ActualizaMenus grants every menu entry to cod_usu 2)
 --   cod_usu 3  USUARIO1       password usuario123  (ordinary user, no menu entries until granted)
@@ -9,32 +9,24 @@ INSERT INTO coempre (codemp, nom_emp, ruc_emp, ciudad, provincia, pathlogo, path
 VALUES ('0004', 'INSTITUCION PUBLICA DE PRUEBA', '9900000000001', 'CIUDAD DE PRUEBA', '01', '', 'documentos+', '',
   'AV. PRINCIPAL S/N', '000000000', '');
 
--- Fiscal year and periods
-INSERT INTO coejefis (codemp, anio, niv_aso) VALUES ('0004', 2026, 0);
+-- Fiscal year and periods: the year of the run, read once (db/load.sh feeds this file to psql)
+SELECT extract(year from current_date)::int AS anio \gset
+INSERT INTO coejefis (codemp, anio, niv_aso) VALUES ('0004', :anio, 0);
 
 -- Chart of accounts structure (coestcta: level, name, digits; no form creates these rows, CoFrmEstructuraCtaContable
 -- only edits them; SiModCreaCuentas cuts account codes by lon_est, e.g. 1.1.2.01.05.01)
 INSERT INTO coestcta (codemp, anio, niv_est, des_est, lon_est, niv_aso) VALUES
-  ('0004', 2026, 1, 'GRUPO', 1, 0),
-  ('0004', 2026, 2, 'SUBGRUPO', 1, 0),
-  ('0004', 2026, 3, 'RUBRO', 1, 0),
-  ('0004', 2026, 4, 'CUENTA', 2, 0),
-  ('0004', 2026, 5, 'SUBCUENTA', 2, 0),
-  ('0004', 2026, 6, 'AUXILIAR', 2, 0);
+  ('0004', :anio, 1, 'GRUPO', 1, 0),
+  ('0004', :anio, 2, 'SUBGRUPO', 1, 0),
+  ('0004', :anio, 3, 'RUBRO', 1, 0),
+  ('0004', :anio, 4, 'CUENTA', 2, 0),
+  ('0004', :anio, 5, 'SUBCUENTA', 2, 0),
+  ('0004', :anio, 6, 'AUXILIAR', 2, 0);
 
-INSERT INTO copercon (codemp, anio, id_per, fec_ini, fec_fin, estado) VALUES
-  ('0004', 2026, 1, '2026-01-01', '2026-01-31', 1),
-  ('0004', 2026, 2, '2026-02-01', '2026-02-28', 1),
-  ('0004', 2026, 3, '2026-03-01', '2026-03-31', 1),
-  ('0004', 2026, 4, '2026-04-01', '2026-04-30', 1),
-  ('0004', 2026, 5, '2026-05-01', '2026-05-31', 1),
-  ('0004', 2026, 6, '2026-06-01', '2026-06-30', 1),
-  ('0004', 2026, 7, '2026-07-01', '2026-07-31', 1),
-  ('0004', 2026, 8, '2026-08-01', '2026-08-31', 1),
-  ('0004', 2026, 9, '2026-09-01', '2026-09-30', 1),
-  ('0004', 2026, 10, '2026-10-01', '2026-10-31', 1),
-  ('0004', 2026, 11, '2026-11-01', '2026-11-30', 1),
-  ('0004', 2026, 12, '2026-12-01', '2026-12-31', 1);
+INSERT INTO copercon (codemp, anio, id_per, fec_ini, fec_fin, estado)
+SELECT '0004', :anio, m, to_char(make_date(:anio, m, 1), 'YYYY-MM-DD'),
+  to_char(make_date(:anio, m, 1) + interval '1 month' - interval '1 day', 'YYYY-MM-DD'), 1
+FROM generate_series(1, 12) AS m;
 
 INSERT INTO meses (mes, nmes) VALUES
   (1, 'ENERO'), (2, 'FEBRERO'), (3, 'MARZO'), (4, 'ABRIL'), (5, 'MAYO'), (6, 'JUNIO'),
@@ -123,37 +115,37 @@ INSERT INTO tipo_reforma (tre_id, tre_nombre) VALUES
 
 -- Document counters (acu_tip = last number used)
 INSERT INTO cotipcom (codemp, anio, sistema, sig_tip, des_tip, acu_tip, op_pagado, tpo_cpbte_grn) VALUES
-  ('0004', 2026, 1, 'CP', 'COMPROBANTE DE PAGO', 0, 1, 0),
-  ('0004', 2026, 1, 'CD', 'COMPROBANTE DIARIO', 0, 0, 1),
-  ('0004', 2026, 1, 'CR', 'COMPROBANTE DE RETENCION', 0, 0, 0),
-  ('0004', 2026, 1, 'SP', 'TRANSFERENCIAS SPI', 0, 0, 0),
-  ('0004', 2026, 2, 'PR', 'PROFORMA PRESUPUESTARIA', 0, 0, 0),
-  ('0004', 2026, 2, 'RE', 'REFORMA PRESUPUESTARIA', 0, 0, 0),
-  ('0004', 2026, 2, 'CE', 'CERTIFICACION PRESUPUESTARIA', 0, 0, 0),
-  ('0004', 2026, 2, 'CO', 'COMPROMISO PRESUPUESTARIO', 0, 0, 0),
-  ('0004', 2026, 2, 'CT', 'CERTIFICACION SIN AFECTACION PRESUPUESTARIA', 0, 0, 0),
-  ('0004', 2026, 2, 'CL', 'CERTIFICACION PARA CONTRATACION DE PERSONAL', 0, 0, 0);
+  ('0004', :anio, 1, 'CP', 'COMPROBANTE DE PAGO', 0, 1, 0),
+  ('0004', :anio, 1, 'CD', 'COMPROBANTE DIARIO', 0, 0, 1),
+  ('0004', :anio, 1, 'CR', 'COMPROBANTE DE RETENCION', 0, 0, 0),
+  ('0004', :anio, 1, 'SP', 'TRANSFERENCIAS SPI', 0, 0, 0),
+  ('0004', :anio, 2, 'PR', 'PROFORMA PRESUPUESTARIA', 0, 0, 0),
+  ('0004', :anio, 2, 'RE', 'REFORMA PRESUPUESTARIA', 0, 0, 0),
+  ('0004', :anio, 2, 'CE', 'CERTIFICACION PRESUPUESTARIA', 0, 0, 0),
+  ('0004', :anio, 2, 'CO', 'COMPROMISO PRESUPUESTARIO', 0, 0, 0),
+  ('0004', :anio, 2, 'CT', 'CERTIFICACION SIN AFECTACION PRESUPUESTARIA', 0, 0, 0),
+  ('0004', :anio, 2, 'CL', 'CERTIFICACION PARA CONTRATACION DE PERSONAL', 0, 0, 0);
 
 -- Approve / disapprove rights of ADMINISTRADOR on every document type
 INSERT INTO cotipcom_usu (codemp, anio, sistema, cod_usu, sig_tip, aprueba, desaprueba) VALUES
-  ('0004', 2026, 1, 2, 'CP', 1, 1),
-  ('0004', 2026, 1, 2, 'CD', 1, 1),
-  ('0004', 2026, 1, 2, 'CR', 1, 1),
-  ('0004', 2026, 1, 2, 'SP', 1, 1),
-  ('0004', 2026, 2, 2, 'PR', 1, 1),
-  ('0004', 2026, 2, 2, 'RE', 1, 1),
-  ('0004', 2026, 2, 2, 'CE', 1, 1),
-  ('0004', 2026, 2, 2, 'CO', 1, 1),
-  ('0004', 2026, 2, 2, 'CT', 1, 1),
-  ('0004', 2026, 2, 2, 'CL', 1, 1);
+  ('0004', :anio, 1, 2, 'CP', 1, 1),
+  ('0004', :anio, 1, 2, 'CD', 1, 1),
+  ('0004', :anio, 1, 2, 'CR', 1, 1),
+  ('0004', :anio, 1, 2, 'SP', 1, 1),
+  ('0004', :anio, 2, 2, 'PR', 1, 1),
+  ('0004', :anio, 2, 2, 'RE', 1, 1),
+  ('0004', :anio, 2, 2, 'CE', 1, 1),
+  ('0004', :anio, 2, 2, 'CO', 1, 1),
+  ('0004', :anio, 2, 2, 'CT', 1, 1),
+  ('0004', :anio, 2, 2, 'CL', 1, 1);
 
 -- Warehouse entries (IB, IA_Frm_Ingreso_Bodega) of Inventarios (3) and Activos Fijos (5): counters and rights
 INSERT INTO cotipcom (codemp, anio, sistema, sig_tip, des_tip, acu_tip) VALUES
-  ('0004', 2026, 3, 'IB', 'INGRESO A BODEGA', 0),
-  ('0004', 2026, 5, 'IB', 'INGRESO A BODEGA', 0);
+  ('0004', :anio, 3, 'IB', 'INGRESO A BODEGA', 0),
+  ('0004', :anio, 5, 'IB', 'INGRESO A BODEGA', 0);
 INSERT INTO cotipcom_usu (codemp, anio, sistema, cod_usu, sig_tip, aprueba, desaprueba) VALUES
-  ('0004', 2026, 3, 2, 'IB', 1, 1),
-  ('0004', 2026, 5, 2, 'IB', 1, 1);
+  ('0004', :anio, 3, 2, 'IB', 1, 1),
+  ('0004', :anio, 5, 2, 'IB', 1, 1);
 
 -- Payroll formula parameters (roformulas: one row per flag; read by TH_Frm_Ingreso_Distributivo, no form enters them)
 INSERT INTO roformulas (valor, sbu, es_fr, dias_habiles, valor_transporte, valor_alimentacion, porcen_sub_famil, porcen_sub_antig) VALUES
