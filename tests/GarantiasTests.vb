@@ -163,7 +163,7 @@ Public Class GarantiasTests
         Dim sArchivo = "Devolucion_" & u & ".pdf"
         IO.Directory.CreateDirectory("documentos/Garantias")
         IO.File.WriteAllText("documentos/Garantias/" & sArchivo, "%PDF-1.4")
-        Ejecuta("update grgaran set grn_fecha_dev = '2026-06-01', grn_nro_oficio_dev = 'OF-1', grn_archivo_dev = @p1 where grn_id = @p0", nGrn2, sArchivo)
+        Ejecuta("update grgaran set grn_fecha_dev = @p2, grn_nro_oficio_dev = 'OF-1', grn_archivo_dev = @p1 where grn_id = @p0", nGrn2, sArchivo, vgAnio & "-06-01")
 
         Dim frm = CType(AbreMenu("09.004.001"), Gr_Frm_Consulta_Garantias)
         frm.TxtBuscaPor.Text = "NADIE " & u

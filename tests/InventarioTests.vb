@@ -150,7 +150,7 @@ Public Class InventarioTests
                                             For Each l In {(6, "L1-" & u), (4, "L2-" & u)}
                                                 x.txtCant.Text = l.Item1
                                                 x.TxtLoteComercial.Text = l.Item2
-                                                x.dtFecha.Value = New Date(2028, 1, 31)
+                                                x.dtFecha.Value = New Date(vgAnio + 2, 1, 31)
                                                 x.CmdAgregar.PerformClick()
                                             Next
                                             bAgregarAlFinal = x.CmdAgregar.Enabled
@@ -166,7 +166,7 @@ Public Class InventarioTests
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal("L1-" & u, t.Rows(0)("lote_comercial").ToString.Trim)
         Assert.Equal(4D, CDec(t.Rows(1)("cantidad")))
-        Assert.Equal("2028-01-31", t.Rows(1)("caducidad").ToString.Trim)
+        Assert.Equal(vgAnio + 2 & "-01-31", t.Rows(1)("caducidad").ToString.Trim)
         frm.Close()
     End Sub
 

@@ -23,7 +23,7 @@ Public Class ObrasTests
         frm.TxtObrPlazo.Text = "30"
         frm.CmbPorcentajes.SelectedIndex = 2
         frm.ChkFechaActaIni.Checked = True
-        frm.DttFechaActaIni.Value = New Date(2026, 3, 1)
+        frm.DttFechaActaIni.Value = New Date(vgAnio, 3, 1)
         frm.CmdGrabar.PerformClick()
         Return Val(frm.TxtObrId.Text)
     End Function
@@ -53,9 +53,9 @@ Public Class ObrasTests
         Assert.Equal("PROC-OB1-" & u, r("obr_cod_proceso").ToString.Trim)
         Assert.Equal(10000D, CDec(r("obr_anticipo")))
         Assert.Equal(10D, CDec(r("obr_porcen_anti")))
-        Assert.Equal("2026-03-01", r("obr_acta_ini").ToString.Trim)
-        Assert.Equal("2026-03-02", r("obr_ini_obra").ToString.Trim)
-        Assert.Equal("2026-04-01", r("obr_termino_contractual").ToString.Trim)
+        Assert.Equal(vgAnio & "-03-01", r("obr_acta_ini").ToString.Trim)
+        Assert.Equal(vgAnio & "-03-02", r("obr_ini_obra").ToString.Trim)
+        Assert.Equal(vgAnio & "-04-01", r("obr_termino_contractual").ToString.Trim)
 
         ' Número de Consedoc de la obra 2; el mismo número en la obra 1 se rechaza.
         AlAbrir("SiFrmConsedoc", Sub(f)

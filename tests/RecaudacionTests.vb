@@ -470,13 +470,13 @@ Public Class RecaudacionTests
         Dim nConIva = NuevoRubro("PERMISO " & u, 20, 1)
         Dim nPlaca = NuevoRubro("RODAJE " & u, 0, 0, nPidePlaca:=1)
         ' Caja cerrada el 1 de diciembre.
-        Ejecuta("insert into recuadrecaja (ccj_codemp, cod_usu, ccj_fecha, ccj_estado) values ('0004', 2, '2026-12-01', 3) on conflict do nothing")
+        Ejecuta("insert into recuadrecaja (ccj_codemp, cod_usu, ccj_fecha, ccj_estado) values ('0004', 2, @p0, 3) on conflict do nothing", vgAnio & "-12-01")
         Dim frm = CType(AbreMenu("07.003.001"), Re_Frm_Facturar)
         EligePlaca(sPlaca)
         Dim nId = NuevaFactura(frm, sCliente, nConIva, nPlaca)
 
         frm.CmdEditar.PerformClick()
-        frm.Dttrcd_fecha.Value = New Date(2026, 12, 1)
+        frm.Dttrcd_fecha.Value = New Date(vgAnio, 12, 1)
         frm.CmdGrabar.PerformClick()
         frm.CmdAprobar.PerformClick()
         Assert.Equal("Caja Cerrada, no puede Aprobar", MensajesVistos.Last)
@@ -831,7 +831,7 @@ Public Class RecaudacionTests
     Public Sub InformeDeRecaudacionCuadraYCierraLaCajaYSoloEntoncesImprime707()
         Entorno.Inicia()
         Dim u = Unico()
-        Dim dFecha = New Date(2026, 11, 30)
+        Dim dFecha = New Date(vgAnio, 11, 30)
         Dim sCliente = "CLIENTE 707 " & u
         NuevoCliente(sCliente)
         Dim nRubro = NuevoRubro("R707 " & u, 10, 0)
@@ -857,14 +857,14 @@ Public Class RecaudacionTests
                                                   Llama(x, "TxtValor100c_Leave", x.TxtValor100c, EventArgs.Empty)
                                                   x.CmdGrabar.PerformClick()
                                                   x.CmdAprobar.PerformClick()
-                                                  bImpreso = Imprime("706#2#2026-11-30", Sub() x.CmdImprimir.PerformClick())
+                                                  bImpreso = Imprime("706#2#" & FormatoFecha(dFecha), Sub() x.CmdImprimir.PerformClick())
                                                   x.CmdSalir.PerformClick()
                                               End Sub)
         frm.BtnReportarCaja.PerformClick()
         PrilaTor.My.MyProject.Forms.Re_Frm_Ingreso_Cuadre_Caja.Dispose()
         Assert.Equal("Desea Cerrar la Caja?", MensajesVistos.Last)
         Assert.True(bImpreso)
-        Dim c = Consulta("select ccj_estado, ccj_b20, ccj_m100, ccj_total, ccj_tot_tra from recuadrecaja where cod_usu = 2 and ccj_fecha = '2026-11-30'").Rows(0)
+        Dim c = Consulta("select ccj_estado, ccj_b20, ccj_m100, ccj_total, ccj_tot_tra from recuadrecaja where cod_usu = 2 and ccj_fecha = @p0", FormatoFecha(dFecha)).Rows(0)
         Assert.Equal(3D, CDec(c("ccj_estado")))
         Assert.Equal(1D, CDec(c("ccj_b20")))
         Assert.Equal(22D, CDec(c("ccj_total")))
@@ -875,7 +875,7 @@ Public Class RecaudacionTests
         Assert.Equal("22.00", frm.TxtTotalEfectivo.Text)
         Assert.Equal("30.00", frm.TxtTotalReportado.Text)
         Assert.False(frm.TxtDiferencia.Visible)
-        Assert.True(Imprime("707#2#2026-11-30#3", Sub() frm.CmdAceptar.PerformClick()))
+        Assert.True(Imprime("707#2#" & FormatoFecha(dFecha) & "#3", Sub() frm.CmdAceptar.PerformClick()))
         frm.Close()
     End Sub
 
@@ -903,7 +903,7 @@ Public Class RecaudacionTests
     Public Sub ArqueoDeCajaTotalizaElDiaPorUsuarioConSuDetalleEImprime703()
         Entorno.Inicia()
         Dim u = Unico()
-        Dim dFecha = New Date(2026, 11, 29)
+        Dim dFecha = New Date(vgAnio, 11, 29)
         Dim sCliente = "CLIENTE 703 " & u
         NuevoCliente(sCliente)
         Dim nRubro = NuevoRubro("R703 " & u, 7, 0)
@@ -912,7 +912,7 @@ Public Class RecaudacionTests
         Ejecuta("insert into reformapago (fpg_codemp, rcd_id, fpg_secu, fpg_tipo, fpg_valor) values ('0004', @p0, 1, 1, 7)", CDec(n2))
         Dim frm = CType(AbreMenu("07.004.004.002"), Re_Frm_Arqueo_Caja)
         ' Un día sin recaudación no se imprime.
-        frm.DttFecha.Value = New Date(2026, 11, 10)
+        frm.DttFecha.Value = New Date(vgAnio, 11, 10)
         frm.CmdEjecutar.PerformClick()
         Assert.False(frm.CmdAceptar.Enabled)
         frm.DttFecha.Value = dFecha
@@ -924,7 +924,7 @@ Public Class RecaudacionTests
         Assert.Equal(2, frm.Grid2.Rows.Count)
         Assert.Equal("14.0000", frm.TxtTotalRecaudado.Text)
         frm.ChkImprimirDetalle.Checked = True
-        Assert.True(Imprime("703#2026-11-29#1", Sub() frm.CmdAceptar.PerformClick()))
+        Assert.True(Imprime("703#" & FormatoFecha(dFecha) & "#1", Sub() frm.CmdAceptar.PerformClick()))
         frm.Close()
     End Sub
 
@@ -956,7 +956,7 @@ Public Class RecaudacionTests
     Public Sub ReportePorConceptoCuentaSoloDiasCerradosEImprime710()
         Entorno.Inicia()
         Dim u = Unico()
-        Dim dCerrado = New Date(2026, 11, 27), dAbierto = New Date(2026, 11, 28)
+        Dim dCerrado = New Date(vgAnio, 11, 27), dAbierto = New Date(vgAnio, 11, 28)
         Dim sCliente = "CLIENTE 710 " & u
         NuevoCliente(sCliente)
         Dim nA = NuevoRubro("R710 " & u & " A", 5, 0)
@@ -964,7 +964,7 @@ Public Class RecaudacionTests
         FacturaAprobada(sCliente, dCerrado, "", nA)
         FacturaAprobada(sCliente, dCerrado, "", nA)
         FacturaAprobada(sCliente, dAbierto, "", nB)
-        Ejecuta("insert into recuadrecaja (ccj_codemp, cod_usu, ccj_fecha, ccj_estado) values ('0004', 2, '2026-11-27', 3), ('0004', 2, '2026-11-28', 2) on conflict do nothing")
+        Ejecuta("insert into recuadrecaja (ccj_codemp, cod_usu, ccj_fecha, ccj_estado) values ('0004', 2, @p0, 3), ('0004', 2, @p1, 2) on conflict do nothing", FormatoFecha(dCerrado), FormatoFecha(dAbierto))
         Dim frm = CType(AbreMenu("07.004.004.004"), Re_Frm_Reporte_por_Concepto)
         frm.DttDesde.Value = dCerrado
         frm.DttHasta.Value = dAbierto
@@ -976,7 +976,7 @@ Public Class RecaudacionTests
         Assert.Equal(0D, CDec(frm.Grid1.Rows(1).Cells("valor").Value))
         Assert.Equal("2", frm.TxtTotalNoSuma.Text)
         Assert.Equal("10.0000", frm.TxtTotalEfectivo.Text)
-        Assert.True(Imprime("710#2026-11-27#2026-11-28#R710 " & u & "#0", Sub() frm.CmdImprimir01.PerformClick()))
+        Assert.True(Imprime("710#" & FormatoFecha(dCerrado) & "#" & FormatoFecha(dAbierto) & "#R710 " & u & "#0", Sub() frm.CmdImprimir01.PerformClick()))
         frm.Close()
     End Sub
 
@@ -984,7 +984,7 @@ Public Class RecaudacionTests
     Public Sub ReporteDeRecaudacionListaLasFacturasAprobadasDelPeriodoEImprime701()
         Entorno.Inicia()
         Dim u = Unico()
-        Dim dFecha = New Date(2026, 11, 26)
+        Dim dFecha = New Date(vgAnio, 11, 26)
         Dim sCliente = "CLIENTE 701 " & u
         Dim sCed = NuevoCliente(sCliente)
         Dim nRubro = NuevoRubro("R701 " & u, 3, 1)
@@ -1002,7 +1002,7 @@ Public Class RecaudacionTests
         Assert.Equal(sCed, frm.Grid1.Rows(0).DataBoundItem("cedruc").ToString.Trim)
         Assert.Equal(sCliente, frm.Grid1.Rows(0).DataBoundItem("cliente").ToString.Trim)
         Assert.Equal("6.90", frm.TxtTotal.Text)
-        Assert.True(Imprime("701#2026-11-23#2026-11-26", Sub() frm.CmdAceptar.PerformClick()))
+        Assert.True(Imprime("701#" & FormatoFecha(dFecha.AddDays(-3)) & "#" & FormatoFecha(dFecha), Sub() frm.CmdAceptar.PerformClick()))
         frm.Close()
     End Sub
 
@@ -1012,7 +1012,7 @@ Public Class RecaudacionTests
         Dim u = Unico()
         Dim sCaja = NuevaCuenta("CAJA RECAUDADORA " & u), sIngreso = NuevaCuenta("INGRESOS DEVENGADOS " & u)
         Dim nCodigo = CDec(u)
-        Ejecuta("insert into re_tabla_ajuste_cab (codigo, fecha_ing, anio, mes, estado, descrip) values (@p0, '2026-11-30', 2026, 11, 2, 'AJUSTES NOVIEMBRE')", nCodigo)
+        Ejecuta("insert into re_tabla_ajuste_cab (codigo, fecha_ing, anio, mes, estado, descrip) values (@p0, @p1, @p2, 11, 2, 'AJUSTES NOVIEMBRE')", nCodigo, vgAnio & "-11-30", CDec(vgAnio))
         For Each sProy In {"P1", "P1", "P2"}
             Ejecuta("insert into re_tabla_ajuste_det (codigo, codigo_proy, proyecto, valor_capital, seguro_desgravamen, interes_ganado, mora, " &
                     "cta_recaudado_capital, cta_recaudado_desgravamen, cta_recaudado_interes, cta_recaudado_mora, cta_devengado_capital, cta_devengado_desgravamen, cta_devengado_interes, cta_devengado_mora, " &
@@ -1020,7 +1020,7 @@ Public Class RecaudacionTests
                     nCodigo, sProy, "PROYECTO " & sProy, sCaja, sIngreso)
         Next
         Dim nAj = CDec(Unico())
-        Ejecuta("insert into cocabmov (codemp, anio, sig_tip, acu_tip, estado, cedruc, fec_asi) values ('0004', @p0, 'AJ', @p1, 2, '9999999999999', '2026-11-30')", CDec(vgAnio), nAj)
+        Ejecuta("insert into cocabmov (codemp, anio, sig_tip, acu_tip, estado, cedruc, fec_asi) values ('0004', @p0, 'AJ', @p1, 2, '9999999999999', @p2)", CDec(vgAnio), nAj, vgAnio & "-11-30")
         Dim frm = CType(AbreMenu("07.005.001"), Re_Frm_Migrar_Tabla_Ajuste)
         AlAbrir("Re_Frm_Migrar_Tabla_Ajuste_Buscar", Sub(f)
                                                          Dim x = CType(f, Re_Frm_Migrar_Tabla_Ajuste_Buscar)

@@ -30,8 +30,8 @@ Public Class SistemaTests
         Dim nId As Decimal = Valor("select coalesce(max(grn_id), 0) + 4 from grgaran")
         Dim sNum As String = "H10-" & nId
         For Each nDias In {-3, 0, 5}
-            Ejecuta("insert into grgaran (grn_codemp, grn_id, grn_numero, cedruc, grn_fecha_emi, grn_fecha_ven) values ('0004', @p0, @p1, '0340999044001', '2026-01-01', @p2)",
-                    nId + nDias, sNum & "/" & nDias, Format(Today.AddDays(nDias), "yyyy-MM-dd"))
+            Ejecuta("insert into grgaran (grn_codemp, grn_id, grn_numero, cedruc, grn_fecha_emi, grn_fecha_ven) values ('0004', @p0, @p1, '0340999044001', @p3, @p2)",
+                    nId + nDias, sNum & "/" & nDias, Format(Today.AddDays(nDias), "yyyy-MM-dd"), vgAnio & "-01-01")
         Next
         Ejecuta("delete from ciu where cedruc = '0340999044001'; insert into ciu (codemp, codtab, codigo, ucodemp, cedruc, descrip) select '0004', 118, max(codigo) + 1, '0004', '0340999044001', 'H10 CONTRATISTA' from ciu where codtab = 118")
         Ejecuta("insert into coejefis (codemp, anio) values ('0004', 2019)")
@@ -65,8 +65,8 @@ Public Class SistemaTests
 
             frm.CmbAnio.SelectedValue = 2019D
             Assert.Equal(2019, vgAnio)
-            frm.CmbAnio.SelectedValue = 2026D
-            Assert.Equal(2026, vgAnio)
+            frm.CmbAnio.SelectedValue = CDec(Year(Now))
+            Assert.Equal(Year(Now), vgAnio)
             frm.Close()
 
             Entorno.Inicia("USUARIO1", "usuario123")
@@ -122,10 +122,10 @@ Public Class SistemaTests
     Public Sub GetEmpFiltraEmpresaAnioAliasYPrefijo()
         Entorno.Inicia()
         Dim Norm = Function(s As String) Regex.Replace(s, "\s+", " ").Trim
-        Assert.Equal("codemp = '0004' and anio = 2026", Norm(GetEmp()))
+        Assert.Equal("codemp = '0004' and anio = " & vgAnio, Norm(GetEmp()))
         Assert.Equal("codemp = '0004'", Norm(GetEmp("", 1)))
         Assert.Equal("a.codemp = '0004' and a.anio = 2025", Norm(GetEmp("a", 0, 2025)))
-        Assert.Equal("a.codemp = '0004' and a.anio = 2026 and b.codemp = '0004' and b.anio = 2026", Norm(GetEmp("a, b")))
+        Assert.Equal("a.codemp = '0004' and a.anio = " & vgAnio & " and b.codemp = '0004' and b.anio = " & vgAnio, Norm(GetEmp("a, b")))
         Assert.Equal("a.codemp = '0004' and b.codemp = '0004'", Norm(GetEmp("a,b", 1)))
         Assert.Equal("grn_codemp = '0004'", Norm(GetEmp("", 1, 0, "grn_")))
     End Sub
@@ -269,7 +269,7 @@ Public Class SistemaTests
     <Fact>
     Public Sub TiposDeComprobantesCambiaLaSecuenciaConHistorico()
         Entorno.Inicia()
-        Ejecuta("insert into cotipcom (codemp, anio, sistema, sig_tip, des_tip, acu_tip) values ('0004', 2026, 1, 'H1', 'H10 PRUEBA', 5)")
+        Ejecuta("insert into cotipcom (codemp, anio, sistema, sig_tip, des_tip, acu_tip) values ('0004', @p0, 1, 'H1', 'H10 PRUEBA', 5)", CDec(vgAnio))
         Dim frm = CType(AbreMenu("01.001.004"), SiFrmTiposComprobantes)
         Try
             Assert.True(frm.Grid1.Rows.Count > 2)
@@ -288,7 +288,7 @@ Public Class SistemaTests
     <Fact>
     Public Sub TiposDeMovimientosDePresupuestoCambiaSecuenciaYReinicio()
         Entorno.Inicia()
-        Ejecuta("insert into cotipcom (codemp, anio, sistema, sig_tip, des_tip, acu_tip) values ('0004', 2026, 2, 'H2', 'H10 PRUEBA', 5)")
+        Ejecuta("insert into cotipcom (codemp, anio, sistema, sig_tip, des_tip, acu_tip) values ('0004', @p0, 2, 'H2', 'H10 PRUEBA', 5)", CDec(vgAnio))
         Dim frm = CType(AbreMenu("02.001.003"), Si_Frm_Tipos_Comprobantes)
         Try
             Assert.True(frm.Grid1.Rows.Count > 2)
@@ -382,13 +382,13 @@ Public Class SistemaTests
         Dim frm = CType(AbreMenu("01.001.002"), CoFrmEjercicioFiscal)
         Try
             frm.CmdNuevo.PerformClick()
-            Assert.Equal("2027", frm.TxtAnio.Text)
+            Assert.Equal((vgAnio + 1).ToString, frm.TxtAnio.Text)
             frm.TxtAnio.Text = "26"
             frm.CmdGrabar.PerformClick()
             Assert.Equal("Ingrese el año del Ejercicio Fiscal", MensajesVistos.Last)
-            frm.TxtAnio.Text = "2026"
+            frm.TxtAnio.Text = vgAnio.ToString
             frm.CmdGrabar.PerformClick()
-            Assert.Equal("El Ejercicio Fiscal 2026 ya existe", MensajesVistos.Last)
+            Assert.Equal("El Ejercicio Fiscal " & vgAnio & " ya existe", MensajesVistos.Last)
             Assert.True(frm.CmdGrabar.Enabled)
             frm.TxtAnio.Text = "2041"
             frm.CmdGrabar.PerformClick()
