@@ -113,6 +113,15 @@ INSERT INTO tipo_reforma (tre_id, tre_nombre) VALUES
   (2, 'DISMINUCION DE INGRESOS Y GASTOS'),
   (3, 'TRASPASO CON CONTROL DE SALDO');
 
+-- Budget classifier (prclasif: the program reads it for the year 2012, no form creates its rows): one row per level
+-- (1 TIPO .. 4 ITEM), codes in the dotted form of the budget plan. 5.01 is a C.S.A.P. group: the item search of
+-- 02.003.006 offers the plan's items whose code contains it (5.01.001, ...).
+INSERT INTO prclasif (codemp, anio, cuenta, cuenta_p, descrip, nivel, grp_sap) VALUES
+  ('0004', 2012, '5', '', 'GASTOS CORRIENTES', 1, 0),
+  ('0004', 2012, '5.01', '5', 'GASTOS EN PERSONAL', 2, 1),
+  ('0004', 2012, '5.01.01', '5.01', 'REMUNERACIONES BASICAS', 3, 0),
+  ('0004', 2012, '5.01.01.05', '5.01.01', 'REMUNERACIONES UNIFICADAS', 4, 0);
+
 -- Document counters (acu_tip = last number used)
 INSERT INTO cotipcom (codemp, anio, sistema, sig_tip, des_tip, acu_tip, op_pagado, tpo_cpbte_grn) VALUES
   ('0004', :anio, 1, 'CP', 'COMPROBANTE DE PAGO', 0, 1, 0),

@@ -469,15 +469,14 @@ Public Class PresupuestoTests
     Public Sub CertificacionSinAfectacionControlaSaldoApruebaImprimeYAnula()
         Entorno.Inicia()
         Dim sP = Partida(500)
-        If CInt(Valor("select count(*) from prclasif where anio = 2012 and cuenta = '5.01'")) = 0 Then
-            Ejecuta("insert into prclasif (codemp, anio, cuenta, descrip, nivel, grp_sap) values (@p0, 2012, '5.01', 'GRUPO C.S.A.P.', 2, 1)", vgEmpresa)
-        End If
         Dim frm = CType(AbreMenu("02.003.006"), Pr_Frm_Certificacion_Sin_Afectacion)
         Assert.False(frm.ChkValidaSaldo.Checked)
         frm.CmdNuevo.PerformClick()
         Dim nCT = Val(frm.Txtacu_tip.Text)
         frm.Txtdes_cab.Text = "CONVENIO DE COOPERACION"
+        ' La búsqueda solo ofrece las partidas de un grupo C.S.A.P. del clasificador sembrado (5.01).
         EligePartida(sP) : frm.BtnBuscarPartidagas.PerformClick()
+        Assert.Equal(sP, frm.TxtPartida.Text)
         frm.TxtValorAumento.Text = "800" : frm.BtnAgregar.PerformClick()
         frm.CmdGrabar.PerformClick()
 
@@ -639,20 +638,19 @@ Public Class PresupuestoTests
     <Fact>
     Public Sub ClasificadorMarcaElGrupoCSAP()
         Entorno.Inicia()
-        For Each s In {"7.1", "7.1.01"}
-            Ejecuta("insert into prclasif (codemp, anio, cuenta, descrip, nivel, grp_sap) values (@p0, 2012, @p1, @p2, @p3, 0) on conflict do nothing", vgEmpresa, s, "CLASIFICADOR " & s, s.Length \ 2)
-        Next
         Dim frm = CType(AbreMenu("02.002.003"), Pr_Frm_ClasificadorPresupuestario)
-        frm.TxtBuscarPorAbc.Text = "7.1"
+        frm.TxtBuscarPorAbc.Text = "5.01.01"
         Assert.Equal(2, frm.Grid1.Rows.Count)
         frm.Grid1.CurrentCell = frm.Grid1.Rows(1).Cells(0)
-        Assert.Equal("7.1.01", frm.TxtCuenta.Text)
+        Assert.Equal("5.01.01.05", frm.TxtCuenta.Text)
+        Assert.False(frm.ChkGrupoCSAP.Checked)
         frm.CmdEditar.PerformClick()
         frm.ChkGrupoCSAP.Checked = True
         frm.CmdGrabar.PerformClick()
-        Assert.Equal(1, CInt(Valor("select grp_sap from prclasif where anio = 2012 and cuenta = '7.1.01'")))
-        Assert.Equal(0, CInt(Valor("select grp_sap from prclasif where anio = 2012 and cuenta = '7.1'")))
+        Assert.Equal(1, CInt(Valor("select grp_sap from prclasif where anio = 2012 and cuenta = '5.01.01.05'")))
+        Assert.Equal(0, CInt(Valor("select grp_sap from prclasif where anio = 2012 and cuenta = '5.01.01'")))
         Assert.True(CBool(frm.Grid1.Rows(1).Cells("grp_sap").Value))
+        Assert.True(frm.ChkGrupoCSAP.Checked)
         frm.Close()
     End Sub
 
