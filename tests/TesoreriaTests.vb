@@ -154,7 +154,10 @@ Public Class TesoreriaTests
         Ejecuta("delete from ciu where codemp = '0004' and codtab = 118 and codigo in (16311, 16312)")
         Ejecuta("insert into ciu (codemp, codtab, codigo, ucodemp, cedruc, descrip, email1) values ('0004', 118, 16311, '0004', '9916300011001', 'PROVEEDOR UNO 163', 'uno163@empresa.example'), ('0004', 118, 16312, '0004', '9916300012001', 'PROVEEDOR DOS 163', 'dos163@empresa.example')")
         Dim nSpi = CInt(Valor("select coalesce(max(acu_tip), 0) + 1 from cocabspi where codemp = '0004' and anio = @p0 and sig_tip = 'SP'", vgAnio))
-        Ejecuta("insert into cocabspi (codemp, anio, sig_tip, acu_tip, num_com, fec_asi, cue_cab, des_cab, estado) values ('0004', @p0, 'SP', @p1, '7', @p2, '1.1.1.03.163', 'PAGOS SPI 163', 3)", vgAnio, nSpi, vgAnio & "-03-06")
+        ' Pagado un viernes (el primero desde el 6 de marzo del año): se informa el lunes.
+        Dim dViernes = New Date(vgAnio, 3, 6)
+        dViernes = dViernes.AddDays((DayOfWeek.Friday - dViernes.DayOfWeek + 7) Mod 7)
+        Ejecuta("insert into cocabspi (codemp, anio, sig_tip, acu_tip, num_com, fec_asi, cue_cab, des_cab, estado) values ('0004', @p0, 'SP', @p1, '7', @p2, '1.1.1.03.163', 'PAGOS SPI 163', 3)", vgAnio, nSpi, FormatoFecha(dViernes))
         Ejecuta("insert into codetspi (codemp, anio, sig_tip, acu_tip, sec_mov, cedruc, concepto, descrip_cpbte, valor, estado) values " &
                 "('0004', @p0, 'SP', @p1, 1, '9916300011001', 'FACTURA 1', 'PAGO DE FACTURAS 163', 100, 3), ('0004', @p0, 'SP', @p1, 2, '9916300011001', 'FACTURA 2', 'PAGO DE FACTURAS 163', 50.25, 3), " &
                 "('0004', @p0, 'SP', @p1, 3, '9916300012001', 'FACTURA 9', '', 30, 3)", vgAnio, nSpi)
@@ -195,7 +198,7 @@ Public Class TesoreriaTests
                                                                  m.CmdAceptar.PerformClick()
                                                              End Sub))
             Assert.EndsWith("630#" & nSpi & "#1", sImpreso)
-            Assert.Contains("INFORMO con fecha " & vgAnio & "-03-09 se canceló en la cuenta del PROVEEDORES el siguiente pago", sMensaje)
+            Assert.Contains("INFORMO con fecha " & FormatoFecha(dViernes.AddDays(3)) & " se canceló en la cuenta del PROVEEDORES el siguiente pago", sMensaje)
             Assert.Contains("DETALLE: (2 Registros) PAGO DE FACTURAS 163", sMensaje)
             Assert.Contains("VALOR: $150.25", sMensaje)
             Assert.Contains("ALVAREZ 163 ANA", sMensaje)
