@@ -149,9 +149,10 @@ Public Class ContabilidadTests
         Cuenta("9.1.2", "DISPONIBLE H11", "N")
         Cuenta("9.1.2.01", "CAJA H11", "S", 100)
         Cuenta("9.1.2.02", "FONDOS H11")
-        Asiento("CD", 911001, vgAnio & "-03-10", 3, "H11 SALDOS", "9.1.2.01", 50, "9.1.2.02", -50)
-        Asiento("CD", 911002, vgAnio & "-04-10", 3, "H11 SALDOS", "9.1.2.01", -20, "9.1.2.02", 20)
-        Asiento("CD", 911003, vgAnio & "-05-10", 2, "H11 SALDOS SIN APROBAR", "9.1.2.01", 999, "9.1.2.02", -999)
+        ' Del 1 de enero: el saldo a la fecha de hoy los cuenta en cualquier mes del año.
+        Asiento("CD", 911001, vgAnio & "-01-01", 3, "H11 SALDOS", "9.1.2.01", 50, "9.1.2.02", -50)
+        Asiento("CD", 911002, vgAnio & "-01-01", 3, "H11 SALDOS", "9.1.2.01", -20, "9.1.2.02", 20)
+        Asiento("CD", 911003, vgAnio & "-01-01", 2, "H11 SALDOS SIN APROBAR", "9.1.2.01", 999, "9.1.2.02", -999)
         Dim frm = CType(AbreMenu("01.002.001"), CoFrmPlanDeCuentas)
         Try
             Expande(frm, "9", "9.1", "9.1.2")

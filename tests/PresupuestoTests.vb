@@ -39,7 +39,7 @@ Public Class PresupuestoTests
                 vgEmpresa, vgAnio, sCuenta, nTipo, "PARTIDA " & sCuenta, sRaiz & ".01")
         If nCodificado <> 0 Then
             Dim nAcu = CInt(Valor("select coalesce(max(acu_tip), 900000) + 1 from prcabmov where anio = @p0 and sig_tip = 'RE' and acu_tip > 900000", vgAnio))
-            Dim sFecha = vgAnio & "-01-02"
+            Dim sFecha = vgAnio & "-01-01"
             Ejecuta("insert into prcabmov (codemp, anio, sig_tip, acu_tip, ucodemp, uanio, des_cab, fec_asi, fec_apr, estado, periodo, incremen) values (@p0, @p1, 'RE', @p2, @p0, @p1, 'ASIGNACION DE PRUEBA', @p3, @p3, 3, 1, 1)",
                     vgEmpresa, vgAnio, nAcu, sFecha)
             Ejecuta("insert into prdetmov (codemp, anio, sig_tip, acu_tip, sec_det, ycodemp, yanio, ysig_tip, yacu_tip, cuenta, val_deb, fec_det, estado, periodo, asociac) values (@p0, @p1, 'RE', @p2, 1, @p0, @p1, 'RE', @p2, @p3, @p4, @p5, 3, 1, @p6)",
@@ -737,7 +737,7 @@ Public Class PresupuestoTests
             Ejecuta("insert into coplacta (codemp, anio, cuenta, nom_cue, ult_cue, niv_cue) values (@p0, @p1, @p2, 'CUENTAS POR COBRAR DE PRUEBA', 'S', 5)", vgEmpresa, vgAnio, sCta)
         End If
         Dim nAcu = CInt(Valor("select coalesce(max(acu_tip), 700000) + 1 from cocabmov where anio = @p0 and sig_tip = 'CD' and acu_tip > 700000", vgAnio))
-        Ejecuta("insert into cocabmov (codemp, anio, sig_tip, acu_tip, fec_asi, estado, periodo) values (@p0, @p1, 'CD', @p2, @p3, 3, 1)", vgEmpresa, vgAnio, nAcu, vgAnio & "-01-05")
+        Ejecuta("insert into cocabmov (codemp, anio, sig_tip, acu_tip, fec_asi, estado, periodo) values (@p0, @p1, 'CD', @p2, @p3, 3, 1)", vgEmpresa, vgAnio, nAcu, vgAnio & "-01-01")
         Ejecuta("insert into codetmov (codemp, anio, sig_tip, acu_tip, sec_det, cuenta, val_deb, partida) values (@p0, @p1, 'CD', @p2, 1, @p3, 250, @p4)", vgEmpresa, vgAnio, nAcu, sCta, sP)
         Dim frm = CType(AbreMenu("02.004.023"), Pr_Frm_Reporte_CxC_CxP_Por_FF)
         Assert.Equal("1.1.2.03", frm.RdbCuenta01.Text)
