@@ -39,7 +39,7 @@ Public Class PresupuestoTests
                 vgEmpresa, vgAnio, sCuenta, nTipo, "PARTIDA " & sCuenta, sRaiz & ".01")
         If nCodificado <> 0 Then
             Dim nAcu = CInt(Valor("select coalesce(max(acu_tip), 900000) + 1 from prcabmov where anio = @p0 and sig_tip = 'RE' and acu_tip > 900000", vgAnio))
-            Dim sFecha = vgAnio & "-01-02"
+            Dim sFecha = vgAnio & "-01-01"
             Ejecuta("insert into prcabmov (codemp, anio, sig_tip, acu_tip, ucodemp, uanio, des_cab, fec_asi, fec_apr, estado, periodo, incremen) values (@p0, @p1, 'RE', @p2, @p0, @p1, 'ASIGNACION DE PRUEBA', @p3, @p3, 3, 1, 1)",
                     vgEmpresa, vgAnio, nAcu, sFecha)
             Ejecuta("insert into prdetmov (codemp, anio, sig_tip, acu_tip, sec_det, ycodemp, yanio, ysig_tip, yacu_tip, cuenta, val_deb, fec_det, estado, periodo, asociac) values (@p0, @p1, 'RE', @p2, 1, @p0, @p1, 'RE', @p2, @p3, @p4, @p5, 3, 1, @p6)",
@@ -471,15 +471,14 @@ Public Class PresupuestoTests
     Public Sub CertificacionSinAfectacionControlaSaldoApruebaImprimeYAnula()
         Entorno.Inicia()
         Dim sP = Partida(500)
-        If CInt(Valor("select count(*) from prclasif where anio = 2012 and cuenta = '5.01'")) = 0 Then
-            Ejecuta("insert into prclasif (codemp, anio, cuenta, descrip, nivel, grp_sap) values (@p0, 2012, '5.01', 'GRUPO C.S.A.P.', 2, 1)", vgEmpresa)
-        End If
         Dim frm = CType(AbreMenu("02.003.006"), Pr_Frm_Certificacion_Sin_Afectacion)
         Assert.False(frm.ChkValidaSaldo.Checked)
         frm.CmdNuevo.PerformClick()
         Dim nCT = Val(frm.Txtacu_tip.Text)
         frm.Txtdes_cab.Text = "CONVENIO DE COOPERACION"
+        ' La búsqueda solo ofrece las partidas de un grupo C.S.A.P. del clasificador sembrado (5.01).
         EligePartida(sP) : frm.BtnBuscarPartidagas.PerformClick()
+        Assert.Equal(sP, frm.TxtPartida.Text)
         frm.TxtValorAumento.Text = "800" : frm.BtnAgregar.PerformClick()
         frm.CmdGrabar.PerformClick()
 
@@ -667,20 +666,19 @@ Public Class PresupuestoTests
     <Fact>
     Public Sub ClasificadorMarcaElGrupoCSAP()
         Entorno.Inicia()
-        For Each s In {"7.1", "7.1.01"}
-            Ejecuta("insert into prclasif (codemp, anio, cuenta, descrip, nivel, grp_sap) values (@p0, 2012, @p1, @p2, @p3, 0) on conflict do nothing", vgEmpresa, s, "CLASIFICADOR " & s, s.Length \ 2)
-        Next
         Dim frm = CType(AbreMenu("02.002.003"), Pr_Frm_ClasificadorPresupuestario)
-        frm.TxtBuscarPorAbc.Text = "7.1"
+        frm.TxtBuscarPorAbc.Text = "5.01.01"
         Assert.Equal(2, frm.Grid1.Rows.Count)
         frm.Grid1.CurrentCell = frm.Grid1.Rows(1).Cells(0)
-        Assert.Equal("7.1.01", frm.TxtCuenta.Text)
+        Assert.Equal("5.01.01.05", frm.TxtCuenta.Text)
+        Assert.False(frm.ChkGrupoCSAP.Checked)
         frm.CmdEditar.PerformClick()
         frm.ChkGrupoCSAP.Checked = True
         frm.CmdGrabar.PerformClick()
-        Assert.Equal(1, CInt(Valor("select grp_sap from prclasif where anio = 2012 and cuenta = '7.1.01'")))
-        Assert.Equal(0, CInt(Valor("select grp_sap from prclasif where anio = 2012 and cuenta = '7.1'")))
+        Assert.Equal(1, CInt(Valor("select grp_sap from prclasif where anio = 2012 and cuenta = '5.01.01.05'")))
+        Assert.Equal(0, CInt(Valor("select grp_sap from prclasif where anio = 2012 and cuenta = '5.01.01'")))
         Assert.True(CBool(frm.Grid1.Rows(1).Cells("grp_sap").Value))
+        Assert.True(frm.ChkGrupoCSAP.Checked)
         frm.Close()
     End Sub
 
@@ -767,7 +765,7 @@ Public Class PresupuestoTests
             Ejecuta("insert into coplacta (codemp, anio, cuenta, nom_cue, ult_cue, niv_cue) values (@p0, @p1, @p2, 'CUENTAS POR COBRAR DE PRUEBA', 'S', 5)", vgEmpresa, vgAnio, sCta)
         End If
         Dim nAcu = CInt(Valor("select coalesce(max(acu_tip), 700000) + 1 from cocabmov where anio = @p0 and sig_tip = 'CD' and acu_tip > 700000", vgAnio))
-        Ejecuta("insert into cocabmov (codemp, anio, sig_tip, acu_tip, fec_asi, estado, periodo) values (@p0, @p1, 'CD', @p2, @p3, 3, 1)", vgEmpresa, vgAnio, nAcu, vgAnio & "-01-05")
+        Ejecuta("insert into cocabmov (codemp, anio, sig_tip, acu_tip, fec_asi, estado, periodo) values (@p0, @p1, 'CD', @p2, @p3, 3, 1)", vgEmpresa, vgAnio, nAcu, vgAnio & "-01-01")
         Ejecuta("insert into codetmov (codemp, anio, sig_tip, acu_tip, sec_det, cuenta, val_deb, partida) values (@p0, @p1, 'CD', @p2, 1, @p3, 250, @p4)", vgEmpresa, vgAnio, nAcu, sCta, sP)
         Dim frm = CType(AbreMenu("02.004.023"), Pr_Frm_Reporte_CxC_CxP_Por_FF)
         Assert.Equal("1.1.2.03", frm.RdbCuenta01.Text)
