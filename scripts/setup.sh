@@ -5,10 +5,8 @@
 set -euo pipefail
 ROOT=$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)
 DB=${PRILATOR_DB:-prilator}
-# The code keeps Windows paths (MONO_IOMAP) and writes numbers into SQL with ToString: a Spanish
-# culture whose decimal separator is '.' and whose dates are dd/MM/yyyy (es-MX).
 unset LC_ALL
-export MONO_IOMAP=all LANG=es_MX.UTF-8 DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
+export LANG=C.UTF-8 DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
 PKGS="mono-complete ca-certificates-mono xvfb xauth postgresql python3-aiosmtpd openssl"
 if ! dpkg -s $PKGS >/dev/null 2>&1; then
   apt-get update -qq
@@ -16,10 +14,16 @@ if ! dpkg -s $PKGS >/dev/null 2>&1; then
 fi
 PGVER=$(ls /usr/lib/postgresql | sort -n | tail -1)
 pg_lsclusters -h | grep -q "^$PGVER main" || pg_createcluster "$PGVER" main >/dev/null
+# The program connects to 127.0.0.1: listen there, whether or not /etc/hosts names localhost.
+pg_conftool "$PGVER" main set listen_addresses 127.0.0.1
 pg_ctlcluster "$PGVER" main start 2>/dev/null || true
-until pg_isready -q -h 127.0.0.1; do sleep 1; done
+for i in $(seq 60); do pg_isready -q -h 127.0.0.1 && break; sleep 1; done
+pg_isready -h 127.0.0.1 || { tail -5 "/var/log/postgresql/postgresql-$PGVER-main.log"; exit 1; }
 bash "$ROOT/db/load.sh" "$DB"
 (exec 3<>/dev/tcp/127.0.0.1/25) 2>/dev/null || bash "$ROOT/stubs/smtp/start.sh" /tmp/prilator-mail
+# The code keeps Windows paths (MONO_IOMAP) and writes numbers into SQL with ToString: a Spanish
+# culture whose decimal separator is '.' and whose dates are dd/MM/yyyy (es-MX).
+export MONO_IOMAP=all LANG=es_MX.UTF-8
 dotnet build "$ROOT/src/PrilaTor.vbproj" -c Release -v q -nologo
 # reportes.exe is started as c:\PrilaTor\reportes.exe: Mono looks for /PrilaTor/reportes.exe.
 dotnet build "$ROOT/stubs/reportes/reportes.vbproj" -c Release -v q -nologo -o /PrilaTor
