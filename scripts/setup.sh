@@ -15,7 +15,7 @@ fi
 PGVER=$(ls /usr/lib/postgresql | sort -n | tail -1)
 pg_lsclusters -h | grep -q "^$PGVER main" || pg_createcluster "$PGVER" main >/dev/null
 # The program connects to 127.0.0.1: listen there, whether or not /etc/hosts names localhost.
-pg_conftool "$PGVER" main set listen_addresses 127.0.0.1
+echo "listen_addresses = '127.0.0.1'" > "/etc/postgresql/$PGVER/main/conf.d/prilator.conf"
 pg_ctlcluster "$PGVER" main start 2>/dev/null || true
 for i in $(seq 60); do pg_isready -q -h 127.0.0.1 && break; sleep 1; done
 pg_isready -h 127.0.0.1 || { tail -5 "/var/log/postgresql/postgresql-$PGVER-main.log"; exit 1; }
