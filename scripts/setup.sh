@@ -16,7 +16,11 @@ PGVER=$(ls /usr/lib/postgresql | sort -n | tail -1)
 pg_lsclusters -h | grep -q "^$PGVER main" || pg_createcluster "$PGVER" main >/dev/null
 # The program connects to 127.0.0.1: listen there, whether or not /etc/hosts names localhost.
 echo "listen_addresses = '127.0.0.1'" > "/etc/postgresql/$PGVER/main/conf.d/prilator.conf"
-pg_ctlcluster "$PGVER" main start 2>/dev/null || true
+# A postmaster ended with the session leaves its socket's lock file, which stops the next start.
+if ! pg_lsclusters -h | grep -q "^$PGVER main [0-9]* online"; then
+  rm -f /var/run/postgresql/.s.PGSQL.*.lock
+  pg_ctlcluster "$PGVER" main start || true
+fi
 for i in $(seq 60); do pg_isready -q -h 127.0.0.1 && break; sleep 1; done
 pg_isready -h 127.0.0.1 || { tail -5 "/var/log/postgresql/postgresql-$PGVER-main.log"; exit 1; }
 bash "$ROOT/db/load.sh" "$DB"
