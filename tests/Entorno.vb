@@ -65,6 +65,14 @@ Public Module Entorno
         Dialogos.Add(New KeyValuePair(Of String, Action(Of Form))(sNombre, accion))
     End Sub
 
+    ''' <summary>El diálogo de búsqueda sNombre, cuando se abra: escribe sTexto en TxtBuscaPor y Aceptar.</summary>
+    Public Sub AlBuscar(sNombre As String, sTexto As String)
+        AlAbrir(sNombre, Sub(f)
+                             Ctl(Of TextBox)(f, "TxtBuscaPor").Text = sTexto
+                             Ctl(Of Button)(f, "CmdAceptar").PerformClick()
+                         End Sub)
+    End Sub
+
     Private Sub Vigila()
         If Reloj IsNot Nothing Then Exit Sub
         Reloj = New Timer With {.Interval = 100}

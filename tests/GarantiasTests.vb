@@ -64,10 +64,7 @@ Public Class GarantiasTests
         Dim frm = CType(AbreMenu("09.003.001"), Gr_Frm_Ingreso_Garantias)
 
         ' Nueva, desde el contrato de una obra sin garantía.
-        AlAbrir("Ob_Frm_Ingreso_Obras_Buscar", Sub(f)
-                                                   CType(f, Ob_Frm_Ingreso_Obras_Buscar).TxtBuscaPor.Text = sNombre
-                                                   CType(f, Ob_Frm_Ingreso_Obras_Buscar).CmdAceptar.PerformClick()
-                                               End Sub)
+        AlBuscar("Ob_Frm_Ingreso_Obras_Buscar", sNombre)
         frm.CmdNuevo.PerformClick()
         Dim nGrn1 = CDec(Val(frm.TxtGrnId.Text))
         Assert.True(nGrn1 > 0)
@@ -109,17 +106,11 @@ Public Class GarantiasTests
 
         ' Otra, sin obra.
         Responde(DialogResult.No)
-        AlAbrir("SiFrmCiuBuscar", Sub(f)
-                                      CType(f, SiFrmCiuBuscar).TxtBuscaPor.Text = sNombre
-                                      CType(f, SiFrmCiuBuscar).CmdAceptar.PerformClick()
-                                  End Sub)
+        AlBuscar("SiFrmCiuBuscar", sNombre)
         frm.CmdNuevo.PerformClick()
         frm.TxtGrnNumero.Text = "G2-" & u
         frm.BtnBuscarCiu.PerformClick()
-        AlAbrir("SiFrmBuscarCatalogo", Sub(f)
-                                           CType(f, SiFrmBuscarCatalogo).TxtBuscaPor.Text = "EMISOR " & u
-                                           CType(f, SiFrmBuscarCatalogo).CmdAceptar.PerformClick()
-                                       End Sub)
+        AlBuscar("SiFrmBuscarCatalogo", "EMISOR " & u)
         frm.BtnNomEmisor.PerformClick()
         Assert.Equal("EMISOR " & u, frm.TxtNomEmisor.Text)
         frm.TxtGrdValor.Text = "5000"
@@ -205,10 +196,7 @@ Public Class GarantiasTests
 
         ' Filtrada por el emisor de la primera: solo ella, con el nombre de su emisor.
         frm.ChkFiltrarEmisor.Checked = True
-        AlAbrir("SiFrmBuscarCatalogo", Sub(f)
-                                           CType(f, SiFrmBuscarCatalogo).TxtBuscaPor.Text = "EMISOR C1-" & u
-                                           CType(f, SiFrmBuscarCatalogo).CmdAceptar.PerformClick()
-                                       End Sub)
+        AlBuscar("SiFrmBuscarCatalogo", "EMISOR C1-" & u)
         frm.BtnFiltrarEmisor.PerformClick()
         Assert.Equal("EMISOR C1-" & u, frm.TxtFiltrarNomEmisor.Text)
         Assert.Equal({"EMISOR C1-" & u}, frm.Grid1.Rows.Cast(Of DataGridViewRow).Select(Function(x) x.DataBoundItem("emisor").ToString.Trim))

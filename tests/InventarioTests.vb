@@ -49,15 +49,9 @@ Public Class InventarioTests
         Dim frm = CType(AbreMenu("03.003.002"), IA_Frm_Ingreso_Bodega)
 
         frm.CmdNuevo.PerformClick()
-        AlAbrir("SiFrmBuscarCatalogo", Sub(f)
-                                           CType(f, SiFrmBuscarCatalogo).TxtBuscaPor.Text = sNombreBod
-                                           CType(f, SiFrmBuscarCatalogo).CmdAceptar.PerformClick()
-                                       End Sub)
+        AlBuscar("SiFrmBuscarCatalogo", sNombreBod)
         frm.BtnBuscaBodega.PerformClick()
-        AlAbrir("SiFrmCiuBuscar", Sub(f)
-                                      CType(f, SiFrmCiuBuscar).TxtBuscaPor.Text = sProv
-                                      CType(f, SiFrmCiuBuscar).CmdAceptar.PerformClick()
-                                  End Sub)
+        AlBuscar("SiFrmCiuBuscar", sProv)
         frm.BtnBuscarCiu.PerformClick()
         frm.TxtFactura.Text = "F-" & u
         frm.TxtObserva.Text = "COMPRA " & u

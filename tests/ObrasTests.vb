@@ -10,10 +10,7 @@ Public Class ObrasTests
 
     ''' <summary>Una obra creada como la crea 08.003.001 (Nuevo: se graba al contestar Sí).</summary>
     Private Shared Function NuevaObra(frm As Ob_Frm_Ingreso_Obras, sNumero As String, sNombre As String, nValor As Double) As Double
-        AlAbrir("SiFrmCiuBuscar", Sub(f)
-                                      CType(f, SiFrmCiuBuscar).TxtBuscaPor.Text = sNombre
-                                      CType(f, SiFrmCiuBuscar).CmdAceptar.PerformClick()
-                                  End Sub)
+        AlBuscar("SiFrmCiuBuscar", sNombre)
         frm.CmdNuevo.PerformClick()
         frm.TxtObrNumero.Text = sNumero
         frm.TxtCodigoProceso.Text = "PROC-" & sNumero
@@ -69,10 +66,7 @@ Public Class ObrasTests
         Assert.Equal(1L, Valor("select count(*) from siconsedocd d join siconsedocc c on c.cns_codemp = d.cns_codemp and c.cns_id = d.cns_id where c.cns_numero = @p0 and d.cnd_sig_tip = 'OB' and d.cnd_acu_tip = @p1 and d.cnd_modulo = 8", "CNS-" & u, CDec(nObr2)))
 
         ' Búsqueda: la obra 1, por el nombre del contratista.
-        AlAbrir("Ob_Frm_Ingreso_Obras_Buscar", Sub(f)
-                                                   CType(f, Ob_Frm_Ingreso_Obras_Buscar).TxtBuscaPor.Text = sNombre1
-                                                   CType(f, Ob_Frm_Ingreso_Obras_Buscar).CmdAceptar.PerformClick()
-                                               End Sub)
+        AlBuscar("Ob_Frm_Ingreso_Obras_Buscar", sNombre1)
         frm.CmdBuscar.PerformClick()
         Assert.Equal(nObr1.ToString, frm.TxtObrId.Text)
         Assert.Equal("OB1-" & u, frm.TxtObrNumero.Text.Trim)
@@ -117,10 +111,7 @@ Public Class ObrasTests
         Assert.False(frm.PnlDatos.Enabled)
         Assert.Equal("", frm.TxtObrId.Text)
 
-        AlAbrir("Ob_Frm_Ingreso_Obras_Buscar", Sub(f)
-                                                   CType(f, Ob_Frm_Ingreso_Obras_Buscar).TxtBuscaPor.Text = sNombre
-                                                   CType(f, Ob_Frm_Ingreso_Obras_Buscar).CmdAceptar.PerformClick()
-                                               End Sub)
+        AlBuscar("Ob_Frm_Ingreso_Obras_Buscar", sNombre)
         frm.CmdBuscar.PerformClick()
         Assert.Equal(nObr.ToString, frm.TxtObrId.Text)
         Assert.Equal("PL-" & u, frm.TxtObrNumero.Text)

@@ -52,10 +52,7 @@ Public Class RecaudacionTests
     End Function
 
     Private Shared Sub EligeCliente(sNombre As String)
-        AlAbrir("SiFrmCiuBuscar", Sub(f)
-                                      CType(f, SiFrmCiuBuscar).TxtBuscaPor.Text = sNombre
-                                      CType(f, SiFrmCiuBuscar).CmdAceptar.PerformClick()
-                                  End Sub)
+        AlBuscar("SiFrmCiuBuscar", sNombre)
     End Sub
 
     Private Shared Sub EligeRubro(nRbrId As Integer)

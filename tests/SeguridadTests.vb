@@ -51,10 +51,7 @@ Public Class SeguridadTests
             Escribe(frm.txtDescrip, "USUARIO DE H10")
             Assert.True(frm.CmdGrabar.Enabled)
             frm.ChkEmpleado.Checked = True
-            AlAbrir("SiFrmBuscarAdministrador", Sub(f)
-                                                    Ctl(Of TextBox)(f, "TxtBuscaPor").Text = "H10 EMPLEADO"
-                                                    Ctl(Of Button)(f, "CmdAceptar").PerformClick()
-                                                End Sub)
+            AlBuscar("SiFrmBuscarAdministrador", "H10 EMPLEADO")
             frm.BtnBuscarEmpleado.PerformClick()
             Assert.Equal("H10 DEPARTAMENTO", frm.TxtNombreDepart.Text)
             frm.CmdGrabar.PerformClick()
@@ -62,10 +59,7 @@ Public Class SeguridadTests
             Assert.Equal({Valor("select max(cod_usu) from usuarios"), 1D, sCed, True}, r.ItemArray)
             Assert.Equal(r(0), Valor("select vendedor from ciu where cedruc = @p0", sCed))
 
-            AlAbrir("Se_Frm_Buscar_Usuarios", Sub(f)
-                                                  Ctl(Of TextBox)(f, "TxtBuscaPor").Text = sNombre
-                                                  Ctl(Of Button)(f, "CmdAceptar").PerformClick()
-                                              End Sub)
+            AlBuscar("Se_Frm_Buscar_Usuarios", sNombre)
             frm.CmdBuscar.PerformClick()
             Assert.Equal("USUARIO DE H10", frm.txtDescrip.Text)
             frm.CmdEditar.PerformClick()
@@ -98,10 +92,7 @@ Public Class SeguridadTests
         frm.Show()
         Try
             Dim Elige = Sub(sNombre As String)
-                            AlAbrir("Se_Frm_Buscar_Usuarios", Sub(f)
-                                                                  Ctl(Of TextBox)(f, "TxtBuscaPor").Text = sNombre
-                                                                  Ctl(Of Button)(f, "CmdAceptar").PerformClick()
-                                                              End Sub)
+                            AlBuscar("Se_Frm_Buscar_Usuarios", sNombre)
                         End Sub
             Elige("H10R" & sSufijo)
             frm.BtnBuscarUsuario.PerformClick()

@@ -148,10 +148,7 @@ Public Class SistemaTests
             Assert.Equal(sCed1, frm.TxtCedRuc.Text)
             frm.CmbGrupos.Text = "CLIENTES"
             frm.TxtDescrip.Text = "H10 CLIENTE UNO"
-            AlAbrir("SiFrmBuscarCatalogo", Sub(f)
-                                               Ctl(Of TextBox)(f, "TxtBuscaPor").Text = "BANCO H10"
-                                               Ctl(Of Button)(f, "CmdAceptar").PerformClick()
-                                           End Sub)
+            AlBuscar("SiFrmBuscarCatalogo", "BANCO H10")
             frm.TabControl1.SelectedTab = frm.TabPage2
             frm.CmdBuscaCatalogo.PerformClick()
             Dim sBanco As String = frm.TxtBanco.Text
@@ -175,10 +172,7 @@ Public Class SistemaTests
             frm.CmdGrabar.PerformClick()
             Assert.Equal(1D, Valor("select b.codigo - a.codigo from ciu a, ciu b where a.cedruc = @p0 and b.cedruc = @p1", sCed1, sCed2))
 
-            AlAbrir("SiFrmCiuBuscar", Sub(f)
-                                          Ctl(Of TextBox)(f, "TxtBuscaPor").Text = "H10 CLIENTE"
-                                          Ctl(Of Button)(f, "CmdAceptar").PerformClick()
-                                      End Sub)
+            AlBuscar("SiFrmCiuBuscar", "H10 CLIENTE")
             frm.CmdBuscar.PerformClick()
             Assert.Equal("H10 CLIENTE UNO", frm.TxtDescrip.Text)
             frm.CmdEditar.PerformClick()
