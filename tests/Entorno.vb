@@ -73,6 +73,14 @@ Public Module Entorno
                          End Sub)
     End Sub
 
+    ''' <summary>El diálogo sNombre, cuando se abra: elige en Grid1 la fila con ese valor y Aceptar.</summary>
+    Public Sub AlElegir(sNombre As String, sColumna As String, sValor As String)
+        AlAbrir(sNombre, Sub(f)
+                             EligeFila(Ctl(Of DataGridView)(f, "Grid1"), sColumna, sValor)
+                             Ctl(Of Button)(f, "CmdAceptar").PerformClick()
+                         End Sub)
+    End Sub
+
     Private Sub Vigila()
         If Reloj IsNot Nothing Then Exit Sub
         Reloj = New Timer With {.Interval = 100}

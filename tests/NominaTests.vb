@@ -83,32 +83,20 @@ Public Class NominaTests
 
         ' Cambio de cargo: ALVAREZ pasa al cargo vacante 1313.
         g.CurrentCell = g.Rows(Fila(g, 1311)).Cells("cedula")
-        AlAbrir("TH_Frm_Ingreso_Distributivo_Cargos", Sub(f)
-                                                            Dim d = CType(f, TH_Frm_Ingreso_Distributivo_Cargos)
-                                                            EligeFila(d.Grid1, "crg_id", "1313")
-                                                            d.CmdAceptar.PerformClick()
-                                                        End Sub)
+        AlElegir("TH_Frm_Ingreso_Distributivo_Cargos", "crg_id", "1313")
         frm.BtnCambiarCargo.PerformClick()
         Assert.Equal("9913100001", Valor("select trim(cedruc) from ro_distributivo where codigo_dist = @p0 and crg_id = 1313", nCodigo))
         Assert.Equal("", Valor("select trim(cedruc) from ro_distributivo where codigo_dist = @p0 and crg_id = 1311", nCodigo))
 
         ' Cambio de unidad del cargo 1312.
         g.CurrentCell = g.Rows(Fila(g, 1312)).Cells("cedula")
-        AlAbrir("TH_Frm_Buscar_Unidad_Gestion", Sub(f)
-                                                      Dim d = CType(f, TH_Frm_Buscar_Unidad_Gestion)
-                                                      EligeFila(d.Grid1, "cuenta", "H131.02")
-                                                      d.CmdAceptar.PerformClick()
-                                                  End Sub)
+        AlElegir("TH_Frm_Buscar_Unidad_Gestion", "cuenta", "H131.02")
         frm.BtnCambiaUnidad.PerformClick()
         Assert.Equal("H131.02", Valor("select trim(departamento) from ro_distributivo where codigo_dist = @p0 and crg_id = 1312", nCodigo))
 
         ' Un cargo creado después del proceso se ingresa aparte.
         Ejecuta("insert into rocargos (codemp, crg_id, nombre, departamento, sueldo, sueldoiess, regimen) values ('0004', 1314, 'CARGO 131-4', 'H131.01', 1200, 1200, 131)")
-        AlAbrir("TH_Frm_Buscar_Cargos", Sub(f)
-                                              Dim d = CType(f, TH_Frm_Buscar_Cargos)
-                                              EligeFila(d.Grid1, "crg_id", "1314")
-                                              d.CmdAceptar.PerformClick()
-                                          End Sub)
+        AlElegir("TH_Frm_Buscar_Cargos", "crg_id", "1314")
         frm.BtnIngresarCargo.PerformClick()
         Assert.Equal(14400D, CDec(Valor("select remunera_anual from ro_distributivo where codigo_dist = @p0 and crg_id = 1314", nCodigo)))
 
@@ -150,11 +138,7 @@ Public Class NominaTests
     End Sub
 
     Private Sub BuscaDistributivo(frm As TH_Frm_Ingreso_Distributivo, btn As Button, nCodigo As Integer)
-        AlAbrir("TH_Frm_Ingreso_Distributivo_Buscar", Sub(f)
-                                                            Dim d = CType(f, TH_Frm_Ingreso_Distributivo_Buscar)
-                                                            EligeFila(d.Grid1, "codigo_dist", nCodigo.ToString)
-                                                            d.CmdAceptar.PerformClick()
-                                                        End Sub)
+        AlElegir("TH_Frm_Ingreso_Distributivo_Buscar", "codigo_dist", nCodigo.ToString)
         btn.PerformClick()
         Assert.Equal(nCodigo.ToString, frm.Txtcodigo_dist.Text)
     End Sub
@@ -171,11 +155,7 @@ Public Class NominaTests
         Dim nCodigo = NuevoDistributivo(tthh)
         Dim g = tthh.GridView1
         g.CurrentCell = g.Rows(Fila(g, 1321)).Cells("cedula")
-        AlAbrir("TH_Frm_Ingreso_Distributivo_Cargos", Sub(f)
-                                                            Dim d = CType(f, TH_Frm_Ingreso_Distributivo_Cargos)
-                                                            EligeFila(d.Grid1, "crg_id", "1323")
-                                                            d.CmdAceptar.PerformClick()
-                                                        End Sub)
+        AlElegir("TH_Frm_Ingreso_Distributivo_Cargos", "crg_id", "1323")
         tthh.BtnCambiarCargo.PerformClick()
         tthh.CmdGrabar.PerformClick()
         tthh.BtnCerrarDistributivo.PerformClick()

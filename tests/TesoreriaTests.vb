@@ -298,11 +298,7 @@ Public Class TesoreriaTests
         Assert.Contains(" NO REGISTRA DEUDA ", Valor("select crt_texto from cocert_tesoreria where crt_codemp = '0004' and crt_id = @p0", nId2).ToString)
         Assert.Equal(CDec(Par("prm_secuen")) + 2, CDec(Valor("select prm_secuen from cocert_tesoreria_param where prm_anio = @p0", vgAnio)))
 
-        AlAbrir("Te_Frm_Certificado_No_Adeudar_Buscar", Sub(f)
-                                                              Dim d = CType(f, Te_Frm_Certificado_No_Adeudar_Buscar)
-                                                              EligeFila(d.Grid1, "crt_id", nId.ToString)
-                                                              d.CmdAceptar.PerformClick()
-                                                          End Sub)
+        AlElegir("Te_Frm_Certificado_No_Adeudar_Buscar", "crt_id", nId.ToString)
         frm.CmdBuscar.PerformClick()
         Assert.Equal(nId.ToString, frm.Txtcrt_id.Text)
         Assert.Equal("DEUDOR 162", frm.TxtNombreCiu.Text.Trim)
