@@ -367,20 +367,16 @@ Partial Class Ob_Frm_Ingreso_Planillas
         '
         Me.Txtpln_valor_iva.Location = New System.Drawing.Point(475, 52)
         Me.Txtpln_valor_iva.Name = "Txtpln_valor_iva"
-        Me.Txtpln_valor_iva.ReadOnly = True
         Me.Txtpln_valor_iva.Size = New System.Drawing.Size(110, 20)
         Me.Txtpln_valor_iva.TabIndex = 14
-        Me.Txtpln_valor_iva.TabStop = False
         Me.Txtpln_valor_iva.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'Txtpln_valor_total_planilla
         '
         Me.Txtpln_valor_total_planilla.Location = New System.Drawing.Point(475, 75)
         Me.Txtpln_valor_total_planilla.Name = "Txtpln_valor_total_planilla"
-        Me.Txtpln_valor_total_planilla.ReadOnly = True
         Me.Txtpln_valor_total_planilla.Size = New System.Drawing.Size(110, 20)
         Me.Txtpln_valor_total_planilla.TabIndex = 15
-        Me.Txtpln_valor_total_planilla.TabStop = False
         Me.Txtpln_valor_total_planilla.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'Txtpln_anticipo_devengado
@@ -443,10 +439,8 @@ Partial Class Ob_Frm_Ingreso_Planillas
         '
         Me.Txtpln_iva_pagado.Location = New System.Drawing.Point(745, 29)
         Me.Txtpln_iva_pagado.Name = "Txtpln_iva_pagado"
-        Me.Txtpln_iva_pagado.ReadOnly = True
         Me.Txtpln_iva_pagado.Size = New System.Drawing.Size(110, 20)
         Me.Txtpln_iva_pagado.TabIndex = 23
-        Me.Txtpln_iva_pagado.TabStop = False
         Me.Txtpln_iva_pagado.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'Txtpln_amortizacion
@@ -469,10 +463,8 @@ Partial Class Ob_Frm_Ingreso_Planillas
         '
         Me.Txtpln_imp_renta.Location = New System.Drawing.Point(745, 98)
         Me.Txtpln_imp_renta.Name = "Txtpln_imp_renta"
-        Me.Txtpln_imp_renta.ReadOnly = True
         Me.Txtpln_imp_renta.Size = New System.Drawing.Size(110, 20)
         Me.Txtpln_imp_renta.TabIndex = 26
-        Me.Txtpln_imp_renta.TabStop = False
         Me.Txtpln_imp_renta.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'Txtpln_tasa_servicios

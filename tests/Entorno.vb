@@ -185,6 +185,21 @@ Public Module Entorno
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' El usuario llega a la caja con Tab desde la anterior, que selecciona lo que tiene, y teclea
+    ''' el texto: cada tecla llega a la caja como el mensaje WM_CHAR que Windows le envía.
+    ''' </summary>
+    Public Sub Teclea(txt As TextBox, sTexto As String)
+        Dim f = txt.FindForm
+        f.SelectNextControl(txt, False, True, True, True)
+        f.SelectNextControl(f.ActiveControl, True, True, True, True)
+        Assert.Same(txt, f.ActiveControl)
+        txt.SelectAll()
+        For Each c In sTexto
+            GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(txt, {Message.Create(txt.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+        Next
+    End Sub
+
     ''' <summary>El usuario pone el cursor en la fila cuya columna tiene ese valor.</summary>
     Public Sub EligeFila(g As DataGridView, sColumna As String, sValor As String)
         For Each r As DataGridViewRow In g.Rows

@@ -124,12 +124,15 @@ Public Class ObrasTests
         Next
         Assert.Equal(2, frm.Grid1.Rows.Count)
 
-        ' Editar la primera: 2000, con el IVA y el total que el usuario escribe.
+        ' Editar la primera: 2000, con el IVA, el total, el IVA pagado y el impuesto a la renta
+        ' que el usuario teclea.
         frm.Grid1.CurrentCell = frm.Grid1.Rows(0).Cells(0)
         frm.CmdEditar.PerformClick()
         frm.Txtpln_valor_planilla.Text = "2000"
-        frm.Txtpln_valor_iva.Text = "300"
-        frm.Txtpln_valor_total_planilla.Text = "2300"
+        Teclea(frm.Txtpln_valor_iva, "300")
+        Teclea(frm.Txtpln_valor_total_planilla, "2300")
+        Teclea(frm.Txtpln_iva_pagado, "210")
+        Teclea(frm.Txtpln_imp_renta, "40")
         frm.CmdGrabar.PerformClick()
         ' Eliminar la segunda.
         frm.Grid1.CurrentCell = frm.Grid1.Rows(1).Cells(0)
@@ -142,6 +145,8 @@ Public Class ObrasTests
         Assert.Equal(15D, CDec(t.Rows(0)("pln_porcentaje_iva")))
         Assert.Equal(300D, CDec(t.Rows(0)("pln_valor_iva")))
         Assert.Equal(2300D, CDec(t.Rows(0)("pln_valor_total_planilla")))
+        Assert.Equal(210D, CDec(t.Rows(0)("pln_iva_pagado")))
+        Assert.Equal(40D, CDec(t.Rows(0)("pln_imp_renta")))
         Assert.Equal(1, frm.Grid1.Rows.Count)
         frm.Close()
     End Sub
