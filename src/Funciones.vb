@@ -363,7 +363,6 @@ Module Funciones
         msg.Host = "mail.empresa.example"
         msg.Port = 25
         msg.EnableSsl = True
-        sTo = "notificaciones@empresa.example"
         correo.To.Add(sTo)
         correo.From = New System.Net.Mail.MailAddress(sCorreoOrigen, sDescripOrigen, System.Text.Encoding.UTF8)
         correo.Subject = sSubject

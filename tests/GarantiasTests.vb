@@ -293,9 +293,9 @@ Public Class GarantiasTests
         Entorno.Inicia()
         Dim u = Now.Ticks.ToString.Substring(8)
         Dim sNombre = "CONTRATISTA CORREO " & u
-        Dim sCed = ObrasTests.Contratista(sNombre, "contratista" & u & "@empresa.example")
-        Dim nGrn1 = GarantiaGrabada(sCed, "E1-" & u, 2000)
-        Dim nGrn2 = GarantiaGrabada(sCed, "E2-" & u, 3000)
+        ' Dos contratistas, cada uno con su correo: cada notificación va al suyo.
+        Dim nGrn1 = GarantiaGrabada(ObrasTests.Contratista(sNombre & " A", "uno" & u & "@empresa.example"), "E1-" & u, 2000)
+        Dim nGrn2 = GarantiaGrabada(ObrasTests.Contratista(sNombre & " B", "dos" & u & "@empresa.example"), "E2-" & u, 3000)
         Dim dDesde = Now.AddSeconds(-1)
 
         ' Un usuario sin correo de salida no puede enviar.
@@ -317,12 +317,13 @@ Public Class GarantiasTests
         frm.TxtMensaje.Text = "Adjuntamos la notificacion."
         frm.CmdAceptar.PerformClick()
 
-        For Each nGrn In {nGrn1, nGrn2}
-            Dim sArchivo = "Notificacion_Garantia_" & nGrn & ".pdf"
-            Assert.Equal(sArchivo, Valor("select grn_nro_oficio_file from grgaran where grn_id = @p0", nGrn).ToString.Trim)
+        For Each p In {Tuple.Create(nGrn1, "uno"), Tuple.Create(nGrn2, "dos")}
+            Dim sArchivo = "Notificacion_Garantia_" & p.Item1 & ".pdf"
+            Assert.Equal(sArchivo, Valor("select grn_nro_oficio_file from grgaran where grn_id = @p0", p.Item1).ToString.Trim)
             Assert.True(IO.File.Exists("Garantias/Notificaciones/" & sArchivo))
-            Dim nCorreos = IO.Directory.GetFiles("/tmp/prilator-mail/new").Where(Function(x) IO.File.GetLastWriteTime(x) >= dDesde).Count(Function(x) IO.File.ReadAllText(x).Contains("name=" & sArchivo) And IO.File.ReadAllText(x).Contains(u))
-            Assert.Equal(1, nCorreos)
+            Dim aCorreos = IO.Directory.GetFiles("/tmp/prilator-mail/new").Where(Function(x) IO.File.GetLastWriteTime(x) >= dDesde).Select(Function(x) IO.File.ReadAllText(x)).Where(Function(x) x.Contains("name=" & sArchivo) And x.Contains(u)).ToList
+            Assert.Equal(1, aCorreos.Count)
+            Assert.Matches("(?m)^To: " & p.Item2 & u & "@empresa\.example\r?$", aCorreos(0))
         Next
         Assert.Equal(2, MensajesVistos.Where(Function(x) x = "Mensaje enviado correctamente").Count)
         Assert.Equal(0, frm.Grid1.Rows.Count)
