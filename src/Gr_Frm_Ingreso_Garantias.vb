@@ -403,8 +403,9 @@ Public Class Gr_Frm_Ingreso_Garantias
             RsAdd.Rows.Add()
             RsAdd.Rows(0)("grn_codemp") = vgEmpresa
             RsAdd.Rows(0)("grn_id") = nGrn_id
-            RsAdd.Rows(0)("grn_fecha_ing") = Me.TxtFechaRegistro.Text
+            RsAdd.Rows(0)("grn_fecha_ing") = RetornaFechaServer(2)
             Call Insertar(RsAdd, "grgaran")
+            Me.TxtGrnId.Text = nGrn_id
         End If
 
         RsAdd.Rows(0)("grn_numero") = Me.TxtGrnNumero.Text

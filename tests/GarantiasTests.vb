@@ -127,6 +127,20 @@ Public Class GarantiasTests
         Assert.Equal(0D, CDec(r("obr_id")))
         ' Se guarda el código propio del emisor (cedruc), con el que lo unen la forma y las listas.
         Assert.Equal(CDec("9" & nEmisor), CDec(r("grn_emisor")))
+        ' Editar y grabar otra vez la recién grabada la actualiza: no se crea otra.
+        frm.CmdEditar.PerformClick()
+        frm.TxtGrnDetalle.Text = "EDITADA " & u
+        frm.CmdGrabar.PerformClick()
+        Assert.Equal({"EDITADA " & u}, Consulta("select grn_detalle from grgaran where grn_numero = @p0", "G2-" & u).Rows.Cast(Of DataRow).Select(Function(x) x(0).ToString.Trim))
+        ' Reportes de garantías la lista por su fecha de ingreso, hoy, como a la de la obra.
+        Dim c = CType(AbreMenu("09.004.001"), Gr_Frm_Consulta_Garantias)
+        c.ChkPorFechas.Checked = True
+        c.RbtPorfechas4.Checked = True
+        c.DttDesde.Value = Today
+        c.DttHasta.Value = Today
+        c.TxtBuscaPor.Text = sNombre
+        Assert.Equal({"G1-" & u, "G2-" & u}, c.Grid1.Rows.Cast(Of DataGridViewRow).Select(Function(x) x.DataBoundItem("grn_numero").ToString.Trim).OrderBy(Function(x) x))
+        c.Close()
 
         ' Buscar la primera (la segunda también está en la lista) e imprimirla.
         Dim bListada As Boolean
