@@ -236,6 +236,7 @@ Public Class Te_Frm_Certificado_No_Adeudar
     Txtcedruc_tesorero.Text = Nvl(RsTmp.Rows(0)("cedruc_tesorero"), 0) 'Foranea
     Txtcrt_nro_dias.Text = Nvl(RsTmp.Rows(0)("crt_nro_dias"), 0)
     Txtcrt_costo.Text = Val(RsTmp.Rows(0)("crt_costo"))
+    TxtTieneSaldo.Text = Val(RsTmp.Rows(0)("crt_saldo"))
     TxtEstado.Text = Val(RsTmp.Rows(0)("crt_estado"))
 
     If RsTmp.Rows(0)("crt_texto").ToString.Trim.Length > 0 Then

@@ -302,6 +302,10 @@ Public Class TesoreriaTests
         frm.CmdBuscar.PerformClick()
         Assert.Equal(nId.ToString, frm.Txtcrt_id.Text)
         Assert.Equal("DEUDOR 162", frm.TxtNombreCiu.Text.Trim)
+        ' Editar y grabar la reabierta guarda su deuda, no la del certificado mostrado antes.
+        frm.CmdEditar.PerformClick()
+        frm.CmdGrabar.PerformClick()
+        Assert.Equal(87.4D, CDec(Valor("select crt_saldo from cocert_tesoreria where crt_codemp = '0004' and crt_id = @p0", nId)))
         frm.Close()
     End Sub
 
