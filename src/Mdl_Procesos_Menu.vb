@@ -59,7 +59,7 @@ Module Mdl_Procesos_Menu
         CrearMenuPrinicipal(Codigo & ".004", Codigo, "Tipos de Comprobantes", Sistema, "Si_Frm_Tipos_Comprobantes", 3)
         CrearMenuPrinicipal(Codigo & ".005", Codigo, "Tablas Generales", Sistema, "SiFrmTablasGenerales", 3)
         CrearMenuPrinicipal(Codigo & ".006", Codigo, "Definir Ctas. pasan a Tesorería", Sistema, "CoFrmCtasPasanTesoreria", 3)
-        CrearMenuPrinicipal(Codigo & ".007", Codigo, "Tipos de Comprobantes", Sistema, "SiFrmTiposComprobantes", 3)
+        CrearMenuPrinicipal(Codigo & ".007", Codigo, "Cambio de Secuencia de Comprobantes", Sistema, "SiFrmTiposComprobantes", 3)
 
         Codigo = Modulo & ".002"
         CrearMenuPrinicipal(Codigo, Modulo, "Catálogos", Sistema, "", 2)

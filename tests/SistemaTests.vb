@@ -273,7 +273,7 @@ Public Class SistemaTests
         Ejecuta("insert into cotipcom (codemp, anio, sistema, sig_tip, des_tip, acu_tip) values ('0004', @p0, 1, 'H1', 'H10 PRUEBA', 5)", CDec(vgAnio))
         ' 01.001.004 es el de Contabilidad (Si_Frm_Tipos_Comprobantes); el cambio de secuencia con histórico tiene su propia opción.
         CType(AbreMenu("01.001.004"), Si_Frm_Tipos_Comprobantes).Close()
-        Assert.Equal("Tipos de Comprobantes", Valor("select trim(opcion) from si_menus where codigo = '01.001.007'"))
+        Assert.Equal("Cambio de Secuencia de Comprobantes", Valor("select trim(opcion) from si_menus where codigo = '01.001.007'"))
         Dim frm = CType(AbreMenu("01.001.007"), SiFrmTiposComprobantes)
         Try
             Assert.True(frm.Grid1.Rows.Count > 2)
