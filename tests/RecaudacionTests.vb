@@ -466,14 +466,15 @@ Public Class RecaudacionTests
         Dim sPlaca = NuevoVehiculo(30)
         Dim nConIva = NuevoRubro("PERMISO " & u, 20, 1)
         Dim nPlaca = NuevoRubro("RODAJE " & u, 0, 0, nPidePlaca:=1)
-        ' Caja cerrada el 1 de diciembre.
-        Ejecuta("insert into recuadrecaja (ccj_codemp, cod_usu, ccj_fecha, ccj_estado) values ('0004', 2, @p0, 3) on conflict do nothing", vgAnio & "-12-01")
+        ' Caja cerrada el 1 de diciembre (el 2 si la prueba corre el 1).
+        Dim dCerrada = New Date(vgAnio, 12, If(Today = New Date(vgAnio, 12, 1), 2, 1))
+        Ejecuta("insert into recuadrecaja (ccj_codemp, cod_usu, ccj_fecha, ccj_estado) values ('0004', 2, @p0, 3) on conflict do nothing", FormatoFecha(dCerrada))
         Dim frm = CType(AbreMenu("07.003.001"), Re_Frm_Facturar)
         EligePlaca(sPlaca)
         Dim nId = NuevaFactura(frm, sCliente, nConIva, nPlaca)
 
         frm.CmdEditar.PerformClick()
-        frm.Dttrcd_fecha.Value = New Date(vgAnio, 12, 1)
+        frm.Dttrcd_fecha.Value = dCerrada
         frm.CmdGrabar.PerformClick()
         frm.CmdAprobar.PerformClick()
         Assert.Equal("Caja Cerrada, no puede Aprobar", MensajesVistos.Last)
