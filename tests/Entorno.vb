@@ -196,7 +196,7 @@ Public Module Entorno
         Assert.Same(txt, f.ActiveControl)
         txt.SelectAll()
         For Each c In sTexto
-            GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(txt, {Message.Create(txt.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+            Llama(txt, "WndProc", Message.Create(txt.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero))
         Next
     End Sub
 
