@@ -74,6 +74,9 @@ Public Class CoFrmCtasPasanTesoreria
 
     Private Sub Grid1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid1.CellContentClick
         Dim i As Integer
+        If e.RowIndex < 0 Then
+            Exit Sub
+        End If
         Dim Grid1SelectedIndex = Grid1.SelectedCells.Item(0).RowIndex
         If Grid1.Columns(e.ColumnIndex).Name.ToUpper = "CTAPASATESO" Then
             If Grid1.SelectedCells.Count = 0 Then
