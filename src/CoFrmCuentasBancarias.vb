@@ -66,10 +66,10 @@ Public Class CoFrmCuentasBancarias
     Private Sub Grid1_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.CellContentDoubleClick
         ' Users with vgEsUsuarioConsulta = 3 cannot change the default.
         If vgEsUsuarioConsulta = 3 Then Exit Sub
-        Dim Grid1SelectedIndex = Grid1.SelectedCells.Item(0).RowIndex
         If Grid1.SelectedCells.Count = 0 Then
             Exit Sub
         Else
+            Dim Grid1SelectedIndex = Grid1.SelectedCells.Item(0).RowIndex
             Dim cCta As String = Grid1.Rows(Grid1SelectedIndex).DataBoundItem("cuenta")
             ' Every flag for the company is cleared before one is set, so at most one default
             ' remains. If the chosen account has no cuentaco row, no account is left as default.
