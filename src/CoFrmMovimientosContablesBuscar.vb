@@ -1,5 +1,7 @@
 Public Class CoFrmMovimientosContablesBuscar
 
+    Private FechaIniAsignada As Boolean
+
     Private Sub CoFrmMovimientosContablesBuscar_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
 
         ' Activated fires each time the form regains focus, so the grid is queried again every
@@ -10,7 +12,10 @@ Public Class CoFrmMovimientosContablesBuscar
         Else
             'Caso contrario proviene de reportes de cuentas por cobrar
             If TxtCedulaBeneficiario.Text.Trim.Length > 0 Then
-                DtmIni.Value = Funciones.RetornaFechaReportes(1, 0)
+                If Not FechaIniAsignada Then
+                    DtmIni.Value = Funciones.RetornaFechaReportes(1, 0)
+                    FechaIniAsignada = True
+                End If
                 LblRuta.Visible = True
             End If
         End If
@@ -145,6 +150,7 @@ Public Class CoFrmMovimientosContablesBuscar
             Grid1.Visible = True
 
         Catch ex As Exception
+            Grid1.Visible = True
 
 
         End Try
