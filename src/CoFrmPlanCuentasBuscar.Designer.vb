@@ -120,8 +120,10 @@ Partial Class CoFrmPlanCuentasBuscar
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.ClientSize = New System.Drawing.Size(1066, 499)
+        Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.ChkSoloUltimoNivel)
         Me.Controls.Add(Me.TxtFiltro)
+        Me.Controls.Add(Me.TxtBuscarPartida)
         Me.Controls.Add(Me.TxtNroFila)
         Me.Controls.Add(Me.Grid1)
         Me.Name = "CoFrmPlanCuentasBuscar"
@@ -135,6 +137,8 @@ Partial Class CoFrmPlanCuentasBuscar
         Me.Controls.SetChildIndex(Me.TxtNroFila, 0)
         Me.Controls.SetChildIndex(Me.TxtFiltro, 0)
         Me.Controls.SetChildIndex(Me.ChkSoloUltimoNivel, 0)
+        Me.Controls.SetChildIndex(Me.TxtBuscarPartida, 0)
+        Me.Controls.SetChildIndex(Me.Label1, 0)
         Me.CntBuscaPor.ResumeLayout(False)
         Me.CntBuscaPor.PerformLayout()
         CType(Me.Grid1, System.ComponentModel.ISupportInitialize).EndInit()
