@@ -36,7 +36,7 @@ Public Class CoFrm_Busca_CP
              and a.sig_tip = 'CP'
              and a.estado = 3
              " & Filtro & "
-             order by a.sig_tip, a.acu_tip desc"
+             order by a.sig_tip, a.acu_tip desc" & Limite
 
             RsSql = RetornaTabla(cad)
             If RsSql.Rows.Count > 0 Then
