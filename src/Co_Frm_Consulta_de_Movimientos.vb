@@ -58,11 +58,12 @@ Public Class Co_Frm_Consulta_de_Movimientos
 
         Funciones.InitGrid(ObjGrid, vgHeader, 7, 0, 0, 0)
 
-        If ChkVerMasColumnas.Checked = False And ObjGrid.Rows.Count >= 8 Then VisualizaColumnas(False)
+        If ChkVerMasColumnas.Checked = False And ObjGrid.Columns.Count >= 14 Then VisualizaColumnas(False)
 
     End Sub
     Private Sub VisualizaColumnas(ByVal bValorTF As Boolean)
 
+        If Grid1.Columns.Count < 14 Then Exit Sub
         Grid1.Columns(8).Visible = bValorTF
         Grid1.Columns(9).Visible = bValorTF
         Grid1.Columns(10).Visible = bValorTF
@@ -102,7 +103,7 @@ Public Class Co_Frm_Consulta_de_Movimientos
             Dim cFiltroCP As String = ""
             If PnlCP.Visible = True Then
                 If RadioButton2.Checked = True Then cFiltroCP = " and (d.sig_tip is null or d.sig_tip = '' ) "
-                If RadioButton3.Checked = True Then cFiltroCP = " and (d.sig_tip is not null or d.sig_tip <> '' ) "
+                If RadioButton3.Checked = True Then cFiltroCP = " and (d.sig_tip is not null and d.sig_tip <> '' ) "
             End If
 
             Dim cadE As Object = "select a.sig_tip||' '||a.acu_tip as docum, cast(a.sig_tip1||'-'||a.acu_tip1 as character(30)) as num_com, " &
