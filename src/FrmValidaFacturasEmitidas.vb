@@ -86,8 +86,8 @@ Public Class FrmValidaFacturasEmitidas
 
         sTipoComprobante = RetornaPalabra(sLinea).ToString.ToUpper
 
-        ' A line whose first field is COMPROBANTE is the header and is not stored.
-        If sTipoComprobante = "COMPROBANTE" Then
+        ' A line whose first field is COMPROBANTE is the header; neither it nor a blank line is stored.
+        If sTipoComprobante = "COMPROBANTE" Or (sTipoComprobante = "" And sLinea.Trim = "") Then
             Return 0
         End If
 
@@ -199,6 +199,7 @@ Public Class FrmValidaFacturasEmitidas
         valor_sin_impuestos, iva, importe_total 
         from si_valida_datos_sri
         where tipo = 2
+        and cod_usu = " & vgCodUsu & "
         and anio = " & nAnio & "
         and mes  = " & vMes & " " & vFiltro & " " & vFiltro2 & " 
         order by 1"
