@@ -71,8 +71,8 @@ Public Class FrmValidaFacturasRecibidas
     Private Function LlenaTabla(sLinea As String, nNroRegistro As Decimal)
         Dim sRucEmisor As Object = RetornaPalabra(sLinea)
         ' The header line starts with the literal RUC_EMISOR. Returning 0 keeps the caller's
-        ' counter unchanged, so the first data line gets nro_registro 1.
-        If sRucEmisor = "RUC_EMISOR" Then
+        ' counter unchanged, so the first data line gets nro_registro 1. A blank line is skipped too.
+        If sRucEmisor = "RUC_EMISOR" Or (sRucEmisor = "" And sLinea.Trim = "") Then
             Return 0
         Else
             ' Year and month come from the selectors at load time, not from the file. Rows are
@@ -243,14 +243,21 @@ Public Class FrmValidaFacturasRecibidas
         Dim totRegErr As Integer = 0
         Dim cantidadError As Integer = 0
 
-        ' Clears the results for the whole period before the check. A row that is not re-checked
-        ' below keeps an empty errores.
-        cad = "update si_valida_datos_sri set errores = '' 
+        ' Clears the results of the rows shown in the grid before the check. Rows hidden by the
+        ' filters keep their stored errores.
+        Dim sRegs As String = ""
+        For Each r As DataGridViewRow In Grid1.Rows
+            sRegs &= "," & r.Cells("nro_registro").Value.ToString.Trim
+        Next
+        If sRegs <> "" Then
+            cad = "update si_valida_datos_sri set errores = '' 
                 where tipo = 1
                 and anio = " & Val(nAnio) & " 
                 and mes = " & Val(sMes) & " 
-                and cod_usu = " & vgCodUsu & " "
-        Call EjecutarCadena(cad, 0)
+                and cod_usu = " & vgCodUsu & " 
+                and nro_registro in (" & sRegs.Substring(1) & ") "
+            Call EjecutarCadena(cad, 0)
+        End If
 
         ' Only the rows currently in the grid are checked, after the name/RUC and status filters
         ' are applied.
@@ -552,9 +559,8 @@ Public Class FrmValidaFacturasRecibidas
 
     Private Sub Grid1_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.RowEnter
         Try
-            ' SelectedCells(0) throws when nothing is selected. The empty Catch then leaves the
-            ' button in its previous state.
-            Dim nRow As Integer = Grid1.SelectedCells(0).RowIndex
+            ' On any error the empty Catch leaves the button in its previous state.
+            Dim nRow As Integer = e.RowIndex
             If nRow < 0 Then
                 nRow = 0
             End If
