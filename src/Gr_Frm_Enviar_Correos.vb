@@ -3,6 +3,8 @@ Imports System.Net.Mail
 Public Class Gr_Frm_Enviar_Correos
     Inherits FrmClaseDialogo
 
+    Private SinCorreoSalida As Boolean = False
+
     Private Sub CmdAceptar_Click(sender As Object, e As EventArgs) Handles CmdAceptar.Click
 
         Dim CodCert As Integer = 0
@@ -112,9 +114,10 @@ Public Class Gr_Frm_Enviar_Correos
         LblMensaje.Visible = False
 
         ' An empty outgoing address disables Aceptar and shows the warning, and LlenaGrid checks
-        ' LblMensaje.Visible to keep it disabled.
+        ' SinCorreoSalida to keep it disabled.
         If CorreoSalida.Trim.Length = 0 Then
 
+            SinCorreoSalida = True
             CmdAceptar.Enabled = False
             LblMensaje.Visible = True
 
@@ -172,7 +175,7 @@ Public Class Gr_Frm_Enviar_Correos
             Grid1.DataSource = RsDet
             Call InitGrid(Grid1)
             ' Sending stays disabled when the user has no outgoing address, even if rows exist.
-            If LblMensaje.Visible = False Then CmdAceptar.Enabled = True
+            If SinCorreoSalida = False Then CmdAceptar.Enabled = True
 
             ' Column 5 is marca. It is opened for editing here, and the loop below locks it again
             ' on rows without an address.
