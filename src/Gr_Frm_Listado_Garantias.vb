@@ -131,6 +131,9 @@ Public Class Gr_Frm_Listado_Garantias
     End Sub
 
     Private Sub BtnDevolver_Click(sender As Object, e As EventArgs) Handles BtnDevolver.Click
+        If Me.Grid1.SelectedCells.Count = 0 Then
+            Exit Sub
+        End If
         Dim ind = Me.Grid1.SelectedCells(0).RowIndex
         If ind < 0 Then
             ind = 0
@@ -145,6 +148,9 @@ Public Class Gr_Frm_Listado_Garantias
     End Sub
 
     Private Sub BtnRenovar_Click(sender As Object, e As EventArgs) Handles BtnRenovar.Click
+        If Me.Grid1.SelectedCells.Count = 0 Then
+            Exit Sub
+        End If
         Dim ind = Me.Grid1.SelectedCells(0).RowIndex
         If ind < 0 Then
             ind = 0
