@@ -221,8 +221,8 @@ Public Class IA_Frm_Busqueda_IB
 
     Private Sub CmbEstado_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbEstado.SelectedIndexChanged
         Try
-            ' Any exception here, including from comparing SelectedValue, is swallowed and the
-            ' grid is not refreshed.
+            ' An exception from comparing SelectedValue is swallowed and the grid is not
+            ' refreshed. A failing refresh is reported to the user.
             If CmbEstado.SelectedValue >= 0 Then
                 Dim vlEstado = CmbEstado.SelectedValue
                 ChkVerAnulados.Visible = False
@@ -231,7 +231,11 @@ Public Class IA_Frm_Busqueda_IB
                 ChkVerAnulados.Visible = True
             End If
 
-            LlenaGrid()
+            Try
+                LlenaGrid()
+            Catch exGrid As Exception
+                Mensajes(exGrid.Message, 0)
+            End Try
 
         Catch ex As Exception
 
@@ -247,6 +251,7 @@ Public Class IA_Frm_Busqueda_IB
 
         ' Needs at least one selected cell. The caller reads the chosen acu_tip from Tag after the
         ' form closes.
+        If Grid1.SelectedCells.Count = 0 Then Exit Sub
         Dim vlFilas As Integer = Grid1.SelectedCells(0).RowIndex
         If vlFilas < 0 Then vlFilas = 0
         Tag = Val(Grid1.Rows(Val(vlFilas)).DataBoundItem("acu_tip"))
