@@ -76,7 +76,7 @@ Public Class In_Frm_Buscar_Item
                 End If
             Else
                 ' In this branch there is no stock filter, so the check box has no effect.
-                retornaSaldo = " (select saldo from saldo_act_in where anio = a.anio and cuenta = a.cuenta and bodega = " & Val(TxtCodBodega.Text) & ") "
+                retornaSaldo = " (select saldo from saldo_act_in where codemp = a.codemp and anio = a.anio and cuenta = a.cuenta and bodega = " & Val(TxtCodBodega.Text) & ") "
             End If
 
         End If
