@@ -111,9 +111,9 @@ Public Class In_Frm_Ingreso_Caduc
         End If
     End Sub
     Private Sub sumarCantidades()
-        ' The running sum is an Integer, so each step is rounded. For example, two lots of 1.5
-        ' show a total of 4.
-        Dim nsumCant As Integer
+        ' The running sum keeps fractional quantities. For example, two lots of 1.5 show a total
+        ' of 3.
+        Dim nsumCant As Double
         Dim vnlimite As Double
         nsumCant = 0
         If ChkIngresaActualiza.Checked = False Then
@@ -213,7 +213,7 @@ Public Class In_Frm_Ingreso_Caduc
             LlenaGrid()
             limpiaCantidades()
         Catch ex As Exception
-
+            Mensajes(ex.Message, 0)
         End Try
 
 
@@ -224,6 +224,7 @@ Public Class In_Frm_Ingreso_Caduc
         dtFecha.Value = Now
         FchElabora.Value = Now
         txtItemGrid.Text = ""
+        banUpGrid = False
         gridCaduc.Enabled = True
         cmdQuitar.Visible = False
     End Sub
