@@ -66,6 +66,7 @@ Module Mdl_EjeForm
 
                         frm1.ShowDialog()
                         frm1.Close()
+                        frm1.Dispose()
                     End If
                 End If
             Else
