@@ -65,7 +65,7 @@ Public Class Ob_Frm_Ingreso_Obras
 
     Private Sub CmdCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCancelar.Click
         Habilitar(False)
-        ConsultarDatos(TxtPk.Text)
+        ConsultarDatos(Val(TxtPk.Text))
     End Sub
     ''' <summary>
     ''' Grabar sets TxtPk for a new record, so the reload below shows the row just saved.
@@ -192,6 +192,7 @@ Public Class Ob_Frm_Ingreso_Obras
         vObrId = Val(TxtObrId.Text)
         cad = "select * from obobras where obr_codemp = '" & vgEmpresa & "' and obr_id = " & vObrId & " "
         RsAdd = Bdd.RetornaTabla(cad)
+        Dim bNuevo As Boolean = (RsAdd.Rows.Count = 0)
         If RsAdd.Rows.Count = 0 Then
             ' The next id is the highest obr_id across every company plus one, not just within
             ' vgEmpresa.
@@ -219,15 +220,17 @@ Public Class Ob_Frm_Ingreso_Obras
         RsAdd.Rows(0).Item("obr_valor") = Val(TxtObrValor.Text.Replace(",", ""))
         RsAdd.Rows(0).Item("obr_anticipo") = Val(TxtObrAnticipo.Text.Replace(",", ""))
         RsAdd.Rows(0).Item("obr_plazo") = Val(TxtObrPlazo.Text)
-        ' Each save resets these columns to fixed values, including grn_id to 0. ConsultarDatos
+        ' A new record gets these columns set to fixed values, including grn_id to 0. ConsultarDatos
         ' disables editing when a record has grn_id above 0.
-        RsAdd.Rows(0).Item("obr_partida") = ""
-        RsAdd.Rows(0).Item("obr_compromiso") = 0
-        RsAdd.Rows(0).Item("obr_tipo_contratacion") = 0
-        RsAdd.Rows(0).Item("grn_id") = 0
-        RsAdd.Rows(0).Item("obr_actas") = 0
-        RsAdd.Rows(0).Item("obr_planillas") = 0
-        RsAdd.Rows(0).Item("obr_estado") = 2
+        If bNuevo Then
+            RsAdd.Rows(0).Item("obr_partida") = ""
+            RsAdd.Rows(0).Item("obr_compromiso") = 0
+            RsAdd.Rows(0).Item("obr_tipo_contratacion") = 0
+            RsAdd.Rows(0).Item("grn_id") = 0
+            RsAdd.Rows(0).Item("obr_actas") = 0
+            RsAdd.Rows(0).Item("obr_planillas") = 0
+            RsAdd.Rows(0).Item("obr_estado") = 2
+        End If
         RsAdd.Rows(0).Item("obr_porcen_anti") = Val(CmbPorcentajes.Text)
         RsAdd.Rows(0).Item("obr_fecha_contrato") = Funciones.FormatoFecha(DttFechaContrato.Value)
         RsAdd.Rows(0).Item("obr_cod_proceso") = TxtCodigoProceso.Text.Trim
@@ -280,6 +283,7 @@ Public Class Ob_Frm_Ingreso_Obras
         ' A Tag of 0 from the search form means nothing was chosen.
         nId = frmBuscar.Tag
         frmBuscar.Close()
+        frmBuscar.Dispose()
 
         If nId = 0 Then
             Exit Sub
@@ -372,9 +376,9 @@ Public Class Ob_Frm_Ingreso_Obras
 
     Private Sub CmdIzquierda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdIzquierda.Click
         Dim n As Double
-        ' Moves by one id from the record on screen, clamped to vgRegistroMin and vgRegistroMax.
+        ' Moves by one id from the last id requested, clamped to vgRegistroMin and vgRegistroMax.
         ' An id with no row leaves the previous text fields in place.
-        n = Val(TxtObrId.Text)
+        n = Val(TxtPk.Text)
         n = n - 1
 
         If n < vgRegistroMin Then
@@ -388,7 +392,7 @@ Public Class Ob_Frm_Ingreso_Obras
 
     Private Sub CmdDerecha_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdDerecha.Click
         Dim n As Double
-        n = Val(TxtObrId.Text)
+        n = Val(TxtPk.Text)
         n = n + 1
 
         If n > vgRegistroMax Then
