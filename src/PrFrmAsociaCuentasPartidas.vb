@@ -229,7 +229,12 @@ Public Class PrFrmAsociaCuentasPartidas
         Dim cCtaContable$ = TxtCuentaContable.Text.Trim
         ' TxtNroFila holds the row index kept by Grid1_RowStateChanged. It must be read before
         ' DataSource is cleared below, while the grid still shows budget items.
-        Dim cPartidaPre = Grid1.Rows(Val(TxtNroFila.Text)).DataBoundItem("cuenta").ToString.Trim
+        Dim nFila As Integer = CInt(Val(TxtNroFila.Text))
+        If nFila < 0 OrElse nFila >= Grid1.Rows.Count Then
+            Grid1.DataSource = Nothing
+            Exit Sub
+        End If
+        Dim cPartidaPre As String = Grid1.Rows(nFila).DataBoundItem("cuenta").ToString.Trim
 
         Grid1.DataSource = Nothing
         sql = "select a.sig_tip||' '||a.acu_tip as sigtip, b.des_cab, c.descrip as cad_estado, b.estado
