@@ -43,7 +43,7 @@ Public Class Pr_Frm_Buscar_Partida_Presupuestaria
         "        where a.ult_cue = 'S' " & vbCrLf &
         "        " & SqlFiltro & " " & vbCrLf &
         "        " & SqlFiltroExtra & vbCrLf &
-        "        ORDER BY 1;"
+        "        ORDER BY 1" & Lim & ";"
         RsSql = Bdd.RetornaTabla(cad)
         If RsSql.Rows.Count > 0 Then
             Grid1.DataSource = RsSql
