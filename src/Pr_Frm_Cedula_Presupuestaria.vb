@@ -1,5 +1,6 @@
 Public Class Pr_Frm_Cedula_Presupuestaria
     Dim nlInicio, nlLongitud As Integer
+    Dim ftNegrita As Font
     Private Sub Pr_Frm_Cedula_Presupuestaria_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The grid stays switched off while the level and unit combos load, because filling them
         ' fires SelectedIndexChanged, which would otherwise query before everything is ready.
@@ -204,9 +205,10 @@ Public Class Pr_Frm_Cedula_Presupuestaria
         lTot_asig_ini = 0 : lTot_reformas = 0 : lTot_codificado = 0 : lTot_certificado = 0 : lTot_anticipo = 0
         lTot_comprometido = 0 : lTot_devengado = 0 : lTot_por_comprometer_real = 0 : lTot_por_devengar = 0 : lTot_pagados = 0
 
+        If ftNegrita Is Nothing Then ftNegrita = New Font(Font, FontStyle.Bold)
         For Each row As DataGridViewRow In Grid1.Rows
             lNivel_UltimoCuenta = 0
-            If row.Cells("ult_cue").Value = "S" Then : row.DefaultCellStyle.ForeColor = Color.Blue : row.DefaultCellStyle.Font = New Font(Font, FontStyle.Bold) : End If
+            If row.Cells("ult_cue").Value = "S" Then : row.DefaultCellStyle.ForeColor = Color.Blue : row.DefaultCellStyle.Font = ftNegrita : End If
             If row.Cells("ult_cue").Value = "S" Then
                 lNivel_UltimoCuenta = 1
             Else
@@ -286,7 +288,7 @@ Public Class Pr_Frm_Cedula_Presupuestaria
     End Sub
 
     Private Sub ChkVerAnticipos_CheckedChanged(sender As Object, e As EventArgs) Handles ChkVerAnticipos.CheckedChanged
-        If Grid1.Columns.Count <= 0 Then Exit Sub
+        If Grid1.Columns.Count <= 0 OrElse Val(Panel1.Tag) = 2 Then Exit Sub
         Grid1.Columns(1).Width = 120
         Grid1.Columns(6).Width = 0
         '20181215 Mejora para analizar columna de anticipos
@@ -363,6 +365,7 @@ Public Class Pr_Frm_Cedula_Presupuestaria
     End Sub
 
     Private Sub BtnVerSaldo_Click(sender As Object, e As EventArgs) Handles BtnVerSaldo.Click
+        If Grid1.CurrentRow Is Nothing Then Exit Sub
         ' The account code reaches the balance form through its Tag.
         Dim lsCtaBuscar As String = Grid1.Rows(Grid1.CurrentRow.Index).DataBoundItem("cuenta").ToString.Trim
         Pr_Frm_Consulta_Saldo_Disponible.Tag = lsCtaBuscar
@@ -397,9 +400,10 @@ Public Class Pr_Frm_Cedula_Presupuestaria
         lTot_asig_ini = 0 : lTot_reformas = 0 : lTot_codificado = 0
         lTot_devengado = 0 : lTot_recaudado = 0 : lTot_por_devengar = 0
 
+        If ftNegrita Is Nothing Then ftNegrita = New Font(Font, FontStyle.Bold)
         For Each row As DataGridViewRow In Grid1.Rows
             lNivel_UltimoCuenta = 0
-            If row.Cells("ult_cue").Value = "S" Then : row.DefaultCellStyle.ForeColor = Color.Blue : row.DefaultCellStyle.Font = New Font(Font, FontStyle.Bold) : End If
+            If row.Cells("ult_cue").Value = "S" Then : row.DefaultCellStyle.ForeColor = Color.Blue : row.DefaultCellStyle.Font = ftNegrita : End If
             If row.Cells("ult_cue").Value = "S" Then
                 lNivel_UltimoCuenta = 1
             Else
