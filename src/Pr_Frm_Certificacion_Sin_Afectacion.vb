@@ -495,7 +495,7 @@ Public Class Pr_Frm_Certificacion_Sin_Afectacion
         Me.CmdEditar.Enabled = True
         ' Approval is enabled only in state 2 and only while CmdSalir is enabled. State 3 allows
         ' revoking approval and annulling. State 6 locks editing, revoking and annulling.
-        If Val(TxtEstado.Text) = 2 And CmdSalir.Enabled = True Then Me.CmdAprobar.Enabled = True
+        Me.CmdAprobar.Enabled = (Val(TxtEstado.Text) = 2 And CmdSalir.Enabled = True)
         Me.CmdDesaprobar.Enabled = False
 
         Me.BtnAnular.Enabled = False
@@ -539,6 +539,7 @@ Public Class Pr_Frm_Certificacion_Sin_Afectacion
     Private Sub Grid1_DoubleClick(sender As Object, e As EventArgs) Handles Grid1.DoubleClick
         ' A grid row is loaded into the entry fields only while CmdSalir is disabled.
         If Me.CmdSalir.Enabled = True Then Exit Sub
+        If Grid1.CurrentRow Is Nothing Then Exit Sub
 
         TxtSecDet.Text = Val(Grid1.Rows(Grid1.CurrentRow.Index).DataBoundItem("sec_det"))
         TxtPartida.Text = Grid1.Rows(Grid1.CurrentRow.Index).DataBoundItem("partida")
