@@ -293,7 +293,7 @@ Public Class Pr_Frm_Certificacion_Temporal_Contratacion
         CmdEditar.Enabled = True
         BtnGenerarCE.Enabled = False
 
-        If Val(TxtEstado.Text) = 2 And CmdSalir.Enabled Then CmdAprobar.Enabled = True
+        CmdAprobar.Enabled = (Val(TxtEstado.Text) = 2 And CmdSalir.Enabled)
 
 
         CmdDesaprobar.Enabled = False
@@ -552,7 +552,7 @@ Public Class Pr_Frm_Certificacion_Temporal_Contratacion
         Dim sSigTip As String = "CE"
         Dim nAcutip As Integer = 0
 
-        cad = "select * from " & sPrCabMov & " where sig_tip = '" & sSigTipCL & "' and acu_tip = " & nAcuTipCL & " "
+        cad = "select * from " & sPrCabMov & " where " & GetEmp("", 0, 0, "") & " and sig_tip = '" & sSigTipCL & "' and acu_tip = " & nAcuTipCL & " "
         RsTmp = Bdd.RetornaTabla(cad)
 
         cad = "select * from prcabmov limit 0 "
@@ -592,7 +592,7 @@ Public Class Pr_Frm_Certificacion_Temporal_Contratacion
         End If
 
 
-        cad = "select * from " & sPrDetMov & " where sig_tip = '" & sSigTipCL & "' and acu_tip = " & nAcuTipCL & " order by sec_det"
+        cad = "select * from " & sPrDetMov & " where " & GetEmp("", 0, 0, "") & " and sig_tip = '" & sSigTipCL & "' and acu_tip = " & nAcuTipCL & " order by sec_det"
         RsTmp = Bdd.RetornaTabla(cad)
 
         RsAdd = Nothing
