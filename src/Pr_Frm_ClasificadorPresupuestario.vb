@@ -14,6 +14,8 @@ Public Class Pr_Frm_ClasificadorPresupuestario
         Grid1.Enabled = Not (bValorB)
         ChkGrupoCSAP.Enabled = bValorB
         ChkNiveles.Enabled = Not (bValorB)
+        CmbNiveles.Enabled = Not (bValorB) AndAlso ChkNiveles.Checked
+        TxtBuscarPorAbc.Enabled = Not (bValorB)
     End Sub
 
     Private Sub CmdNuevo_Click(sender As System.Object, e As System.EventArgs) Handles CmdNuevo.Click
@@ -98,15 +100,13 @@ Public Class Pr_Frm_ClasificadorPresupuestario
         Call Habilitar(True)
     End Sub
 
-    Private Sub DatosPartida()
+    Private Sub DatosPartida(ByVal nFila As Integer)
         Try
 
-            Dim nFila As Integer
             Dim cCuentaP As String
 
-            ' This reads the first selected cell. With no selection or no matching row, the error
-            ' is caught and the fields keep their previous values.
-            nFila = Me.Grid1.SelectedCells.Item(0).RowIndex
+            ' nFila is the row being entered. With no matching row, the error is caught and the
+            ' fields keep their previous values.
             cCuentaP = Me.Grid1.Rows(nFila).DataBoundItem("cuenta").ToString.Trim
 
             cad = "Select a.*" & vbCrLf & _
@@ -133,7 +133,7 @@ Public Class Pr_Frm_ClasificadorPresupuestario
     End Sub
 
     Private Sub Grid1_RowEnter(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid1.RowEnter
-        Call DatosPartida()
+        Call DatosPartida(e.RowIndex)
     End Sub
 
     Private Sub CmdGrabar_Click(sender As System.Object, e As System.EventArgs) Handles CmdGrabar.Click
@@ -177,7 +177,7 @@ Public Class Pr_Frm_ClasificadorPresupuestario
     End Sub
 
     Private Sub Grabar()
-        Dim cCuenta As String = Me.TxtCuenta.Text.Trim
+        Dim cCuenta As String = Me.TxtPk.Text.Trim
         ' Stored as 1 or 0, matching how DatosPartida reads it back.
         Dim nGrp_Sap As Object = IIf(Me.ChkGrupoCSAP.Checked = True, 1, 0)
 
