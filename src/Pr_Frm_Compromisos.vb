@@ -158,7 +158,7 @@ Public Class Pr_Frm_Compromisos
 
         Dim sFecha = Funciones.FormatoFecha(Now)
 
-        cad = "update prcabmov set cre_por = '" & vgCodUsu & "', fec_cre = '" & vgFechaServer & "', mod_por = '', fec_mod = '', estado = 2, sig_tip1 = '', acu_tip1 = 0, cur = '' " &
+        cad = "update prcabmov set cre_por = '" & vgCodUsu & "', fec_cre = '" & vgFechaServer & "', mod_por = '', fec_mod = '', estado = 2, sig_tip1 = '', acu_tip1 = 0, cur = '', sig_tipce = '', acu_tipce = 0 " &
         "where " & Funciones.GetEmp("", 0, 0, "") & " " &
         "and sig_tip = '" & sSigTip & "'" &
         "and acu_tip = " & nSecuen & " "
@@ -342,7 +342,7 @@ Public Class Pr_Frm_Compromisos
 
         CmbTipoContrato.Text = Funciones.Nvl(RsCab.Rows(0).Item("tipocontrato"), "...")
 
-        TxtAdmin_contrato.Text = Val(RsCab.Rows(0).Item("admin_contrato"))
+        TxtAdmin_contrato.Text = Funciones.Nvl(RsCab.Rows(0).Item("admin_contrato"), "").ToString.Trim
         TxtAdmin_contrato_nombre.Text = Funciones.Nvl(RsCab.Rows(0).Item("administrador"), "")
         TxtValorContrato.Text = Funciones.FormatoNumeroSepara(Funciones.Nvl(RsCab.Rows(0).Item("valor_contrato"), 0), 0)
 
@@ -443,6 +443,8 @@ Public Class Pr_Frm_Compromisos
 
         If Val(Me.TxtEstado.Text) = 2 And CmdSalir.Enabled = True Then  'Desaprobado o pendiente
             CmdAprobar.Enabled = True
+        ElseIf Val(Me.TxtEstado.Text) <> 2 Then
+            CmdAprobar.Enabled = False
         End If
 
         CmdDesaprobar.Enabled = False
