@@ -405,6 +405,7 @@ Public Class Pr_Frm_Compromisos_Certificaciones_Arrastre
         Dim observaGridView As New DataGridViewTextBoxColumn()
         observaGridView.Name = "observacion"
         observaGridView.SortMode = DataGridViewColumnSortMode.NotSortable
+        observaGridView.Visible = ChkVerObservacion.Checked
 
         ObjGrid.Columns.Add(direccGridView)
         ObjGrid.Columns.Add(documGridView)
@@ -465,11 +466,11 @@ Public Class Pr_Frm_Compromisos_Certificaciones_Arrastre
         If Nrolinea < 0 Then
             Nrolinea = 0
         End If
-        Dim Docum = Grid1.Rows.Item(Nrolinea).Cells("docum").Value.ToString
+        Dim Docum = Convert.ToString(Grid1.Rows.Item(Nrolinea).Cells("docum").Value)
         Dim acutip As Double
         ' "CO 125" gives 125. Val returns 0 for non-numeric text, which is treated as no document
         ' selected.
-        acutip = Val(Docum.Substring(3, Docum.Length - 3))
+        acutip = Val(Mid(Docum, 4))
         If acutip = 0 Then
             Mensajes("Debe seleccionar un Registro", 0)
             Exit Sub
@@ -570,7 +571,7 @@ Public Class Pr_Frm_Compromisos_Certificaciones_Arrastre
         Dim dhasta, ddesde As String
         ddesde = ""
         dhasta = ""
-        If ChkFiltarPorFecha.Checked Then
+        If ChkFiltarPorFecha.Checked AndAlso Not CmbFiltroDepartamento.Visible Then
             ddesde = FormatoFecha(DttDesde.Value)
             dhasta = FormatoFecha(DttHasta.Value)
         End If
@@ -713,7 +714,10 @@ Public Class Pr_Frm_Compromisos_Certificaciones_Arrastre
     End Sub
 
     Private Sub BtnCopíar_Click(sender As Object, e As EventArgs) Handles BtnCopíar.Click
-        Clipboard.SetDataObject(Grid1.GetClipboardContent)
+        Dim oDatos = Grid1.GetClipboardContent
+        If oDatos IsNot Nothing Then
+            Clipboard.SetDataObject(oDatos)
+        End If
     End Sub
 
     ''' <summary>
