@@ -730,6 +730,7 @@ Public Class Pr_Frm_Estructura_Presu
 
     Private Sub CmdCancelar_Click(sender As Object, e As EventArgs) Handles CmdCancelar.Click
         HabilitarLocal(False)
+        GeneraObjetos()
     End Sub
 
     Private Sub CmdGrabar_Click(sender As Object, e As EventArgs) Handles CmdGrabar.Click
