@@ -249,7 +249,7 @@ Public Class Pr_Frm_Plan_Presupuestario
             cCampos = " niv_ug = '" & Txtniv_ug.Text.Trim.Replace("'", "''") & "' "
         End If
 
-        cad = "update prplacta set " & cCampos &
+        cad = "update prplacta set nom_cue = '" & Txtnom_cue.Text.Trim.Replace("'", "''") & "', " & cCampos &
             " where " & GetEmp("", 0, 0, "") &
             "  and cuenta = '" & cCod & "' and identifi = " & cId & " "
 
