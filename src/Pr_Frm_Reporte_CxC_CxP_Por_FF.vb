@@ -147,9 +147,9 @@ Public Class Pr_Frm_Reporte_CxC_CxP_Por_FF
             Dim nPos2 As Integer
             For i = 0 To DTableG.Rows.Count - 1
                 If Fuente <> DTableG.Rows(i)("fuente").ToString.Trim Then
-                    ' At a source change, a subtotal row is added only when the running total is
-                    ' positive. A group summing to zero or less gets none here.
-                    If TotalDeb > 0 Then
+                    ' At a source change, a subtotal row is added for the previous group only when
+                    ' its running total is zero or more. A group summing below zero gets none here.
+                    If i > 0 AndAlso TotalDeb >= 0 Then
                         Dim nPos1 As Integer = Me.Grid1.Rows.Add
                         Me.Grid1.Rows(nPos1).Cells("proveedor").Value = "SUBTOTAL " + Fuente
                         Me.Grid1.Rows(nPos1).Cells("saldo").Value = TotalDeb
@@ -169,7 +169,7 @@ Public Class Pr_Frm_Reporte_CxC_CxP_Por_FF
                 ' total.
                 TotalHab += Val(DTableG.Rows(i)("saldo"))
             Next
-            ' This closes the last group, using >= 0 instead of the > 0 test above.
+            ' This closes the last group, using the same >= 0 test as above.
             If TotalDeb >= 0 Then
                 Dim nPos1 As Integer = Me.Grid1.Rows.Add
                 Me.Grid1.Rows(nPos1).Cells("proveedor").Value = "SUBTOTAL " + Fuente
