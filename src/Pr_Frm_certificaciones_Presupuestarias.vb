@@ -121,8 +121,8 @@ Public Class Pr_Frm_Certificaciones_Presupuestarias
             " and sig_tip = '" & cSigTip & "'" &
             " and acu_tip = " & nAcu_tip & " ")
 
-        Dim val_cert As Integer = 0
-        Dim val_cre As Integer = 0
+        Dim val_cert As Double = 0
+        Dim val_cre As Double = 0
 
         ' An aggregate always returns one row. The null-to-zero cases make a header with no lines
         ' get totals of 0 instead of nulls.
@@ -685,6 +685,7 @@ Public Class Pr_Frm_Certificaciones_Presupuestarias
     ''' instead of adding one.
     ''' </summary>
     Private Sub Grid1_DoubleClick(sender As Object, e As EventArgs) Handles Grid1.DoubleClick
+        If Grid1.CurrentRow Is Nothing Then Exit Sub
         Dim nValor As Double = Val(Grid1.Rows(Grid1.CurrentRow.Index).DataBoundItem("val_cert"))
         If CmdSalir.Enabled = True Or PnlIngresos.Visible = False Or nValor < 0 Then Exit Sub
 
@@ -711,9 +712,7 @@ Public Class Pr_Frm_Certificaciones_Presupuestarias
         BtnAnular.Enabled = False
         BtnLiquidar.Enabled = False
         CmdEditar.Enabled = True
-        If Val(TxtEstado.Text) = 2 And CmdSalir.Enabled = True Then
-            CmdAprobar.Enabled = True
-        End If
+        CmdAprobar.Enabled = (Val(TxtEstado.Text) = 2 And CmdSalir.Enabled = True)
         CmdDesaprobar.Enabled = False
         BtnAnular.Enabled = False
         BtnLiquidar.Enabled = False
@@ -836,6 +835,9 @@ Public Class Pr_Frm_Certificaciones_Presupuestarias
                 cCampo = RsTmp.Rows(i)("campo").ToString.Trim
                 If cCampo.ToLower = "acu_tip" Then
                     cCampo = nNewAcuTip & " as acu_tip"
+                End If
+                If cCampo.ToLower = "yacu_tip" Then
+                    cCampo = nNewAcuTip & " as yacu_tip"
                 End If
                 cCampos = cCampos & cCampo & ","
             Next
