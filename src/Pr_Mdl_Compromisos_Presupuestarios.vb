@@ -116,6 +116,7 @@ Module Pr_Mdl_Compromisos_Presupuestarios
         Dim ahora As Date
         confsec = Bdd.RetornaSecuencia(sSigTip)
         ahora = vgFechaServer
+        If ahora.Year <> vgAnio Then ahora = vgAnio & "-12-31"
         Dim periodo = ahora.Month
 
         Dim fec_apr = Funciones.FormatoFecha(ahora)
@@ -574,7 +575,7 @@ Module Pr_Mdl_Compromisos_Presupuestarios
 
         cad$ = "select cast(sum(valor) as double precision) as retorna 
         from coasicom 
-        where anio = " & vgAnio & " 
+        where codemp = '" & vgEmpresa & "' and anio = " & vgAnio & " 
         and acu_tip_pr = " & nAcutip
         Dim totcoasi = Val(Bdd.RetornaUnValor(cad$))
         If totcoasi > 0 Then
