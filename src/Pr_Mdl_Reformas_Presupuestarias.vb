@@ -94,7 +94,7 @@ Module Pr_Mdl_Reformas_Presupuestarias
             & "and a.acu_tip = " & nAcutip & " "
         bdatos = RetornaTabla(cad)
 
-        If bdatos.Rows.Count > 0 Then
+        If bdatos.Rows.Count > 0 AndAlso Not IsDBNull(bdatos.Rows(0)("val_deb")) Then
             debe = Math.Round(bdatos.Rows(0)("val_deb"), 2)
             haber = Math.Round(bdatos.Rows(0)("val_cre"), 2)
             Tipo_Reforma = Val(bdatos.Rows(0)("incremen"))
