@@ -75,6 +75,7 @@ Public Class Re_Frm_Secuencias
         Dim nCodigo As Double = Val(TxtCodigo.Text)
         ' The sequence is kept as text in telefon2, and LlenaGrid casts it to numeric(14).
         Dim nSecuencia As String = Me.TxtTelefon1.Text.ToString
+        If nSecuencia.Trim Like "*[!0-9]*" Then Mensajes("La secuencia debe ser numérica.", 0) : Exit Sub
 
         cad = "update tablas set telefon2 = '" & Replace(nSecuencia, "'", "''") & "' 
         where codemp = '" & vgEmpresa & "' and codtab = " & nCodtab & " and codigo = " & nCodigo & " "
