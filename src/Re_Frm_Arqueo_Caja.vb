@@ -16,6 +16,12 @@ Public Class Re_Frm_Arqueo_Caja
         ' Clearing first means a date with no rows leaves the grid empty. Printing stays disabled
         ' and all totals show zero.
         Grid1.DataSource = Nothing
+        Grid2.DataSource = Nothing
+        TxtTotalnosumadet.Text = FormatoNumeroSepara(0, vgDecimales)
+        TxtTotalEfectivoDet.Text = FormatoNumeroSepara(0, vgDecimales)
+        TxtTotalDocumentosDet.Text = FormatoNumeroSepara(0, vgDecimales)
+        TxtTotalReciboDet.Text = FormatoNumeroSepara(0, vgDecimales)
+        TxtTotalRecaudado.Text = FormatoNumeroSepara(0, vgDecimales)
         CmdAceptar.Enabled = False
 
         Dim vFecha = Funciones.FormatoFecha(DttFecha.Value)
@@ -43,8 +49,8 @@ Public Class Re_Frm_Arqueo_Caja
 #Enable Warning BC42016 ' Conversión de "Object" a "String".
         If RsSql.Rows.Count > 0 Then
             CmdAceptar.Enabled = True
-            Grid1.DataSource = RsSql
             RepresentaNroRegistros(RsSql.Rows.Count)
+            Grid1.DataSource = RsSql
         End If
         InitGrid(Grid1)
 
