@@ -100,7 +100,7 @@ Public Class Re_Frm_Buscar_Factura
     Private Sub CmdAceptar_Click(sender As Object, e As EventArgs) Handles CmdAceptar.Click
         Dim nReg As Integer
         Dim sId As String
-        nReg = Grid1.SelectedCells(0).RowIndex
+        If Grid1.SelectedCells.Count > 0 Then nReg = Grid1.SelectedCells(0).RowIndex
         If nReg < 0 Then
             nReg = 0
         End If
