@@ -71,7 +71,8 @@ Public Class Re_Frm_Buscar_Rubro
     End Sub
 
     Private Sub Aceptar()
-        Dim nn As Integer = Grid1.SelectedCells(0).RowIndex
+        Dim nn As Integer
+        If Grid1.SelectedCells.Count > 0 Then nn = Grid1.SelectedCells(0).RowIndex
         If nn < 0 Then nn = 0
         Me.Tag = Grid1.Rows(Val(nn)).DataBoundItem("rbr_id").ToString.Trim
         Me.Close()
@@ -82,12 +83,12 @@ Public Class Re_Frm_Buscar_Rubro
     End Sub
 
     Private Sub TxtBuscaPor_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtBuscaPor.KeyPress
-        ' Enter accepts when exactly one row is left; otherwise it selects the first row and moves
-        ' focus to the grid.
+        ' Enter accepts when exactly one row is left; otherwise, if rows exist, it selects the first
+        ' row and moves focus to the grid.
         If e.KeyChar = ChrW(Keys.Enter) Then
             If Grid1.Rows.Count = 1 Then
                 Aceptar()
-            Else
+            ElseIf Grid1.Rows.Count > 0 Then
                 Grid1.Rows.Item(0).Selected = True
                 Grid1.Select()
             End If
