@@ -69,7 +69,7 @@ Public Class Re_Frm_Buscar_Vehiculo
     End Sub
     Private Sub Aceptar()
         Dim UnFil As Integer
-        UnFil = Grid1.SelectedCells(0).RowIndex
+        If Grid1.SelectedCells.Count > 0 Then UnFil = Grid1.SelectedCells(0).RowIndex
         ' A RowIndex of -1 falls back to the first row.
         If UnFil < 0 Then UnFil = 0
         Me.Tag = Grid1.Rows(CInt(Val(UnFil))).DataBoundItem("vhc_placa").ToString.Trim
@@ -77,6 +77,7 @@ Public Class Re_Frm_Buscar_Vehiculo
     End Sub
     Private Sub BtnEditar_Click(sender As Object, e As EventArgs) Handles BtnEditar.Click
         Dim UnFil As Integer
+        If Grid1.SelectedCells.Count = 0 Then Exit Sub
         UnFil = Grid1.SelectedCells(0).RowIndex
         If UnFil < 0 Then UnFil = 0
         Re_Frm_Ingreso_Vehiculos.Txtvhc_placa.Text = Grid1.Rows(CInt(Val(UnFil))).DataBoundItem("vhc_placa").ToString.Trim
@@ -99,9 +100,9 @@ Public Class Re_Frm_Buscar_Vehiculo
 
     Private Sub TxtBuscaPor_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtBuscaPor.KeyDown
         If e.KeyCode = Keys.Enter Then
-            ' With one row, Enter returns it at once; with several, focus moves to the grid, where
+            ' With one row and Accept shown, Enter returns it at once; with several, focus moves to the grid, where
             ' Enter accepts.
-            If Grid1.Rows.Count = 1 Then
+            If Grid1.Rows.Count = 1 AndAlso CmdAceptar.Visible Then
                 Aceptar()
             ElseIf Grid1.Rows.Count > 1 Then
                 Grid1.Rows(0).Selected = True
