@@ -21,9 +21,9 @@ Public Class Re_Frm_Calculo_Avaluo
             If Val(Txtmonto.Text) > 1000 Then
                 nValBruto = retornavalor(Val(Txtmonto.Text) * Val(txtRcd_tasa.Text))
             Else
-                ' A positive value of 1000 or less whose tax rounds to zero is charged 0.01, e.g.
-                ' 500 × 0.000005 = 0.0025.
-                If Val(Txtmonto.Text) > 0 And nValBruto = 0 Then
+                ' A positive value of 1000 or less outside the public sector whose tax rounds to zero
+                ' is charged 0.01, e.g. 500 × 0.000005 = 0.0025.
+                If Val(Txtmonto.Text) > 0 And nValBruto = 0 And Not chkSectorPublico.Checked Then
                     nValBruto = 0.01
                 End If
             End If
