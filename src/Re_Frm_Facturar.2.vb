@@ -53,6 +53,7 @@ Partial Public Class Re_Frm_Facturar
         ' Clearing the form wipes the series and rate boxes, so they are set again below. Do not
         ' move these assignments above the clear.
         LimpiaObjetosFormulario(Me) 'limpio controles
+        nDescuentoFilas = 0
         TxtPk.Text = "0" 'limpio codigo de la tabla
         Txtrcd_establecimiento.Text = sRcdEstablecimiento 'sucursal
         Txtrcd_puntoemision.Text = sRcdPuntoEmision
@@ -228,6 +229,8 @@ Partial Public Class Re_Frm_Facturar
             Txtrcd_valor_noobjiva.Text = FormatoNumeroSepara(RsCad.Rows(0)("rcd_valor_noobjiva").ToString(), vgDecimales)
             Txtrcd_valor_exentoiva.Text = FormatoNumeroSepara(RsCad.Rows(0)("rcd_valor_exentoiva").ToString(), vgDecimales)
             Txtrcd_Descuento.Text = FormatoNumeroSepara(RsCad.Rows(0)("rcd_descuento").ToString(), vgDecimales)
+            nDescuentoFilas = Nvl(RetornaTablaParametros("select sum((case when rdd_valor = 0 then rdd_valor_uni else rdd_valor end - rdd_valor_uni) * rdd_cantidad) from rerecauda_det where rcd_codemp = @codemp and rcd_id = @id",
+                New Npgsql.NpgsqlParameter("@codemp", vgEmpresa), New Npgsql.NpgsqlParameter("@id", nRcdId)).Rows(0)(0), 0)
             Txtrcd_valor_iva.Text = FormatoNumeroSepara(RsCad.Rows(0)("rcd_valor_iva").ToString(), vgDecimales)
             Txtrcd_valor.Text = FormatoNumeroSepara(RsCad.Rows(0)("rcd_valor").ToString(), vgDecimales)
         End If

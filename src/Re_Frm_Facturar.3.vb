@@ -9,6 +9,9 @@ Imports PrilaTor.Bdd
 Partial Public Class Re_Frm_Facturar
     Inherits FrmClase
 
+    ' The part of Txtrcd_Descuento that ActualizaTotales took from the detail rows.
+    Dim nDescuentoFilas As Double
+
     Private Sub InsertaDetalle(ByVal nRbrId As Decimal)
         Dim dValorRubro As Double = 0
         Dim dValor As Double = 0
@@ -355,7 +358,8 @@ Partial Public Class Re_Frm_Facturar
         nClave = Val(TxtPk.Text)
 
         nPorcenIva = Val(TxtPorcentajeIVA.Text)
-        nDescuentos = Val(Txtrcd_Descuento.Text)
+        ' Only the discount typed by the user; the rows' part is added again below.
+        nDescuentos = Val(Replace(Txtrcd_Descuento.Text, ",", "")) - nDescuentoFilas
 
         ' total_descuento is (rdd_valor - rdd_valor_uni) * rdd_cantidad, and a row with rdd_valor
         ' 0 counts as no discount. Example: price 20.00, senior half to 10.00, 10% exemption to
@@ -380,11 +384,12 @@ Partial Public Class Re_Frm_Facturar
         nValorIva = Nvl(dt.Rows(0).Item("valor_iva"), 0)
         nNoObjIva = Nvl(dt.Rows(0).Item("noobjiva"), 0)
         nExentoIva = Nvl(dt.Rows(0).Item("exentoiva"), 0)
-        ' Adds the discount already shown on screen to the one derived from the detail rows.
-        nTotalDescuentos = Nvl(dt.Rows(0).Item("total_descuento"), 0) + nDescuentos
+        ' Adds the discount typed by the user to the one derived from the detail rows.
+        nDescuentoFilas = Nvl(dt.Rows(0).Item("total_descuento"), 0)
+        nTotalDescuentos = nDescuentoFilas + nDescuentos
         If nTotalDescuentos > 0 Then        'Dará otro calculo, ajusta valor Iva
             'Recalcula Valor Con Iva, Iva y Total
-            nTotal = dt.Rows(0).Item("total_12") + dt.Rows(0).Item("total_0") + dt.Rows(0).Item("noobjiva") + dt.Rows(0).Item("exentoiva")
+            nTotal = nTotal12 + nTotal0 + nNoObjIva + nExentoIva
 
             Dim nt12 As Double
             nt12 = Val(Nvl(dt.Rows(0).Item("total_12"), 0))
@@ -392,7 +397,8 @@ Partial Public Class Re_Frm_Facturar
             If nt12 <= 0 Then
                 dt.Rows(0).Item("valor_iva") = 0
             End If
-            nTotal = nTotal - nTotalDescuentos + dt.Rows(0).Item("valor_iva")
+            ' The rows' discount is already in their unit prices, so only the typed one is subtracted.
+            nTotal = nTotal - nDescuentos + Nvl(dt.Rows(0).Item("valor_iva"), 0)
         Else
             nTotal = nTotal12 + nValorIva + nTotal0 + nNoObjIva + nExentoIva
         End If
@@ -408,6 +414,7 @@ Partial Public Class Re_Frm_Facturar
     End Sub
 
     Private Sub BtnQuitarItem_Click(sender As Object, e As EventArgs) Handles BtnQuitarItem.Click
+        If Grid1.CurrentRow Is Nothing Then Exit Sub
         Try
             Dim nClave As Double
             nClave = Val(TxtPk.Text)
@@ -448,7 +455,7 @@ Partial Public Class Re_Frm_Facturar
             ActualizaTotales()
 
         Catch ex As Exception
-
+            Mensajes(ex.Message, vbOKOnly)
         End Try
 
     End Sub

@@ -180,14 +180,17 @@ Partial Public Class Re_Frm_Facturar
 
 	Private Sub Label9_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label9.DoubleClick
 		If CmdSalir.Enabled = True Then Exit Sub
+		' While it is typed the box holds only the user's discount; ActualizaTotales adds the rows' part back.
+		Txtrcd_Descuento.Text = Val(Replace(Txtrcd_Descuento.Text, ",", "")) - nDescuentoFilas
+		nDescuentoFilas = 0
 		Txtrcd_Descuento.ReadOnly = False
 		Txtrcd_Descuento.Select()
 	End Sub
 
 	Private Sub Txtrcd_Descuento_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txtrcd_Descuento.Leave
 		If CmdSalir.Enabled = True Then Exit Sub
-		Dim nValDef As Double = Val(TxtRcd_valor_def.Text)
-		Dim nDesc As Double = Val(Txtrcd_Descuento.Text)
+		Dim nValDef As Double = Val(Replace(TxtRcd_valor_def.Text, ",", ""))
+		Dim nDesc As Double = Val(Replace(Txtrcd_Descuento.Text, ",", ""))
 		If nDesc > nValDef Or nDesc < 0 Then
 			Mensajes("El descuento ingresado no es válido", 0)
 			Txtrcd_Descuento.Text = "0"
