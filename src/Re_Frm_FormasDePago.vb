@@ -17,11 +17,11 @@ Public Class Re_Frm_FormasDePago
 
         cad = "select rcd_valor, rcd_estado from rerecauda where rcd_codemp = '" & vgEmpresa & "' and rcd_id = " & nRcdIdPrincipal & " "
         RsTmp = RetornaTabla(cad)
-        nRcdValor = FormatoNumeroSepara(RsTmp.Rows(0).Item("rcd_valor"), 0)
+        nRcdValor = CDbl(RsTmp.Rows(0).Item("rcd_valor"))
         nRcdEstadoRecibo = Val(RsTmp.Rows(0).Item("rcd_estado"))
 
         ' ValidaDatos reads the amount to pay back from this text with Val.
-        TxtTotalAPagar.Text = nRcdValor
+        TxtTotalAPagar.Text = Trim(Str(nRcdValor))
 
         Call CargarCombos(Cmbfpg_tipo, 113, 0, "", 1, 1)
 
@@ -74,17 +74,13 @@ Public Class Re_Frm_FormasDePago
             Txtfpg_cuenta.Text = Grid1.Rows.Item(nIndice).DataBoundItem("fpg_cuenta")
             Txtfpg_numero.Text = Grid1.Rows.Item(nIndice).DataBoundItem("fpg_numero")
             Txtfpg_valor.Text = Grid1.Rows.Item(nIndice).DataBoundItem("fpg_valor")
+            Txtfpg_nro_oficina.Text = Grid1.Rows.Item(nIndice).DataBoundItem("fpg_nro_oficina").ToString
 
-            ' The line is deleted before it is edited, so guardar finds no row for the kept
-            ' fpg_secu and inserts it again under the same number. The reloaded totals leave this
-            ' line out, so its amount counts as cash still due and the Leave cap allows it.
-            cad = " delete From reformapago     
-        Where fpg_codemp = '" & vgEmpresa & "'      
-        And rcd_id = " & TxtPk.Text & "     
-        And fpg_secu = " & Txtfpg_secu.Text & " "
-            EjecutarCadena(cad, 0)
-
+            ' The line is kept while it is edited, so guardar finds the row for the kept fpg_secu
+            ' and updates it. Its amount is added back to the cash still due, so the Leave cap
+            ' allows it.
             LlenaGrid()
+            TxttotalEfectivo.Text = Trim(Str(Val(TxttotalEfectivo.Text) + Val(Txtfpg_valor.Text)))
 
             Call HabilitarLocal(True)
         Catch ex As Exception
@@ -196,7 +192,7 @@ Public Class Re_Frm_FormasDePago
         Call LimpiaObjetos()
 
         TxtPk.Text = nRcdIdPrincipal
-        TxtTotalAPagar.Text = nRcdValor
+        TxtTotalAPagar.Text = Trim(Str(nRcdValor))
 
         Txtfpg_secu.Text = 0
 
@@ -296,7 +292,7 @@ Public Class Re_Frm_FormasDePago
         End If
 
         TxtTotalDocum.Text = FormatoNumeroSepara(nTotal, 0)
-        TxttotalEfectivo.Text = FormatoNumeroSepara(nTotalEfectivo, 0)
+        TxttotalEfectivo.Text = Trim(Str(nTotalEfectivo))
         Txttotal.Text = FormatoNumeroSepara(nTotal + nTotalEfectivo, 0)
     End Sub
 
