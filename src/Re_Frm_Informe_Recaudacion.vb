@@ -195,7 +195,7 @@ Public Class Re_Frm_Informe_Recaudacion
         ' filter has hidden the reported total.
         TxtDiferencia.Visible = False
         LblDiferencia.Visible = False
-        If Not diferencia = 0 And TxtTotalReportado.Visible Then
+        If Not diferencia = 0 And bMuestraReportado Then
             TxtDiferencia.Visible = True
             LblDiferencia.Visible = True
             If diferencia < 0 Then
