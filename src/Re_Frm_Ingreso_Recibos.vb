@@ -52,9 +52,10 @@ Public Class Re_Frm_Ingreso_Recibos
     End Sub
     Private Sub CmdCancelar_Click(sender As Object, e As EventArgs) Handles CmdCancelar.Click
         HabilitarLocal(False)
-        ' Cell edits are already stored as they happen, so this only throws away unsaved header
-        ' changes.
+        ' Cell edits are already stored as they happen, so this throws away unsaved header
+        ' changes and stores the header total and description rebuilt from the saved lines.
         Representa_Datos(Val(TxtPk.Text))
+        If Val(TxtPk.Text) > 0 Then Grabar()
     End Sub
     Private Sub CmdBuscar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdBuscar.Click
         Dim nIdTabla
@@ -200,7 +201,7 @@ Public Class Re_Frm_Ingreso_Recibos
             cadena &= fila.Cells("rbd_descripcion").Value.ToString.Trim() & vbCrLf
         Next
 
-        If cadena.Length > 0 Then cadena = cadena.Substring(0, cadena.Length - 1)
+        If cadena.Length > 0 Then cadena = cadena.Substring(0, cadena.Length - vbCrLf.Length)
         Txtrcb_descripcion.Text = cadena
     End Sub
     Private Sub llenaGrid()
@@ -255,6 +256,7 @@ Public Class Re_Frm_Ingreso_Recibos
         If CmdSalir.Enabled = False Then Exit Sub
 
         CmdAprobar.Enabled = True
+        CmdDesaprobar.Enabled = True
         Dim nEstado As Double
 
         nEstado = Val(TxtEstado.Text)
@@ -413,7 +415,7 @@ Public Class Re_Frm_Ingreso_Recibos
     Private Sub Aprobar()
         Dim nEstado As Integer = 3 'APROBADA
 
-        If TxtPk.Text.Trim.Length = 0 And Txtcedruc.Text.Length = 0 Then Exit Sub
+        If TxtPk.Text.Trim.Length = 0 Or Txtcedruc.Text.Trim.Length = 0 Then Exit Sub
         ' A reply of 7 is the No answer.
         If Mensajes("Desea Aprobar el Recibo?", 1) = 7 Then Exit Sub
 
