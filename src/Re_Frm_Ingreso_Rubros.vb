@@ -119,7 +119,7 @@ Public Class Re_Frm_Ingreso_Rubros
             left join coplacta c on a.rbr_codemp = c.codemp and c.anio = " & vgAnio & " and a.rbr_contra_cta = c.cuenta
             left join coplacta d on a.rbr_codemp = d.codemp and d.anio = " & vgAnio & " and a.rbr_cuenta_tasa = d.cuenta
             left join coplacta e on a.rbr_codemp = e.codemp and e.anio = " & vgAnio & " and a.rbr_contra_cta_tasa = e.cuenta
-            where a.rbr_id = " & nombre & "  "
+            where a.rbr_codemp = '" & vgEmpresa & "' and a.rbr_id = " & nombre & "  "
             RsTmp = RetornaTabla(cad)
             ' TxtPk stays 0 until a record is loaded or created. Edit and the link buttons do
             ' nothing while it is 0.
@@ -227,7 +227,7 @@ Public Class Re_Frm_Ingreso_Rubros
     End Sub
 
     Private Sub Grid1_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.RowEnter
-        DatosRegistro()
+        Me.BeginInvoke(New MethodInvoker(AddressOf DatosRegistro))
     End Sub
 
     Private Sub CmdNuevo_Click(sender As Object, e As EventArgs) Handles CmdNuevo.Click
@@ -265,7 +265,7 @@ Public Class Re_Frm_Ingreso_Rubros
         Dim vlRbr_id As Double
 
         vlRbr_id = Val(TxtRbr_id.Text)
-        cad = "select * from rerubros where rbr_id = " & vlRbr_id & "  "
+        cad = "select * from rerubros where rbr_codemp = '" & vgEmpresa & "' and rbr_id = " & vlRbr_id & "  "
         RsAdd = RetornaTabla(cad)
         ' A new id is the company's highest rbr_id plus 1. For example, a maximum of 57 gives 58.
         ' The row is inserted holding only company and id, and the update below fills in the rest.
@@ -451,12 +451,12 @@ Public Class Re_Frm_Ingreso_Rubros
 
         ' The fee item that was linked before loses both of its link fields, so it no longer
         ' points back to this item.
-        cad = "update rerubros set id_rubtasa = 0, id_rubprin = 0  where rbr_id =  " & dNumero & " "
+        cad = "update rerubros set id_rubtasa = 0, id_rubprin = 0  where rbr_codemp = '" & vgEmpresa & "' and rbr_id =  " & dNumero & " "
         EjecutarCadena(cad, 0)
         'actualiza campo con el codigo del rubro asociado
-        cad = "update rerubros set id_rubtasa = " & dValReturn & "  where rbr_id =  " & TxtRbr_id.Text & " "
+        cad = "update rerubros set id_rubtasa = " & dValReturn & "  where rbr_codemp = '" & vgEmpresa & "' and rbr_id =  " & TxtRbr_id.Text & " "
         EjecutarCadena(cad, 0)
-        cad = "update rerubros set id_rubprin = " & TxtRbr_id.Text & "  where rbr_id =  " & dValReturn & " "
+        cad = "update rerubros set id_rubprin = " & TxtRbr_id.Text & "  where rbr_codemp = '" & vgEmpresa & "' and rbr_id =  " & dValReturn & " "
         EjecutarCadena(cad, 0)
 
         Txtrbr_nombre_tasa.Text = RetornaNombreRubroRecaudacion(Val(Txtid_rubtasa.Text))
@@ -475,12 +475,13 @@ Public Class Re_Frm_Ingreso_Rubros
 
         ' Unlinking clears both link fields on the fee row and on this row, so neither side keeps
         ' a one-sided reference.
-        cad = "update rerubros set id_rubtasa = 0, id_rubprin = 0  where rbr_id =  " & dNumero1 & " "
+        cad = "update rerubros set id_rubtasa = 0, id_rubprin = 0  where rbr_codemp = '" & vgEmpresa & "' and rbr_id =  " & dNumero1 & " "
         EjecutarCadena(cad, 0)
-        cad = "update rerubros set id_rubtasa = 0, id_rubprin = 0  where rbr_id =  " & dNumero2 & " "
+        cad = "update rerubros set id_rubtasa = 0, id_rubprin = 0  where rbr_codemp = '" & vgEmpresa & "' and rbr_id =  " & dNumero2 & " "
         EjecutarCadena(cad, 0)
 
         Txtrbr_nombre_tasa.Text = ""
+        Txtid_rubtasa.Text = 0
         Txtid_rubprin.Text = 0
 
     End Sub
