@@ -89,6 +89,7 @@ Public Class Re_Frm_Ingreso_Rubros_Recibos
             TreeView01.Nodes(0).Expand()
 
         Catch ex As Exception
+            Funciones.Mensajes(ex.Message, 0)
 
         End Try
     End Sub
@@ -165,6 +166,7 @@ Public Class Re_Frm_Ingreso_Rubros_Recibos
 
         cad = "Select  * From rerubros_recibo Where rrb_id = '" & Replace(idRubro, "'", "''") & "'"
         RsAdd = RetornaTabla(cad)
+        Dim NewNode As TreeNode = Nothing
 
         ' A missing row means a new category. Only the key columns are inserted here. The name and
         ' accounts are written by the Actualizar call below, which runs for both new and existing
@@ -178,7 +180,7 @@ Public Class Re_Frm_Ingreso_Rubros_Recibos
             Insertar(RsAdd, "rerubros_recibo")
 
             'Inserta Nodo en el Arbol de Rubros
-            Dim NewNode As TreeNode = New TreeNode(idRubro & " - " & Me.TxtRrb_Nombre.Text.Trim.ToUpper)
+            NewNode = New TreeNode(idRubro & " - " & Me.TxtRrb_Nombre.Text.Trim.ToUpper)
             TreeView01.SelectedNode.Nodes.Add(NewNode)
 
         Else
@@ -190,6 +192,7 @@ Public Class Re_Frm_Ingreso_Rubros_Recibos
         RsAdd.Rows(0).Item("rrb_contra_cta") = Me.Txtrrb_contra_cta.Text.Trim
 
         Actualizar(RsAdd, "rerubros_recibo", "Where rrb_id = '" & Replace(idRubro, "'", "''") & "'")
+        If NewNode IsNot Nothing Then TreeView01.SelectedNode = NewNode
 
     End Sub
 
@@ -249,6 +252,13 @@ Public Class Re_Frm_Ingreso_Rubros_Recibos
 
         If pos > 0 Then
             sClaveNode = sTxt.Substring(0, pos - 2) 'extre la clave del arbol
+        End If
+
+        If sClaveNode.Length = 0 Then
+            Me.CmdEditar.Enabled = False
+            limpia_objetos()
+            Me.TxtPk.Text = "1"
+            Exit Sub
         End If
 
         Llena_Datos(sClaveNode)
