@@ -75,7 +75,7 @@ Public Class Re_Frm_Ingreso_Vehiculos
             Txtvhc_nro_chasis.Text = RsSql.Rows(0)("vhc_nro_chasis")
             Cmbvhc_color01.SelectedValue = RsSql.Rows(0)("vhc_color01")
             Cmbvhc_color02.SelectedValue = RsSql.Rows(0)("vhc_color02")
-            Txtvhc_observacion.Text = RsSql.Rows(0)("vhc_observacion")
+            Txtvhc_observacion.Text = Nvl(RsSql.Rows(0)("vhc_observacion"), "")
             ' A null count reads as 0.
             txtnroCambios.Text = Val(Nvl(RsSql.Rows(0)("vhc_nro_cambios"), 0))
 
@@ -120,6 +120,7 @@ Public Class Re_Frm_Ingreso_Vehiculos
         Cmbvhc_color01.SelectedValue = 0
         Cmbvhc_color02.SelectedValue = 0D
         Txtvhc_observacion.Text = ""
+        txtnroCambios.Text = 0
 
     End Sub
 
@@ -156,6 +157,7 @@ Public Class Re_Frm_Ingreso_Vehiculos
         RsAdd.Rows(0)("vhc_nro_chasis") = Txtvhc_nro_chasis.Text.Trim
         RsAdd.Rows(0)("vhc_color01") = Cmbvhc_color01.SelectedValue
         RsAdd.Rows(0)("vhc_color02") = Cmbvhc_color02.SelectedValue
+        RsAdd.Rows(0)("vhc_observacion") = Txtvhc_observacion.Text.Trim
         ' Each save writes the count from the last load plus one. For example, a loaded count of 3
         ' is stored as 4.
         RsAdd.Rows(0)("vhc_nro_cambios") = Val(txtnroCambios.Text) + 1
