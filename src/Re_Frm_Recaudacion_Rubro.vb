@@ -17,11 +17,11 @@ Public Class Re_Frm_Recaudacion_Rubro
             Dim sWhere = " and upper(c.rbr_nombre) like '%" & TxtBuscaPor.Text.Trim.ToUpper.Replace("'", "''") & "%' "
             If ChkBuscaPor.Checked = True Then sWhere = " and a.rbr_id = " & Val(TxtBuscaPor.Text.Trim) & " "
             Dim sWhere_usu = ""
-            If ChkUsuario.Checked = True Then
+            If ChkUsuario.Checked = True AndAlso CmbUsuario.SelectedValue IsNot Nothing Then
                 sWhere_usu = " and b.cod_usu = " & CmbUsuario.SelectedValue & " "
             End If
             Dim sWhere_rubro = ""
-            If ChkConcepto.Checked = True Then
+            If ChkConcepto.Checked = True AndAlso CmbRubros.SelectedValue IsNot Nothing Then
                 sWhere_rubro = " and a.rbr_id = " & CmbRubros.SelectedValue & " "
             End If
             cad = "select d.nomb_usu, c.rbr_nombre, c.rbr_cuenta, e.nom_cue, sum(a.rdd_total_pagar) as rdd_total_pagar
@@ -96,7 +96,7 @@ Public Class Re_Frm_Recaudacion_Rubro
 		from rerubros_v 
 		where rbr_id in(select a.rbr_id 
 				from rerecauda_det a	
-				left join rerecauda b on a.rcd_id = b.rcd_id
+				left join rerecauda b on a.rcd_codemp = b.rcd_codemp and a.rcd_id = b.rcd_id
 				where b.rcd_fecha between '" & sFechaIni & "' and '" & sFechaFin & "')
 		order by 1"
         RsSql = RetornaTabla(cad)
