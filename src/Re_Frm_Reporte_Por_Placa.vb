@@ -37,6 +37,10 @@ Public Class Re_Frm_Reporte_Por_Placa
         If RsSql.Rows.Count > 0 Then
             Grid1.DataSource = RsSql
             RepresentaNroRegistros(RsSql.Rows.Count)
+        Else
+            Grid2.DataSource = Nothing
+            CmdImprimir01.Enabled = False
+            TxtTotal.Text = FormatoNumeroSepara(0, vgDecimales)
         End If
         ' The header widths are applied in SELECT column order, so the query and vgHeader must
         ' list the same six columns.
@@ -63,11 +67,13 @@ Public Class Re_Frm_Reporte_Por_Placa
     Private Sub Grid1_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.RowEnter
         'Buscar los datos por placa
         Try
-            ' The cell name must match the vhc_placa column from the query. Any error here leaves
-            ' Grid2 as it was.
+            ' The cell name must match the vhc_placa column from the query. Any error here is
+            ' shown to the user and the total is reset.
             Dim vPlaca As Object = Grid1.Rows(e.RowIndex).Cells("vhc_placa").Value
             LlenaGrid2(vPlaca)
         Catch ex As Exception
+            TxtTotal.Text = FormatoNumeroSepara(0, vgDecimales)
+            Mensajes(ex.Message, 0)
         End Try
     End Sub
 
