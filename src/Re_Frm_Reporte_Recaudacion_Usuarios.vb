@@ -112,6 +112,7 @@ Public Class Re_Frm_Reporte_Recaudacion_Usuarios
     End Sub
 
     Private Sub BtnImprimirRIDE_Click(sender As System.Object, e As System.EventArgs) Handles BtnImprimirRIDE.Click
+        If Grid1.SelectedCells.Count = 0 Then Exit Sub
         Dim i As Integer = Grid1.SelectedCells(0).RowIndex
         If i < 0 Then i = 0
         Dim NumFactura As Double = Val(Grid1.Rows(CInt(Val(i))).DataBoundItem("rcd_id").ToString)
