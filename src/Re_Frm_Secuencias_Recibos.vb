@@ -76,14 +76,20 @@ Public Class Re_Frm_Secuencias_Recibos
         Dim Cupocre1 As String = Txtcupocre1.Text
         Dim Cupocre2 As String = Txtcupocre2.Text
 
-        ' Val reads only a leading number with a dot decimal, so "1,50" is saved as 1 and blank
-        ' text as 0. InvariantCulture keeps the dot in the SQL whatever the machine locale.
-        cad = "update tablas set vendedor = '" + Replace(TelefoLet, "'", "''") + "', cupocre1 = " + Val(Cupocre1).ToString(Globalization.CultureInfo.InvariantCulture) + ", cupocre2 = " + Val(Cupocre2).ToString(Globalization.CultureInfo.InvariantCulture) + "
+        ' LeerNumero reads the text in the machine locale, falling back to Val, so blank text is
+        ' saved as 0. InvariantCulture keeps the dot in the SQL whatever the machine locale.
+        cad = "update tablas set vendedor = '" + Replace(TelefoLet, "'", "''") + "', cupocre1 = " + LeerNumero(Cupocre1).ToString(Globalization.CultureInfo.InvariantCulture) + ", cupocre2 = " + LeerNumero(Cupocre2).ToString(Globalization.CultureInfo.InvariantCulture) + "
         where codemp = '" + Replace(vgEmpresa, "'", "''") + "' 
         and codtab = " & icta & " 
         and codigo = " & icree & " "
 
         EjecutarCadena(cad, 0)
     End Sub
+
+    Private Function LeerNumero(texto As String) As Double
+        Dim valor As Double
+        If Double.TryParse(texto, Globalization.NumberStyles.Float, Globalization.CultureInfo.CurrentCulture, valor) Then Return valor
+        Return Val(texto)
+    End Function
 
 End Class
