@@ -7,8 +7,11 @@ Partial Public Class Re_Frm_Facturar
     ''' status 6 is written to the header and its movement rows.
     ''' </summary>
     Private Sub Anular()
-        ' Stops only when both the key and the id number are empty.
+        ' Stops when both the key and the id number are empty, or when no invoice key is loaded.
         If TxtPk.Text.Trim.Length = 0 And Txtcedruc.Text.Length = 0 Then
+            Exit Sub
+        End If
+        If Val(TxtPk.Text) = 0 Then
             Exit Sub
         End If
         Dim fecha As Date
