@@ -87,14 +87,15 @@ Public Class Ro_Frm_Activar_Desativar_Asistencia
         where codigo = " & Codigo & " "
         Call EjecutarCadena(cad, 0)
 
-        ' Every save, including a date change, rewrites reg_asist for all active employees: 1 for
-        ' tipo 0, otherwise 0, so individual choices are reset.
+        ' With tipo 0 every save sets reg_asist to 1 for all active employees; with tipo 1 it is
+        ' reset to 0 only when the stored tipo was not already 1, so individual choices are kept.
         If Todos = 0 Then
             cad = "update rodatper_adi set reg_asist = 1 where a_cedruc in(select cedruc from rodatper where estado = 1)"
-        Else
+            Call EjecutarCadena(cad, 0)
+        ElseIf RsAdd.Rows.Count = 0 OrElse RsAdd.Rows(0).Item("tipo").ToString.Trim <> "1" Then
             cad = "update rodatper_adi set reg_asist = 0 where a_cedruc in(select cedruc from rodatper where estado = 1)"
+            Call EjecutarCadena(cad, 0)
         End If
-        Call EjecutarCadena(cad, 0)
 
     End Sub
 
@@ -147,7 +148,7 @@ Public Class Ro_Frm_Activar_Desativar_Asistencia
         Call InitGrid(Me.Grid1)
 
         For Each rows As DataGridViewRow In Grid1.Rows
-            If rows.Cells("reg_asist").Value = True Then
+            If Not IsDBNull(rows.Cells("reg_asist").Value) AndAlso rows.Cells("reg_asist").Value = True Then
                 rows.DefaultCellStyle.ForeColor = Color.Blue
             End If
         Next
@@ -185,7 +186,7 @@ Public Class Ro_Frm_Activar_Desativar_Asistencia
 
             Dim vlr As Integer
             Dim Cte As String = Me.Grid1.Rows(Fila).DataBoundItem("cedruc").ToString
-            Dim Activa As Boolean = Me.Grid1.Rows(Fila).Cells("reg_asist").Value
+            Dim Activa As Boolean = Not IsDBNull(Me.Grid1.Rows(Fila).Cells("reg_asist").Value) AndAlso Me.Grid1.Rows(Fila).Cells("reg_asist").Value
             If Activa = False Then
                 vlr = 1
                 Me.Grid1.Rows(Fila).Cells("reg_asist").Value = True
