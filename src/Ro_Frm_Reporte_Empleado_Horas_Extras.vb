@@ -135,17 +135,17 @@ Public Class Ro_Frm_Reporte_Empleado_Horas_Extras
                 Grid1.Rows(nLinea1).Cells("descuentos").Value = RsDet.Rows(i).Item("descuentos").ToString.Trim
                 Grid1.Rows(nLinea1).Cells("neto").Value = RsDet.Rows(i).Item("neto").ToString.Trim
 
-                lRegimen_total_ingreso += Val(RsDet.Rows(i).Item("ingreso").ToString)
-                lRegimen_total_descuento += Val(RsDet.Rows(i).Item("descuentos").ToString)
-                lRegimen_total_neto += Val(RsDet.Rows(i).Item("neto").ToString)
+                lRegimen_total_ingreso += Val(Convert.ToString(RsDet.Rows(i).Item("ingreso"), System.Globalization.CultureInfo.InvariantCulture))
+                lRegimen_total_descuento += Val(Convert.ToString(RsDet.Rows(i).Item("descuentos"), System.Globalization.CultureInfo.InvariantCulture))
+                lRegimen_total_neto += Val(Convert.ToString(RsDet.Rows(i).Item("neto"), System.Globalization.CultureInfo.InvariantCulture))
 
-                lRubro_total_ingreso += Val(RsDet.Rows(i).Item("ingreso").ToString)
-                lRubro_total_descuento += Val(RsDet.Rows(i).Item("descuentos").ToString)
-                lRubro_total_neto += Val(RsDet.Rows(i).Item("neto").ToString)
+                lRubro_total_ingreso += Val(Convert.ToString(RsDet.Rows(i).Item("ingreso"), System.Globalization.CultureInfo.InvariantCulture))
+                lRubro_total_descuento += Val(Convert.ToString(RsDet.Rows(i).Item("descuentos"), System.Globalization.CultureInfo.InvariantCulture))
+                lRubro_total_neto += Val(Convert.ToString(RsDet.Rows(i).Item("neto"), System.Globalization.CultureInfo.InvariantCulture))
 
-                tTotal_ingreso += Val(RsDet.Rows(i).Item("ingreso").ToString)
-                tTotal_descuento += Val(RsDet.Rows(i).Item("descuentos").ToString)
-                tTotal_neto += Val(RsDet.Rows(i).Item("neto").ToString)
+                tTotal_ingreso += Val(Convert.ToString(RsDet.Rows(i).Item("ingreso"), System.Globalization.CultureInfo.InvariantCulture))
+                tTotal_descuento += Val(Convert.ToString(RsDet.Rows(i).Item("descuentos"), System.Globalization.CultureInfo.InvariantCulture))
+                tTotal_neto += Val(Convert.ToString(RsDet.Rows(i).Item("neto"), System.Globalization.CultureInfo.InvariantCulture))
             Next
             'subtotal por rubro y totales generales
             If lRubro_total_ingreso > 0 Then
