@@ -1,4 +1,5 @@
 Public Class Ro_Frm_Reporte_Liquidaciones
+    Private _FilaDetalle As Integer = 0
     Private Sub Ro_Frm_Reporte_Liquidaciones_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         DttDesde.Value = RetornaFechaReportes(1, 0)
         DttHasta.Value = RetornaFechaReportes(2, 0)
@@ -70,7 +71,7 @@ Public Class Ro_Frm_Reporte_Liquidaciones
         Dim DTReporte As New DataTable("Tabla")
         DTReporte.Columns.Add("codigo")
         DTReporte.Columns.Add("descripcion")
-        DTReporte.Columns.Add("monto")
+        DTReporte.Columns.Add("monto", GetType(Double))
 
         If RsDet.Rows.Count > 0 Then
             Dim DR As DataRow
@@ -130,12 +131,13 @@ Public Class Ro_Frm_Reporte_Liquidaciones
     End Sub
 
     Private Sub Grid1_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.RowEnter
+        _FilaDetalle = e.RowIndex
         RepresentaDetalle()
     End Sub
 
     Private Sub RepresentaDetalle()
         Try
-            Dim _miRow As Integer = Grid1.SelectedCells(0).RowIndex
+            Dim _miRow As Integer = _FilaDetalle
             Dim _Codigo As String = Grid1.Rows(_miRow).DataBoundItem("codigo").ToString.Trim
             Dim _Filtro As String = ""
             Dim _Suma As Double = 0
