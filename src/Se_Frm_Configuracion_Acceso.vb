@@ -31,8 +31,9 @@ Public Class Se_Frm_Configuracion_Acceso
                 End Select
                 ContadorLine = ContadorLine + 1
             Loop
-            FileClose(ArchivoConfig)
         Catch ex As Exception
+        Finally
+            If ArchivoConfig <> 0 Then FileClose(ArchivoConfig)
         End Try
     End Sub
 
