@@ -52,7 +52,7 @@ Public Class Se_Frm_Resetear_Claves
         CmdAceptar.Enabled = False
         Dim it As String
         it = TxtBuscaPor.Text.Trim.ToUpper.Replace("'", "''")
-        Dim Cmd As String = " and (upper(cedruc) like '%" & it & "%' OR UPPER(DESCRIP) LIKE '%" & it & "%') "
+        Dim Cmd As String = " and codemp = '" & vgEmpresa & "' and (upper(cedruc) like '%" & it & "%' OR UPPER(DESCRIP) LIKE '%" & it & "%') "
         cad = "select cedruc as datoPrincipal, descrip, clave , md5(trim(cedruc)) as clave_ori, 0 as cod_usu
         from rodatper
         where estado = 1
