@@ -37,6 +37,7 @@ Public Class Se_Frm_Usuarios
 
                 ChkCtrolBI.Checked = RsSql.Rows(0)("ctrol_bi")
 
+                TxtCedRuc.Text = ""
                 ChkEmpleado.Checked = False
                 TxtNombreEmpleado.Text = ""
                 TxtDepartamento.Text = 0
@@ -58,6 +59,7 @@ Public Class Se_Frm_Usuarios
                 Txtcorreo_origen.Text = RsSql.Rows(0)("correo_origen").ToString.Trim
                 Txtpass_origen.Text = DecodeBase64ToString(RsSql.Rows(0)("pass_origen").ToString.Trim)
                 PnlCorreoOrigen.Visible = False
+                ChkCorreoOrigen.Checked = False
                 If Txtcorreo_origen.Text.Trim.Length > 0 Then
                     PnlCorreoOrigen.Visible = True
                     ChkCorreoOrigen.Checked = True
@@ -98,6 +100,7 @@ Public Class Se_Frm_Usuarios
         HabilitarLocal(True)
     End Sub
     Private Sub CmdNuevo_Click(sender As Object, e As EventArgs) Handles CmdNuevo.Click
+        TxtCedRuc.Text = ""
         LimpiaObjetosFormulario(Me)
         HabilitarLocal(True)
         TxtNombUsu.Select()
