@@ -33,8 +33,8 @@ Public Class SiFrmBuscarAdministrador
 	    " & sWhere & "
 	    order by a.descrip"
         RsSql = Bdd.RetornaTabla(sql)
+        Grid1.DataSource = RsSql
         If RsSql.Rows.Count > 0 Then
-            Grid1.DataSource = RsSql
             RepresentaNroRegistros(RsSql.Rows.Count)
         End If
 
