@@ -7,6 +7,10 @@ Public Class SiFrmBuscarCatalogo
         TxtBuscaPor.Select()
     End Sub
 
+    Private Sub SiFrmBuscarCatalogo_VisibleChanged(sender As Object, e As EventArgs) Handles MyBase.VisibleChanged
+        If Me.Visible Then Me.Tag = ""
+    End Sub
+
     ''' <summary>
     ''' Reloading on Activated rather than Load refreshes the list each time the hidden form is
     ''' shown again or regains focus after the add dialog, so new entries appear.
