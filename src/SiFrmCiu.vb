@@ -211,6 +211,10 @@ Public Class SiFrmCiu
 
             If RsAdd.Rows.Count = 0 Then
                 '* INSERTA
+                If scodtab Is Nothing OrElse scodtab.ToString.Trim.Length = 0 Then
+                    Mensajes("Debe seleccionar un grupo, por favor verifique", 0)
+                    Exit Sub
+                End If
                 sql = "select max(codigo) as codigo from ciu where codemp = '" & vgEmpresa & "' and codigo > 0 and codtab = " & scodtab & " "
                 RsTmp = RetornaTabla(sql)
                 If RsTmp.Rows.Count > 0 Then sCodigoCiu = Nvl(RsTmp.Rows(0).Item("codigo"), 0) + 1
@@ -264,7 +268,7 @@ Public Class SiFrmCiu
             Call GrabaDatosAdicionales(sCedRuc)
 
         Catch ex As Exception
-
+            Mensajes(ex.Message, 0)
         End Try
     End Sub
 
@@ -298,7 +302,7 @@ Public Class SiFrmCiu
 
 
         Catch ex As Exception
-
+            Mensajes(ex.Message, 0)
         End Try
     End Sub
 
