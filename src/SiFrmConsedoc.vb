@@ -44,6 +44,7 @@ Public Class SiFrmConsedoc
                 End If
             Loop
             CmdAceptar.Visible = False : TxtCns_numero.Visible = False : OptIntExt00.Visible = False : OptIntExt01.Visible = False
+            Mensajes(sCadenaFinal, 0)
         Else
             TxtCns_numero.Text = sNumero
         End If
