@@ -193,6 +193,7 @@ Public Class SiFrmCreacionCuentas
     End Sub
 
     Private Sub CmdBuscaCiu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdBuscaCiu.Click
+        If TxtDato Is Nothing OrElse TxtNomb Is Nothing Then Exit Sub
         SiFrmCiuBuscar.ShowDialog()
         Dim xCod As String = SiFrmCiuBuscar.Tag
         SiFrmCiuBuscar.Close()
