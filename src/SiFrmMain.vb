@@ -299,6 +299,7 @@ Public Class SiFrmMain
     Private Sub LlamaGenerarMenu(ByVal nCodSis As String)
         ' Debitar módulos anteriores 
         Me.Controls.Remove(mnuMenuUsuario)
+        mnuMenuUsuario.Dispose()
         mnuMenuUsuario = New MenuStrip
 
         cad = "select a.opcion as retorna
@@ -316,7 +317,7 @@ Public Class SiFrmMain
     End Sub
 
     ''' <summary>
-    ''' Any exception here is swallowed, leaving year, logo or title unset without notice.
+    ''' Any exception here is shown to the user; year, logo or title may remain unset.
     ''' </summary>
     Private Sub DatosInstitucionGenerales()
         Try
@@ -344,7 +345,7 @@ Public Class SiFrmMain
             PnlTitulos.Visible = True
 
         Catch ex As Exception
-
+            Mensajes(ex.Message, 0)
         End Try
     End Sub
 
