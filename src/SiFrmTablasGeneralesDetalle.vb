@@ -145,6 +145,11 @@ Public Class SiFrmTablasGeneralesDetalle
     Private Sub CmdEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdEditar.Click
         Dim nFila As Integer
 
+        If Grid1.SelectedCells.Count = 0 Then
+            HabilitarClass(False)
+            Exit Sub
+        End If
+
         Habilitar(True)
 
         ' This reads the first selected cell's row. It needs a row to be selected.
@@ -246,6 +251,9 @@ Public Class SiFrmTablasGeneralesDetalle
         End If
 
 
+        If Grid1.SelectedCells.Count = 0 Then
+            Exit Sub
+        End If
         nFila = Grid1.SelectedCells(0).RowIndex
         nCodTab = Val(TxtPk.Text)
         nCodigo = Grid1.Rows(nFila).DataBoundItem("codigo")
