@@ -44,10 +44,12 @@ Public Class SiFrmTiposComprobantes
 		TxtPk.Text = 1
 
 		' Reloading brings the view back to the row kept in TxtNroFila, which starts at 0.
-		Grid1.FirstDisplayedScrollingRowIndex = Val(TxtNroFila.Text)
-		Grid1.Refresh()
-		Grid1.CurrentCell = Grid1.Rows(Val(TxtNroFila.Text)).Cells(1)
-		Grid1.Rows(Val(TxtNroFila.Text)).Selected = True
+		If Grid1.Rows.Count > 0 Then
+			Grid1.FirstDisplayedScrollingRowIndex = Val(TxtNroFila.Text)
+			Grid1.Refresh()
+			Grid1.CurrentCell = Grid1.Rows(Val(TxtNroFila.Text)).Cells(1)
+			Grid1.Rows(Val(TxtNroFila.Text)).Selected = True
+		End If
 
 	End Sub
 
@@ -77,6 +79,10 @@ Public Class SiFrmTiposComprobantes
 		Dim i As Integer
 		Dim nFilaActual As Integer
 
+		If Grid1.Rows.Count = 0 Then
+			HabilitarClass(False)
+			Exit Sub
+		End If
 		Habilitar(True)
 
 		nFilaActual = Grid1.SelectedCells(0).RowIndex
@@ -151,6 +157,7 @@ Public Class SiFrmTiposComprobantes
 				End If
 			End If
 		Catch ex As Exception
+			Mensajes(ex.Message, 0)
 		End Try
 	End Sub
 
