@@ -208,28 +208,28 @@ Module SiModCreaCuentas
         'Si es inventario ó activos debe recuperar informacion de la cuenta  padre para heredar la configuracion
         If vgCodSistema = 3 And sQuitaNivel.Trim.Length > 0 Then
             sql = "select * from inplacta where " & GetEmp("", 0, 0, "") & " and cuenta = '" & TextoSql(sQuitaNivel) & "' "
-            RsSql = RetornaTabla(sql)
-            If RsSql.Rows.Count > 0 Then
+            Dim RsPadre = RetornaTabla(sql)
+            If RsPadre.Rows.Count > 0 Then
                 ' Inventory keeps its counter account in contracta, while assets read it from
                 ' cuentacr.
-                sCuentaCo = RsSql.Rows(0).Item("cuentaco").ToString.Trim
-                sContraCta = RsSql.Rows(0).Item("contracta").ToString.Trim
-                nIva = Nvl(RsSql.Rows(0).Item("ivanosi"), 0)
+                sCuentaCo = RsPadre.Rows(0).Item("cuentaco").ToString.Trim
+                sContraCta = RsPadre.Rows(0).Item("contracta").ToString.Trim
+                nIva = Nvl(RsPadre.Rows(0).Item("ivanosi"), 0)
             End If
-            RsSql.Dispose()
+            RsPadre.Dispose()
         End If
         If vgCodSistema = 5 And sQuitaNivel.Trim.Length > 0 Then
             sql = "select * from acplacta where " & GetEmp("", 0, 0, "") & " and cuenta = '" & TextoSql(sQuitaNivel) & "' "
-            RsSql = RetornaTabla(sql)
-            If RsSql.Rows.Count > 0 Then
-                sCuentaCo = RsSql.Rows(0).Item("cuentaco").ToString.Trim
-                sContraCta = RsSql.Rows(0).Item("cuentacr").ToString.Trim
-                nVidaAct = RsSql.Rows(0).Item("vidautil")
-                nDeprecia = RsSql.Rows(0).Item("deprecia")
-                nVidaAlter = RsSql.Rows(0).Item("vidautilalter")
-                nIva = Nvl(RsSql.Rows(0).Item("ivanosi"), 0)
+            Dim RsPadre = RetornaTabla(sql)
+            If RsPadre.Rows.Count > 0 Then
+                sCuentaCo = RsPadre.Rows(0).Item("cuentaco").ToString.Trim
+                sContraCta = RsPadre.Rows(0).Item("cuentacr").ToString.Trim
+                nVidaAct = RsPadre.Rows(0).Item("vidautil")
+                nDeprecia = RsPadre.Rows(0).Item("deprecia")
+                nVidaAlter = RsPadre.Rows(0).Item("vidautilalter")
+                nIva = Nvl(RsPadre.Rows(0).Item("ivanosi"), 0)
             End If
-            RsSql.Dispose()
+            RsPadre.Dispose()
         End If
 
         ' The new level is the parent's niv_cue plus one.
