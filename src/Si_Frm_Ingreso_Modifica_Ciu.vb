@@ -263,6 +263,7 @@ Public Class Si_Frm_Ingreso_Modifica_Ciu
                 RsAdd.Rows(0).Item("contesp_nrores") = ""
                 RsAdd.Rows(0).Item("obligado_conta") = 0
                 RsAdd.Rows(0).Item("clave") = ""
+                RsAdd.Rows(0).Item("hiscli") = Val(TxtHisCli.Text)
                 Insertar(RsAdd, "ciu_adi")
             Else
                 RsAdd.Rows(0).Item("fechanac") = Funciones.FormatoFecha(DttfechaNac.Value)
