@@ -64,8 +64,8 @@ Public Class Si_Frm_Parametros_Generales
     End Sub
 
     Private Sub Grid1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.CellContentClick
-        If Grid1.SelectedCells.Count = 0 Then Exit Sub
-        Dim iRowNum = Grid1.SelectedCells(0).RowIndex
+        If e.RowIndex < 0 Then Exit Sub
+        Dim iRowNum = e.RowIndex
         If Grid1.Columns(e.ColumnIndex).Name.ToUpper = "PARAMETRO" Then
             Dim data_dbcodigo As Integer
             Dim Data_parametro As Boolean = Grid1.Rows(iRowNum).Cells("parametro").Value
