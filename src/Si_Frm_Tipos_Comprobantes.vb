@@ -40,7 +40,7 @@ Public Class Si_Frm_Tipos_Comprobantes
             If Grid1.SelectedCells.Count = 0 Then
                 Exit Sub
             End If
-            Dim nfila As Integer = Grid1.SelectedCells.Item(0).RowIndex
+            Dim nfila As Integer = e.RowIndex
             RepresentaDatos(nfila)
         Catch ex As Exception
             'No se va a ver ???
@@ -61,10 +61,10 @@ Public Class Si_Frm_Tipos_Comprobantes
         RsCad = Bdd.RetornaTabla(cad)
         If RsCad.Rows.Count > 0 Then
             Me.TxtSigTip.Text = RsCad.Rows(0).Item("sig_tip").ToString
-            Me.TxtDes_tip.Text = RsCad.Rows(0).Item("des_tip")
-            Me.TxtAcu_Tip.Text = RsCad.Rows(0).Item("acu_tip")
+            Me.TxtDes_tip.Text = RsCad.Rows(0).Item("des_tip").ToString
+            Me.TxtAcu_Tip.Text = RsCad.Rows(0).Item("acu_tip").ToString
             ' Any nonzero reiniciasec value checks the box; only 0 leaves it clear.
-            ChkReiniciaSec.Checked = IIf(RsCad.Rows(0).Item("reiniciasec") = 0, False, True)
+            ChkReiniciaSec.Checked = IIf(IsDBNull(RsCad.Rows(0).Item("reiniciasec")) OrElse RsCad.Rows(0).Item("reiniciasec") = 0, False, True)
             TxtPk.Text = "1"
         End If
     End Sub
@@ -98,6 +98,7 @@ Public Class Si_Frm_Tipos_Comprobantes
 
     Private Overloads Sub CmdCancelar_Click(sender As Object, e As EventArgs) Handles CmdCancelar.Click
         HabilitarLocal(False)
+        If Grid1.CurrentRow IsNot Nothing Then RepresentaDatos(Grid1.CurrentRow.Index)
     End Sub
 
     Private Sub Grabar()
@@ -120,7 +121,7 @@ Public Class Si_Frm_Tipos_Comprobantes
             RsAdd.Rows(0).Item("fec_mod") = vgFechaServer
             RsAdd.Rows(0).Item("mod_por") = vgCodUsu
 
-            Bdd.Actualizar(RsAdd, "cotipcom", " where " & GetEmp() & "  and sig_tip = '" & Cod.Replace("'", "''") & "' ")
+            Bdd.Actualizar(RsAdd, "cotipcom", " where " & GetEmp() & "  and sistema = " & vgCodSistema & "  and sig_tip = '" & Cod.Replace("'", "''") & "' ")
         End If
     End Sub
 End Class
