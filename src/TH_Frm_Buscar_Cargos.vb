@@ -12,10 +12,11 @@ Public Class TH_Frm_Buscar_Cargos
         Grid1.DataSource = Nothing
         RepresentaNroRegistros(0)
 
-        vlBusca = " and upper(a.u_gestion) like '" & TxtBuscaPor.Text.Trim.ToUpper.Replace("'", "''") & "%' "
+        vlBusca = " and upper(b.nom_cue) like @busca "
         If ChkBuscaPor.Checked Then
-            vlBusca = " and upper(a.departamento) like '" & TxtBuscaPor.Text.Trim.ToUpper.Replace("'", "''") & "%' "
+            vlBusca = " and upper(a.departamento) like @busca "
         End If
+        If TxtBuscaPor.Text.Trim = "" Then vlBusca = ""
 
         vlListaExt = ""
         ' Only a value above zero adds the exclusion; the hidden box starts at "0", so by default
@@ -28,10 +29,10 @@ Public Class TH_Frm_Buscar_Cargos
         ' name; rows sort by unit code, then position name.
         cad = "select b.cuenta, b.nom_cue, a.crg_id, a.nombre, a.sueldo
         from rocargos a
-        left join roplacta b on b.anio = " & vgAnio & " and a.departamento = b.cuenta
-        where a.inactivo = 0 " & vlListaExt & "
+        left join roplacta b on a.codemp = b.codemp and b.anio = " & vgAnio & " and a.departamento = b.cuenta
+        where a.inactivo = 0 " & vlBusca & vlListaExt & "
         order by 1, 4"
-        RsSql = Bdd.RetornaTabla(cad)
+        RsSql = RetornaTablaParametros(cad, New Npgsql.NpgsqlParameter("@busca", TxtBuscaPor.Text.Trim.ToUpper & "%"))
         If RsSql.Rows.Count > 0 Then
             CmdAceptar.Enabled = True
             Grid1.DataSource = RsSql
@@ -44,6 +45,10 @@ Public Class TH_Frm_Buscar_Cargos
         vgHeader = {{100, "CODIGO", "S"}, {320, "UNIDAD DE GESTIÓN", "S"}, {70, "CARGO", "S"},
                             {300, "DENOMINACIÓN", "S"}, {100, "SUELDO", "N2"}}
         Call Funciones.InitGrid(ObjGrid, vgHeader, 0, 0, 0, 0)
+    End Sub
+
+    Private Sub TxtBuscaPor_TextChanged(sender As Object, e As EventArgs) Handles TxtBuscaPor.TextChanged
+        LlenaGrid()
     End Sub
 
     Private Sub CmdAceptar_Click(sender As Object, e As EventArgs) Handles CmdAceptar.Click
