@@ -233,6 +233,7 @@ Partial Public Class TH_Frm_Ingreso_Distributivo
     Private Sub CmdCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCancelar.Click
 
         Habilitar(False)
+        ConsultarDatos(Val(TxtPk.Text))
     End Sub
 
     Private Sub CmdGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdGrabar.Click
