@@ -173,6 +173,8 @@ Partial Public Class TH_Frm_Ingreso_Distributivo
             BtnDevolverPresu.Enabled = False
         Else
             CmdEditar.Enabled = True
+            BtnAprobar.Enabled = True
+            BtnDevolverPresu.Enabled = True
             BtnCerrarDistributivo.Enabled = True
             If nParametro = 2 Then
                 BtnCerrarDistributivo.Enabled = False
