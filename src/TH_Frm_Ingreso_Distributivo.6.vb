@@ -125,10 +125,10 @@ Partial Public Class TH_Frm_Ingreso_Distributivo
         a.partida as partida_ori,
         a.sueldo as suelunif_ori
         from rocargos  a
-        left join roplacta b on b.anio = " & vgAnio & " and a.departamento = b.cuenta 
+        left join roplacta b on a.codemp = b.codemp and b.anio = " & vgAnio & " and a.departamento = b.cuenta 
         left join tablas d on a.codemp = d.codemp and d.codtab = 88 and d.codigo > 0 and a.regimen = d.codigo
         where a.inactivo = 0
-        and a.crg_id not in(select crg_id from rodatper)
+        and a.crg_id not in(select crg_id from rodatper where estado = 1)
         and d.tipocta = 0
         order by 1, 2;"
         Call Bdd.EjecutarCadena(cad, 0)
@@ -480,7 +480,7 @@ Partial Public Class TH_Frm_Ingreso_Distributivo
             End If
 
         Catch ex As Exception
-
+            Mensajes(ex.Message, 0)
         End Try
     End Sub
 
