@@ -239,6 +239,7 @@ Partial Public Class TH_Frm_Ingreso_Distributivo
         If nMeses < 1 Or nMeses > 12 Then
             Mensajes("El Nro. de Meses debe ser entre 1 y 12", 0)
             nMeses = 12
+            GridView1.Rows(e.RowIndex).Cells("nro_meses").Value = nMeses
         End If
 
         ' Only edits to months or salary trigger the recalculation, and only for rows with a

@@ -198,6 +198,7 @@ Partial Public Class TH_Frm_Ingreso_Distributivo
             If nNum_meses < 1 Or nNum_meses > 12 Then
                 Mensajes("El Nro. de Meses debe ser entre 1 y 12", 0)
                 nNum_meses = 12
+                GridView1.Rows(nRowIndex).Cells("nro_meses").Value = nNum_meses
             End If
 
 
