@@ -121,7 +121,7 @@ Partial Public Class TH_Frm_Ingreso_Distributivo
         a.partida as partida_ori,
         a.sueldo as suelunif_ori
         from rocargos  a
-        left join roplacta b on b.anio = " & vgAnio & " and a.departamento = b.cuenta 
+        left join roplacta b on a.codemp = b.codemp and b.anio = " & vgAnio & " and a.departamento = b.cuenta 
         left join tablas d on a.codemp = d.codemp and d.codtab = 88 and d.codigo > 0 and a.regimen = d.codigo
         where a.crg_id = " & nCrgIdNew & "
         order by 1, 2;"
@@ -281,11 +281,11 @@ Partial Public Class TH_Frm_Ingreso_Distributivo
 
             ' Vacant positions have no cedruc, so only the position is updated for them.
             If strCedruc.ToString.Trim.Length > 0 Then
-                cad = "update rodatper set suelunif = " & dblSueldo & " where cedruc = '" & strCedruc.ToString.Replace("'", "''") & "'"
+                cad = "update rodatper set suelunif = " & dblSueldo.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where cedruc = '" & strCedruc.ToString.Replace("'", "''") & "'"
                 EjecutarCadena(cad, 0)
             End If
 
-            cad = "update rocargos set sueldo = " & dblSueldo & ", sueldoiess = " & dblSueldo & " where crg_id = " & nCrgId & " "
+            cad = "update rocargos set sueldo = " & dblSueldo.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", sueldoiess = " & dblSueldo.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where crg_id = " & nCrgId & " "
             EjecutarCadena(cad, 0)
 
             ' Shows progress as done/total, for example 3/40.
