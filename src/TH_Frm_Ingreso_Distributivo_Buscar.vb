@@ -7,10 +7,11 @@ Public Class TH_Frm_Ingreso_Distributivo_Buscar
     Private Sub LlenaGrid()
         CmdAceptar.Enabled = False
         Grid1.DataSource = Nothing : RepresentaNroRegistros(0)
-        Dim cadena As String = " and a.codigo_dist = " & TxtBuscaPor.Text.Trim.ToUpper & " "
+        Dim cadena As String = " and upper(a.observacion) like @busca "
         If ChkBuscaPor.Checked = True Then
-            cadena = " and upper(a.observacion) like '" & TxtBuscaPor.Text.Trim.ToUpper & "%' "
+            cadena = " and a.codigo_dist = @codigo "
         End If
+        If TxtBuscaPor.Text.Trim = "" Then cadena = ""
 
         Dim sFiltra As String = ""
         ' A parameter of 1 limits the list to rows with cerrado_tthh = 1. Any other value does not
@@ -32,9 +33,9 @@ Public Class TH_Frm_Ingreso_Distributivo_Buscar
         b.descrip as estado, a.codigo_dist
         from ro_distributivo_cab a
         left join tablas b on b.codemp = '0004' and b.codtab = 2 and b.codigo > 0 and a.aprobado = b.codigo
-        where a.codigo_dist > 0 " & sFiltra & " " & filtra & "  
+        where a.codigo_dist > 0 " & sFiltra & " " & filtra & " " & cadena & "  
         order by a.codigo_dist desc;"
-        RsSql = Bdd.RetornaTabla(cad)
+        RsSql = RetornaTablaParametros(cad, New Npgsql.NpgsqlParameter("@busca", TxtBuscaPor.Text.Trim.ToUpper & "%"), New Npgsql.NpgsqlParameter("@codigo", CDec(Val(TxtBuscaPor.Text))))
         If RsSql.Rows.Count > 0 Then
             CmdAceptar.Enabled = True
             Grid1.DataSource = RsSql : RepresentaNroRegistros(RsSql.Rows.Count)
