@@ -16,7 +16,7 @@ Public Class Te_Frm_Certificado_No_Adeudar_Buscar
             Sqladd = " and upper(b.descrip) like '" & Me.TxtBuscaPor.Text.Trim.ToUpper.Replace("'", "''") & "%' "
         End If
 
-        ' Sorts on the joined text, so "9-2024" lists above "10-2024".
+        ' Sorts by year and then by certificate number, newest first.
         cad = "select a.crt_nro_certificacion||'-'||a.crt_anio as nro_certificado, a.crt_fecha, 
         substring(a.cedruc,1,10) as cedruc, b.descrip as beneficiario, 
         c.descrip as estado, a.crt_id
@@ -24,7 +24,7 @@ Public Class Te_Frm_Certificado_No_Adeudar_Buscar
         left join ciu b on a.crt_codemp = b.codemp and a.cedruc = b.cedruc
         left join tablas c on a.crt_codemp = c.codemp and c.codtab = 2 and c.codigo > 0 and a.crt_estado = c.codigo
         where a.crt_codemp = '" & vgEmpresa & "' " & Sqladd & " 
-        order by 1 desc ;"
+        order by a.crt_anio desc, a.crt_nro_certificacion desc ;"
 
         RsSql = RetornaTabla(cad)
         ' With no rows Aceptar stays disabled, so the click handler never reads an empty grid.
