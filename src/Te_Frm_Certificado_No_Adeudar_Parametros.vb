@@ -51,5 +51,6 @@ Public Class Te_Frm_Certificado_No_Adeudar_Parametros
 
     Private Sub CmdCancelar_Click(sender As Object, e As EventArgs) Handles CmdCancelar.Click
         Habilitar_local(False)
+        Buscar()
     End Sub
 End Class
