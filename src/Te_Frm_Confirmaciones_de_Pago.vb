@@ -1,4 +1,5 @@
 Public Class Te_Frm_Confirmaciones_de_Pago
+    Private FuenteNegrita As Font
     Private Sub Te_Frm_Confirmaciones_de_Pago_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CargarCombos(CmbCuentas)
         LlenaGrid()
@@ -7,13 +8,16 @@ Public Class Te_Frm_Confirmaciones_de_Pago
         Grid1.DataSource = Nothing
         RepresentaNroRegistros(0)
 
-        Dim sBusca0 = " and upper(b.descrip) like '%" & TxtBuscaPor.Text.Trim.ToUpper & "%' "
-        If ChkBuscaPor.Checked Then sBusca0 = " and a.cedruc like '%" & TxtBuscaPor.Text.Trim & "%' "
+        ' The search picks whole transfers that have a beneficiary matching it, so their totals and
+        ' counts stay whole.
+        Dim sBusca0 = " and a.acu_tip in (select x.acu_tip from codetspi x join ciu y on y.codemp = x.codemp and y.cedruc = x.cedruc where x.codemp = a.codemp and x.anio = a.anio and x.sig_tip = a.sig_tip and upper(y.descrip) like @busca) "
+        If ChkBuscaPor.Checked Then sBusca0 = " and a.acu_tip in (select x.acu_tip from codetspi x where x.codemp = a.codemp and x.anio = a.anio and x.sig_tip = a.sig_tip and x.cedruc like @busca) "
+        If TxtBuscaPor.Text.Trim = "" Then sBusca0 = ""
 
         Dim sBusca1 = ""
         ' Quotes are doubled so the account fits inside the SQL literal. Both sides are trimmed
         ' before comparing.
-        If ChkCuentas.Checked Then sBusca1 = " and trim(a.cue_cab) = '" & CmbCuentas.SelectedValue.ToString.Trim.Replace("'", "''") & "'  "
+        If ChkCuentas.Checked Then sBusca1 = " and trim(a.cue_cab) = '" & Convert.ToString(CmbCuentas.SelectedValue).Trim.Replace("'", "''") & "'  "
 
         ' enviados reads as sent over total detail rows, e.g. 2 of 5 gives "2 de 5". An empty or
         ' null num_com is shown as 0. Rows are ordered by account, then number and acu_tip
@@ -32,10 +36,10 @@ Public Class Te_Frm_Confirmaciones_de_Pago
 		Where a.codemp = '" & vgEmpresa & "'
 		and a.anio = " & vgAnio & "
 		and a.sig_tip = 'SP' 
-		and a.estado = 3 " & sBusca1 & "
+		and a.estado = 3 " & sBusca0 & sBusca1 & "
 		group by 1, 2, 3, 4, 5, 6, 9
 		order by 4, 2 desc, 9 desc"
-        RsDet = RetornaTabla(cad)
+        RsDet = RetornaTablaParametros(cad, New Npgsql.NpgsqlParameter("@busca", "%" & TxtBuscaPor.Text.Trim.ToUpper & "%"))
 
         ' The button stays disabled on an empty result, so the click handler always has a row.
         CmdAceptar.Enabled = False
@@ -51,7 +55,8 @@ Public Class Te_Frm_Confirmaciones_de_Pago
             ' plain blue; rows with none sent keep the default style.
             If r.Cells("nro_enviados").Value > 0 And r.Cells("nro_enviados").Value < r.Cells("nro_registros").Value Then
                 r.DefaultCellStyle.ForeColor = Color.Blue
-                r.DefaultCellStyle.Font = New Font(Me.Font, FontStyle.Bold)
+                If FuenteNegrita Is Nothing Then FuenteNegrita = New Font(Me.Font, FontStyle.Bold)
+                r.DefaultCellStyle.Font = FuenteNegrita
             Else
                 If r.Cells("nro_enviados").Value = r.Cells("nro_registros").Value Then
                     r.DefaultCellStyle.ForeColor = Color.Blue
