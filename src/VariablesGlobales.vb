@@ -87,10 +87,11 @@ Module VariablesGlobales
 
     Public Sub VariablesDeConexion()
 
+        Dim arrNumero As Integer = 0
         Try
 
             Dim sDirectorio As String = PathArchivoPrilaTorV2()
-            Dim arrNumero As Integer = FreeFile()
+            arrNumero = FreeFile()
             Dim sCadena As String
             Dim i As Integer = 1
             FileOpen(arrNumero, sDirectorio & "config.conf", OpenMode.Input, OpenAccess.Read, OpenShare.Default)
@@ -114,6 +115,9 @@ Module VariablesGlobales
             End While
             FileClose(arrNumero)
         Catch ex As Exception
+            If arrNumero <> 0 Then
+                FileClose(arrNumero)
+            End If
             Se_Frm_Configuracion_Acceso.ShowDialog()
         End Try
     End Sub
