@@ -383,9 +383,9 @@ Public Class Pr_Frm_Proforma_Presupuestaria
             "and a.acu_tip = " & nacutip & " " & cCondB &
             "order by a.asociac desc, a.cuenta "
         RsDet = Bdd.RetornaTabla(cad)
+        Grid1.DataSource = RsDet
         If RsDet.Rows.Count > 0 Then
             RepresentaNroRegistros(RsDet.Rows.Count)
-            Grid1.DataSource = RsDet
         End If
         Dim totdeb As Double = 0
         Dim totcre As Double = 0
