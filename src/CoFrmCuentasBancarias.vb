@@ -66,6 +66,7 @@ Public Class CoFrmCuentasBancarias
     Private Sub Grid1_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.CellContentDoubleClick
         ' Users with vgEsUsuarioConsulta = 3 cannot change the default.
         If vgEsUsuarioConsulta = 3 Then Exit Sub
+        If e.RowIndex < 0 Then Exit Sub
         If Grid1.SelectedCells.Count = 0 Then
             Exit Sub
         Else

@@ -243,6 +243,7 @@ Public Class Gr_Frm_Enviar_Correos
     End Sub
 
     Private Sub Grid1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.CellContentClick
+        If e.RowIndex < 0 Then Exit Sub
 
         Dim rowIndex As Integer
         rowIndex = Grid1.SelectedCells(0).RowIndex

@@ -140,6 +140,7 @@ Public Class PrFrmAsociaCuentasPartidas
     End Sub
 
     Private Sub Grid1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.CellContentClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim nRow As Integer = Grid1.SelectedCells(0).RowIndex
         Dim cCampoActual As String = Grid1.Columns(e.ColumnIndex).Name.ToUpper
         If cCampoActual = "ASOCIADO" Then

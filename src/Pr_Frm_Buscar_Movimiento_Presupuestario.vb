@@ -173,6 +173,7 @@ Public Class Pr_Frm_Buscar_Movimiento_Presupuestario
     End Sub
 
     Private Sub Grid1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.CellContentClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim RowIndex As Integer = Grid1.SelectedCells(0).RowIndex
         ChkDesagrupar.Visible = False
 

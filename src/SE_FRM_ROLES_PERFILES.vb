@@ -491,6 +491,7 @@ Public Class Se_Frm_Roles_Perfiles
     End Sub
 
     Private Sub Grid1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.CellContentClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim bEstado As Boolean
         Dim nEstado As Integer
         Dim nRowId As Integer = Grid1.SelectedCells(0).RowIndex
