@@ -443,6 +443,7 @@ Public Class Pr_Frm_Certificacion_Temporal_Contratacion
 
     Private Sub Grid1_DoubleClick(sender As Object, e As EventArgs) Handles Grid1.DoubleClick
         If CmdSalir.Enabled Then Exit Sub
+        If Grid1.CurrentRow Is Nothing Then Exit Sub
         TxtSecDet.Text = Val(Grid1.Rows(Grid1.CurrentRow.Index).DataBoundItem("sec_det"))
         TxtPartida.Text = Grid1.Rows(Grid1.CurrentRow.Index).DataBoundItem("partida")
         TxtNomCue.Text = Grid1.Rows(Grid1.CurrentRow.Index).DataBoundItem("nom_cue")

@@ -927,6 +927,7 @@ Public Class Pr_Frm_Compromisos
     End Sub
     Private Sub Grid1_DoubleClick(sender As Object, e As EventArgs) Handles Grid1.DoubleClick
         If CmdSalir.Enabled = True Or Val(Txtpagosre.Text) > 1 Then Exit Sub
+        If Grid1.CurrentRow Is Nothing Then Exit Sub
 
         TxtSecDet.Text = Val(Grid1.Rows(Grid1.CurrentRow.Index).DataBoundItem("sec_det"))
         TxtPartida.Text = Grid1.Rows(Grid1.CurrentRow.Index).DataBoundItem("cuenta")

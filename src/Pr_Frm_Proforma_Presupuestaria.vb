@@ -431,6 +431,7 @@ Public Class Pr_Frm_Proforma_Presupuestaria
     Private Sub Grid1_DoubleClick(sender As Object, e As EventArgs) Handles Grid1.DoubleClick
         ' Lines load into the entry panel only while CmdSalir is disabled.
         If CmdSalir.Enabled = True Then Exit Sub
+        If Grid1.CurrentRow Is Nothing Then Exit Sub
         TxtSecDet.Text = Val(Grid1.Rows(Grid1.CurrentRow.Index).DataBoundItem("sec_det"))
         TxtPartida.Text = Grid1.Rows(Grid1.CurrentRow.Index).DataBoundItem("cuenta")
         TxtNomCue.Text = Grid1.Rows(Grid1.CurrentRow.Index).DataBoundItem("nom_cue")

@@ -508,6 +508,7 @@ Public Class Pr_Frm_Reformas_Presupuestarias
 
     Private Sub Grid1_DoubleClick(sender As Object, e As EventArgs) Handles Grid1.DoubleClick
         If CmdSalir.Enabled = True Then Return 'para que no cargue ingreso si se tien un registro abierto - la botonera salir normalmente se desactiva cuandoi hay un registro abierto
+        If Grid1.CurrentRow Is Nothing Then Exit Sub
 
         ' Loading sec_det here is what makes Agregar update this row instead of adding a
         ' duplicate.
