@@ -411,9 +411,10 @@ Public Class Pr_Frm_Estructura_Presu_Ing
     End Sub
 
     Private Sub CmdCancelar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdCancelar.Click
-        ' Only edit mode is left here. Edited values stay on screen until the next reload and are
-        ' not reverted.
+        ' Edit mode is left and the rows are rebuilt from the database, so edited values are
+        ' reverted.
         HabilitarLocal(False)
+        GeneraObjetos()
     End Sub
 
 End Class
