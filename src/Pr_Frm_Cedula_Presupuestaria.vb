@@ -380,7 +380,7 @@ Public Class Pr_Frm_Cedula_Presupuestaria
     Private Sub Grid1_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.RowEnter
         Try
             ' Any exception leaves the button as it was.
-            Dim nRow As Integer = Grid1.SelectedCells(0).RowIndex
+            Dim nRow As Integer = e.RowIndex
             Dim lultima_cuenta As String = Grid1.Rows(nRow).DataBoundItem("ult_cue").ToString.Trim
             BtnVerSaldo.Enabled = False
             ' Balance lookup is offered only for leaf accounts on the expense side.

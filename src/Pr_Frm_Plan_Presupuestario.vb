@@ -119,8 +119,12 @@ Public Class Pr_Frm_Plan_Presupuestario
 
         Funciones.InitGrid(ObjGrid, vgHeader, 7, 0, 0, 0)
     End Sub
+    ' The row being entered while RowEnter runs, when the selection still holds the row left.
+    Private nFilaEntra As Integer = -1
     Private Sub Grid1_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.RowEnter
+        nFilaEntra = e.RowIndex
         Call DatosPartida()
+        nFilaEntra = -1
     End Sub
     Private Sub DatosPartida()
         ' Any failure, such as an empty grid or no matching row, is ignored and the detail fields
@@ -130,6 +134,7 @@ Public Class Pr_Frm_Plan_Presupuestario
             Dim cod As String
 
             nfila = Grid1.SelectedCells.Item(0).RowIndex
+            If nFilaEntra >= 0 Then nfila = nFilaEntra
             cod = Grid1.Rows(nfila).DataBoundItem("cuenta").ToString.Trim
 
             cad = "Select b.niv_ug as niv_ugtab,  c.ugs_nombre,

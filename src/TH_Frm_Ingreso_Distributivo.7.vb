@@ -68,7 +68,7 @@ Partial Public Class TH_Frm_Ingreso_Distributivo
 
     Private Sub GridView1_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles GridView1.RowEnter
         Try
-            Dim IntCurrenCel = GridView1.SelectedCells.Item(0).RowIndex
+            Dim IntCurrenCel = e.RowIndex
             If IntCurrenCel < 0 Then IntCurrenCel = 0
 
             ' Columns 4 and 5 are read by position, so reordering the grid changes which values

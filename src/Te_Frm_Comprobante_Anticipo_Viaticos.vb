@@ -65,13 +65,13 @@ Public Class Te_Frm_Comprobante_Anticipo_Viaticos
     End Sub
 
     Private Sub Grid1_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.RowEnter
-        Call RefrescaGrid2()
+        Call RefrescaGrid2(e.RowIndex)
     End Sub
-    Private Sub RefrescaGrid2()
+    Private Sub RefrescaGrid2(Optional ByVal nRow As Integer = -1)
         Try
-            ' With no selected row, the proposed entry is left as it is.
-            If Me.Grid1.SelectedCells.Count = 0 Then Exit Sub
-            Dim nRow As Integer = Me.Grid1.SelectedCells(0).RowIndex
+            ' With no row entered or selected, the proposed entry is left as it is.
+            If nRow < 0 AndAlso Me.Grid1.SelectedCells.Count = 0 Then Exit Sub
+            If nRow < 0 Then nRow = Me.Grid1.SelectedCells(0).RowIndex
             Dim sNumSolicitud As String = Me.Grid1.Rows(nRow).Cells("num_solicitud_autorizacion").Value.ToString.Trim
             Dim sCedruc As String = Me.Grid1.Rows(nRow).Cells("cedruc").Value.ToString.Trim
             Dim nMontoAnticipo As Object = Me.Grid1.Rows(nRow).Cells("anticipo_viatico").Value
