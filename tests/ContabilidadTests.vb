@@ -473,6 +473,12 @@ Public Class ContabilidadTests
             Assert.Equal({"001-001-000000101:", "002-001-000000202:6,7,", "003-001-000000303:No Existe"}, Errores(frm.Grid1))
             Assert.Equal("2|1", frm.TxtRegEncontrador.Text & "|" & frm.TxtRegError.Text)
 
+            ' Verificar con el filtro que oculta las que no existen conserva la marca de las ocultas.
+            Llama(frm, "LblRegEncontrador_Click", frm.LblRegEncontrador, EventArgs.Empty)
+            frm.CmdAceptar.PerformClick()
+            Llama(frm, "LblRegCargados_Click", frm.LblRegCargados, EventArgs.Empty)
+            Assert.Equal({"001-001-000000101:", "002-001-000000202:6,7,", "003-001-000000303:No Existe"}, Errores(frm.Grid1))
+
             ' La que no existe se genera (proveedor nuevo en el CIU); pedirla otra vez no la duplica.
             ' Clic en la cabecera de la fila: queda como actual y seleccionada entera.
             frm.Grid1.CurrentCell = frm.Grid1.Rows(2).Cells("ruc_emisor")
@@ -540,6 +546,8 @@ Public Class ContabilidadTests
         Try
             frm.TxtAnio.Value = vgAnio
             frm.CmbMes.Text = "DICIEMBRE"
+            ' Lo que otro usuario cargó del mismo periodo no se lista ni se verifica.
+            Ejecuta("insert into si_valida_datos_sri (cod_usu, tipo, nro_registro, anio, mes, tipo_comprobante, serie_comprobante) values (@p0, 2, 1, @p1, 12, 'FACTURA', '011-911-000000009')", vgCodUsu + 1, vgAnio)
             ' Cargar el mismo archivo dos veces reemplaza lo cargado.
             For i = 1 To 2
                 EligeArchivo(sArchivo)
@@ -550,6 +558,7 @@ Public Class ContabilidadTests
             Assert.Equal({"011-911-000000001:", "011-911-000000002:5,", "011-911-000000003:No Existe"}, Errores(frm.Grid1))
             Assert.Equal("2|1", frm.TxtRegEncontrador.Text & "|" & frm.TxtRegError.Text)
         Finally
+            Ejecuta("delete from si_valida_datos_sri where tipo = 2 and cod_usu = @p0", vgCodUsu + 1)
             frm.Close()
         End Try
     End Sub

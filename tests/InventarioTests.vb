@@ -161,6 +161,20 @@ Public Class InventarioTests
         Assert.Equal("L1-" & u, t.Rows(0)("lote_comercial").ToString.Trim)
         Assert.Equal(4D, CDec(t.Rows(1)("cantidad")))
         Assert.Equal(vgAnio + 2 & "-01-31", t.Rows(1)("caducidad").ToString.Trim)
+
+        ' El total suma los decimales sin redondear: el lote de 4 corregido a 3.5 deja 9.5.
+        Dim sTotal As String = Nothing
+        AlAbrir("In_Frm_Ingreso_Caduc", Sub(f)
+                                            Dim x = CType(f, In_Frm_Ingreso_Caduc)
+                                            EligeFila(x.gridCaduc, "lote_comercial", "L2-" & u)
+                                            Llama(x.gridCaduc, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(x.gridCaduc.Columns("lote_comercial").Index, x.gridCaduc.CurrentCell.RowIndex))
+                                            x.txtCant.Text = "3.5"
+                                            x.CmdAgregar.PerformClick()
+                                            sTotal = x.txtTotal.Text
+                                            x.CmdAceptar.PerformClick()
+                                        End Sub)
+        frm.BtnCaducidad.PerformClick()
+        Assert.Equal(9.5D, CDec(sTotal))
         frm.Close()
     End Sub
 

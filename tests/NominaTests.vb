@@ -378,6 +378,9 @@ Public Class NominaTests
         g.CurrentCell = g.Rows(0).Cells("reg_asist")
         Llama(g, "OnCellClick", New DataGridViewCellEventArgs(g.Columns("reg_asist").Index, 0))
         Assert.Equal("9913700002", Valor("select trim(a_cedruc) from rodatper_adi where a_cedruc like '99137%' and reg_asist = 1"))
+        ' Cambiar una fecha en modo por empleado conserva lo que se activó a cada uno.
+        frm.FechaHasta.Value = frm.FechaHasta.Value.AddDays(1)
+        Assert.Equal("9913700002", Valor("select trim(a_cedruc) from rodatper_adi where a_cedruc like '99137%' and reg_asist = 1"))
         frm.Close()
     End Sub
 

@@ -142,6 +142,14 @@ Public Class PresupuestoTests
         Assert.DoesNotContain(sP1, MensajesVistos.Last)
         Assert.Equal(2, CInt(Cabecera("CE", nCE)("estado")))
 
+        ' El total de la certificación guarda los centavos de sus líneas.
+        frm.CmdEditar.PerformClick()
+        EditaLinea(frm, "cuenta", sP2)
+        frm.TxtValorAumento.Text = "400.25"
+        frm.BtnAgregar.PerformClick()
+        frm.CmdGrabar.PerformClick()
+        Assert.Equal(1000.25D, CDec(Cabecera("CE", nCE)("tot_cre")))
+
         ' Con 400 en la segunda partida se aprueba con la fecha elegida.
         frm.CmdEditar.PerformClick()
         EditaLinea(frm, "cuenta", sP2)

@@ -319,6 +319,7 @@ Public Class RecaudacionTests
                                                                                        Ctl(Of Button)(c, "CmdAceptar").PerformClick()
                                                                                    End Sub)
                                                     x.Btnvhc_marca.PerformClick()
+                                                    x.Txtvhc_observacion.Text = "PARABRISAS TRIZADO"
                                                     x.CmdAceptar.PerformClick()
                                                     x.Close()
                                                 End Sub)
@@ -334,6 +335,8 @@ Public Class RecaudacionTests
         Assert.Equal(CDec(nCat), CDec(t.Rows(0)("vhc_categoria")))
         Assert.Equal(CDec(nMarca), CDec(t.Rows(1)("vhc_marca")))
         Assert.Equal(CDec(nColor), CDec(t.Rows(1)("vhc_color01")))
+        ' La observación escrita se guarda con el vehículo.
+        Assert.Equal("PARABRISAS TRIZADO", Valor("select trim(vhc_observacion) from revehiculos where vhc_placa = @p0", sPlacas(0)).ToString)
         frm.TxtBuscaPor.Text = "T" & u
         Assert.Equal(2, frm.Grid1.Rows.Count)
         frm.Close()
@@ -454,6 +457,15 @@ Public Class RecaudacionTests
         Assert.Equal(4.5D, CDec(r("rcd_valor_iva")))
         Assert.Equal(2D, CDec(r("rcd_descuento")))
         Assert.Equal(74.75D, CDec(r("rcd_valor")))
+
+        ' Un cliente exonerado al 10 % en un ítem de 20: el descuento de la línea (2) cuenta una sola vez al grabar.
+        Dim sExento = "CLIENTE EXONERADO " & u
+        Ejecuta("insert into reciuexonera (cedruc, porcen_exonera) values (@p0, 10)", NuevoCliente(sExento))
+        Dim nExonera = NuevoRubro("TASA EXONERABLE " & u, 20, 0)
+        Ejecuta("update rerubros set exonera_valor = 1 where rbr_id = @p0", CDec(nExonera))
+        Dim rExento = Consulta("select rcd_descuento, rcd_valor from rerecauda where rcd_id = @p0", CDec(NuevaFactura(frm, sExento, nExonera))).Rows(0)
+        Assert.Equal(2D, CDec(rExento("rcd_descuento")))
+        Assert.Equal(18D, CDec(rExento("rcd_valor")))
         frm.Close()
     End Sub
 
@@ -584,6 +596,7 @@ Public Class RecaudacionTests
         Dim frm = CType(AbreMenu("07.003.001"), Re_Frm_Facturar)
         Dim nId = NuevaFactura(frm, sCliente, nRubro)
 
+        Dim nLineas As Integer
         AlAbrir("Re_Frm_FormasDePago", Sub(f)
                                            Dim x = CType(f, Re_Frm_FormasDePago)
                                            x.CmdNuevo.PerformClick()
@@ -601,10 +614,16 @@ Public Class RecaudacionTests
                                            Llama(x, "Txtfpg_valor_Leave", x.Txtfpg_valor, EventArgs.Empty)
                                            x.Txtfpg_valor.Text = "15"
                                            x.CmdGrabar.PerformClick()
+                                           ' Editar la línea y cancelar la deja como estaba.
+                                           x.Grid1.CurrentCell = x.Grid1.Rows(0).Cells(0)
+                                           x.CmdEditar.PerformClick()
+                                           x.CmdCancelar.PerformClick()
+                                           nLineas = x.Grid1.Rows.Count
                                            x.CmdSalir.PerformClick()
                                        End Sub)
         frm.BtnFormaPago.PerformClick()
         Assert.Contains("El valor es mayor al Valor A Pagar", MensajesVistos)
+        Assert.Equal(1, nLineas)
         Dim p = Consulta("select fpg_tipo, fpg_insti, fpg_numero, fpg_valor from reformapago where rcd_id = @p0", CDec(nId))
         Assert.Equal(1, p.Rows.Count)
         Assert.Equal(CDec(nTipo), CDec(p.Rows(0)("fpg_tipo")))

@@ -62,6 +62,8 @@ Public Class SeguridadTests
             AlBuscar("Se_Frm_Buscar_Usuarios", sNombre)
             frm.CmdBuscar.PerformClick()
             Assert.Equal("USUARIO DE H10", frm.txtDescrip.Text)
+            ' Consultar el usuario no le quita al empleado su vínculo de vendedor.
+            Assert.Equal(r(0), Valor("select vendedor from ciu where cedruc = @p0", sCed))
             frm.CmdEditar.PerformClick()
             frm.txtDescrip.Text = "USUARIO DE H10 INACTIVO"
             frm.ChkEstado.Checked = False

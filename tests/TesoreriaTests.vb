@@ -270,6 +270,12 @@ Public Class TesoreriaTests
                                                                   d.Txtprm_nro_dias.Text = "15"
                                                                   d.Txtprm_costo.Text = "2.5"
                                                                   d.CmdGrabar.PerformClick()
+                                                                  ' Lo cancelado no se graba al volver a editar y grabar.
+                                                                  d.CmdEditar.PerformClick()
+                                                                  d.Txtprm_nro_dias.Text = "99"
+                                                                  d.CmdCancelar.PerformClick()
+                                                                  d.CmdEditar.PerformClick()
+                                                                  d.CmdGrabar.PerformClick()
                                                                   d.Close()
                                                               End Sub)
         frm.BtnParametros.PerformClick()
