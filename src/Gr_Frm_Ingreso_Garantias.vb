@@ -163,6 +163,7 @@ Public Class Gr_Frm_Ingreso_Garantias
             ' The search form returns the chosen work id in its Tag. 0 means nothing was chosen.
             nObrId = FrmBusca.Tag
             FrmBusca.Close()
+            FrmBusca.Dispose()
 
             If nObrId = 0 Then
                 Crear_Garantia_Con_Obra = 0
@@ -449,6 +450,7 @@ Public Class Gr_Frm_Ingreso_Garantias
         'OBTENER EL ID DEL FRMBUSCA
         nRetorno = Val(FrmBusca.Tag)
         FrmBusca.Close()
+        FrmBusca.Dispose()
 
         If nRetorno = 0 Then Exit Sub
         Call Me.ConsultarDatos(nRetorno)

@@ -35,6 +35,7 @@ Public Class Ob_Frm_Ingreso_Planillas
         ' A Tag of 0 from the search form means nothing was chosen, and the current work is kept.
         nId = Val(frmBuscar.Tag)
         frmBuscar.Close()
+        frmBuscar.Dispose()
 
         If nId = 0 Then
             Exit Sub
