@@ -1,4 +1,5 @@
 Public Class Pr_Frm_ClasificadorPresupuestario
+    Dim ftNegrita As Font
 
 
     Private Sub Pr_Frm_ClasificadorPresupuestario_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
@@ -65,10 +66,11 @@ Public Class Pr_Frm_ClasificadorPresupuestario
 
         'APPLY LA MODIFICACION DEL DEFAULT CELL PARA MARCAR LOS GRUPOS SICoWeb...
 
+        If ftNegrita Is Nothing Then ftNegrita = New Font(Me.Font, FontStyle.Bold)
         For Each Fila As DataGridViewRow In Grid1.Rows
             If Fila.Cells("grp_sap").Value = True Then
                 Fila.DefaultCellStyle.ForeColor = Color.Blue
-                Fila.DefaultCellStyle.Font = New Font(Me.Font, FontStyle.Bold)
+                Fila.DefaultCellStyle.Font = ftNegrita
             End If
         Next
     End Sub

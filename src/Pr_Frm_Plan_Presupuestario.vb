@@ -1,5 +1,6 @@
 Public Class Pr_Frm_Plan_Presupuestario
     Dim nTipoPresu, nNivUG As Integer
+    Dim ftNegrita As Font
     Private Sub Pr_Frm_Plan_Presupuestario_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' A Tag of 1 selects budget type 1; any other Tag selects type 2. nTipoPresu drives every
         ' identifi filter.
@@ -84,18 +85,19 @@ Public Class Pr_Frm_Plan_Presupuestario
 
         ' Later rules overwrite ForeColor: staff-cost dark blue beats last-level blue, which beats
         ' unit-level gray.
+        If ftNegrita Is Nothing Then ftNegrita = New Font(Me.Font, FontStyle.Bold)
         For Each row As DataGridViewRow In Grid1.Rows
             If row.Cells("niv_ug").Value = 1 Then
                 If Val(row.Cells("cod_ug").Value) = 0 Then
                     row.DefaultCellStyle.ForeColor = Color.Gray
                 End If
 
-                row.DefaultCellStyle.Font = New Font(Me.Font, FontStyle.Bold)
+                row.DefaultCellStyle.Font = ftNegrita
             End If
 
             If row.Cells("ult_cue").Value = "S" Then
                 row.DefaultCellStyle.ForeColor = Color.Blue
-                row.DefaultCellStyle.Font = New Font(Me.Font, FontStyle.Bold)
+                row.DefaultCellStyle.Font = ftNegrita
             End If
 
             If Val(row.Cells("prt_tthh").Value) = 1 Then
