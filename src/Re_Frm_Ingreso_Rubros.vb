@@ -100,13 +100,12 @@ Public Class Re_Frm_Ingreso_Rubros
     End Sub
 
 
-    Private Sub DatosRegistro()
-        Dim item As Integer
-
+    Private Sub DatosRegistro(Optional ByVal item As Integer = -1)
         Try
-            ' With an empty grid or no selected cell this throws, and the exception is swallowed.
-            ' The fields then keep the values of the previous record.
-            item = Grid1.SelectedCells.Item(0).RowIndex
+            ' Without a row entered, the selected one is read. With an empty grid or no selected
+            ' cell this throws, and the exception is swallowed. The fields then keep the values of
+            ' the previous record.
+            If item < 0 Then item = Grid1.SelectedCells.Item(0).RowIndex
             Dim nombre As Object
             nombre = Grid1.Rows.Item(item).DataBoundItem("rbr_id")
 
@@ -227,7 +226,7 @@ Public Class Re_Frm_Ingreso_Rubros
     End Sub
 
     Private Sub Grid1_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.RowEnter
-        Me.BeginInvoke(New MethodInvoker(AddressOf DatosRegistro))
+        DatosRegistro(e.RowIndex)
     End Sub
 
     Private Sub CmdNuevo_Click(sender As Object, e As EventArgs) Handles CmdNuevo.Click
