@@ -238,7 +238,7 @@ Module Bdd
         cad = "Select acu_tip as retorna from cotipcom where " & GetEmp() & " " &
         "and sig_tip = '" & Replace(sSigTipBusca, "'", "''") & "' " &
         "and sistema = " & vgCodSistema
-        nRetorna = Nvl(RetornaUnValor(cad), 0) + 1
+        nRetorna = Val(Nvl(RetornaUnValor(cad), 0)) + 1
         cad = "update cotipcom set acu_tip = acu_tip + 1 where " & GetEmp() & " " &
         "and sig_tip = '" & Replace(sSigTipBusca, "'", "''") & "' " &
         "and sistema = " & vgCodSistema : Call EjecutarCadena(cad)
@@ -470,6 +470,7 @@ Module Bdd
             Actualizar = ""
         Catch ex As Exception
             Actualizar = ""
+            MessageBox.Show(Err.Description)
         End Try
     End Function
     Private Function GetTipoDato(ByVal cTipo As String, ByVal dDato As Object) As String
@@ -574,12 +575,12 @@ Module Bdd
         Dim nEsAdmin As Integer = 1
         Dim cClaveUsuario As String = ""
         Dim cClaveAdmi As String = ""
-        sql = "select password from usuarios where UPPER(trim(nomb_usu)) = 'ADMINISTRADOR'"
+        sql = "select cod_usu from usuarios where UPPER(trim(nomb_usu)) = 'ADMINISTRADOR'"
         RsSql = RetornaTabla(sql)
-        If RsSql.Rows.Count > 0 Then cClaveAdmi = RsSql.Rows(0).Item("password").ToString.Trim
-        sql = "select password from usuarios where cod_usu = " & vgCodUsu & " "
+        If RsSql.Rows.Count > 0 Then cClaveAdmi = RsSql.Rows(0).Item("cod_usu").ToString.Trim
+        sql = "select cod_usu from usuarios where cod_usu = " & vgCodUsu & " "
         RsSql = RetornaTabla(sql)
-        If RsSql.Rows.Count > 0 Then cClaveUsuario = RsSql.Rows(0).Item("password").ToString.Trim
+        If RsSql.Rows.Count > 0 Then cClaveUsuario = RsSql.Rows(0).Item("cod_usu").ToString.Trim
         If cClaveUsuario <> cClaveAdmi Then nEsAdmin = 0
         Return nEsAdmin
     End Function

@@ -524,8 +524,8 @@ Module Funciones
     Function RetornaClaveEncriptada(ByVal sClaveSinEncriptar As String)
         Dim sClave As String = ""
 
-        cad = "select  cast(md5('" & Replace(sClaveSinEncriptar, "'", "''") & "') as character(100)) as retorna "
-        sClave = Bdd.RetornaUnValor(cad)
+        cad = "select  cast(md5(@clave) as character(100)) as retorna "
+        sClave = RetornaTablaParametros(cad, New Npgsql.NpgsqlParameter("@clave", sClaveSinEncriptar)).Rows(0)("retorna")
         Return sClave.ToString.Trim
     End Function
 

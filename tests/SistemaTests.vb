@@ -265,6 +265,23 @@ Public Class SistemaTests
         Finally
             frm.Close()
         End Try
+
+        ' Otro usuario con la misma clave guardada que el administrador (aquí vacías) no ve los catálogos reservados.
+        Dim Claves = Consulta("select cod_usu, password from usuarios where cod_usu in (2, 3)")
+        Ejecuta("update usuarios set password = '' where cod_usu in (2, 3); insert into si_roles (cod_usu, codigo) values (3, '01.001.005')")
+        Try
+            Entorno.Inicia("USUARIO1", "usuario123")
+            lista = CType(AbreMenu("01.001.005"), SiFrmTablasGenerales)
+            lista.TxtBuscaPor.Text = "PARAMETROS DEL SISTEMA"
+            Assert.DoesNotContain(lista.Grid1.Rows.Cast(Of DataGridViewRow), Function(r) r.DataBoundItem IsNot Nothing AndAlso CDec(r.DataBoundItem("codtab")) = 15D)
+            lista.Close()
+        Finally
+            For Each c As DataRow In Claves.Rows
+                Ejecuta("update usuarios set password = @p0 where cod_usu = @p1", c("password"), c("cod_usu"))
+            Next
+            Ejecuta("delete from si_roles where cod_usu = 3 and codigo = '01.001.005'")
+            Entorno.Inicia()
+        End Try
     End Sub
 
     <Fact>
