@@ -321,6 +321,7 @@ Public Class Gr_Frm_Ingreso_Garantias
             Me.Txtgrn_archivo_dev.Text = RsCon.Rows(0)("grn_archivo_dev")
 
         End If
+        If RsCon.Rows.Count = 0 Then Exit Sub
 
         ' Once returned, the record can no longer be edited.
         If RsCon.Rows(0)("grn_fecha_dev").ToString.Trim.Length > 0 Then

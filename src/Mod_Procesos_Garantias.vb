@@ -139,8 +139,8 @@ Module Mod_Procesos_Garantias
 
         Dim grn_fecha_emi = RsSql.Rows(0)("grn_fecha_emi")
         Dim cedruc = RsSql.Rows(0)("cedruc")
-        Dim cuentadb = RsSql.Rows(0)("cuentadb")
-        Dim cuentacr = RsSql.Rows(0)("cuentacr")
+        Dim cuentadb = RsSql.Rows(0)("cuentadb").ToString
+        Dim cuentacr = RsSql.Rows(0)("cuentacr").ToString
         Dim anticipo = RsSql.Rows(0)("grn_anticipo")
         Dim obr_id = RsSql.Rows(0)("obr_id")                    ' Id de la primera obra, segun la base 
         ' Looks up the supplier's own account under the type's debit account from catalog 123.
@@ -159,6 +159,10 @@ Module Mod_Procesos_Garantias
         If cuentacr.ToString.Trim.Length = 0 Then
             Dim mens = "No está definida la cuenta contable crédito para el tipo de garantia<<" & RsSql.Rows(0)("tipo") & ">>, verifique por favor en el catalogo 123"
             Mensajes(mens, 0)
+            Exit Sub
+        End If
+        If RetornaCuentaContableGR(cedruc, cuentacr).ToString.Trim.Length = 0 Then
+            Mensajes("No existe la Cuenta Contable del Proveedor", 0)
             Exit Sub
         End If
 

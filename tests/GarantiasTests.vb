@@ -87,7 +87,12 @@ Public Class GarantiasTests
         ' Sin la cuenta del contratista no hay comprobante; con ella, el asiento del anticipo.
         frm.BtnGeneraCpbte.PerformClick()
         Assert.Equal("No existe la Cuenta Contable del Proveedor", MensajesVistos.Last)
-        Ejecuta("insert into coplacta (codemp, anio, cuenta, nom_cue) values ('0004', @p0, @p1, @p3), ('0004', @p0, @p2, @p3)", CDec(vgAnio), "1.1.2.01." & sCed, "2.1.2.01." & sCed, sNombre)
+        ' Tampoco con la del débito sola: nada se escribe.
+        Ejecuta("insert into coplacta (codemp, anio, cuenta, nom_cue) values ('0004', @p0, @p1, @p2)", CDec(vgAnio), "1.1.2.01." & sCed, sNombre)
+        frm.BtnGeneraCpbte.PerformClick()
+        Assert.Equal("No existe la Cuenta Contable del Proveedor", MensajesVistos.Last)
+        Assert.Equal(0D, CDec(Valor("select grn_acutip from grgaran where grn_id = @p0", nGrn1)))
+        Ejecuta("insert into coplacta (codemp, anio, cuenta, nom_cue) values ('0004', @p0, @p1, @p2)", CDec(vgAnio), "2.1.2.01." & sCed, sNombre)
         ' Ni con el periodo de la emisión (febrero) cerrado.
         Ejecuta("update copercon set estado = 2 where codemp = '0004' and anio = @p0 and id_per = 2", CDec(vgAnio))
         frm.BtnGeneraCpbte.PerformClick()
@@ -103,6 +108,12 @@ Public Class GarantiasTests
         Assert.Equal("2.1.2.01." & sCed, t.Rows(1)("cuenta").ToString.Trim)
         Assert.Equal(8000D, CDec(t.Rows(1)("val_cre")))
         Assert.Equal(8000D, CDec(Valor("select tot_deb from cocabmov where codemp = '0004' and anio = @p0 and sig_tip = 'CD' and acu_tip = @p1", CDec(vgAnio), r("grn_acutip"))))
+        ' Una garantía de un tipo sin fila en el catálogo 123 no tiene cuenta débito: se dice.
+        GeneraCpbte(GarantiaGrabada(sCed, "G0-" & u, 100))
+        Assert.StartsWith("No está definida la cuenta contable débito", MensajesVistos.Last)
+        ' Un id sin garantía deja la forma vacía.
+        Llama(frm, "ConsultarDatos", 0R)
+        Assert.Equal("0", frm.TxtPk.Text)
 
         ' Otra, sin obra.
         Responde(DialogResult.No)
