@@ -93,13 +93,13 @@ Public Class Pr_Frm_Consulta_Saldo_Disponible
 
         fila = Tabla.NewRow
         fila.Item("Descripcion") = "POR COMPROMETER"
-        fila.Item("monto") = FormatoNumeroSepara(CDbl(Tabla_resul.Rows(0).Item("por_comprometer_real")), 0)
+        fila.Item("monto") = FormatoNumeroSepara(CDbl(Tabla_resul.Rows(0).Item("por_comprometer")), 0)
         fila.Item("tipo") = 0
         Tabla.Rows.Add(fila)
 
         fila = Tabla.NewRow
         fila.Item("Descripcion") = "POR COMPROMETER REAL"
-        fila.Item("monto") = FormatoNumeroSepara(CDbl(Tabla_resul.Rows(0).Item("por_comprometer")), 0)
+        fila.Item("monto") = FormatoNumeroSepara(CDbl(Tabla_resul.Rows(0).Item("por_comprometer_real")), 0)
         fila.Item("tipo") = 1
         Tabla.Rows.Add(fila)
 

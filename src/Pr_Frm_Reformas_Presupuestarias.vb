@@ -46,6 +46,8 @@ Public Class Pr_Frm_Reformas_Presupuestarias
         ' every stored amount depend on it.
         If Grid1.Rows.Count = 0 Then
             Cmbincremen.Enabled = bValorB
+        Else
+            Cmbincremen.Enabled = False
         End If
     End Sub
 
@@ -389,6 +391,7 @@ Public Class Pr_Frm_Reformas_Presupuestarias
 
         InsertaModificaDetalle()
         LlenaGrid()
+        If Grid1.Rows.Count > 0 Then Cmbincremen.Enabled = False
 
         ' The account is captured before LimpiaIngreso clears it, so the saved row can be
         ' reselected after the reload.

@@ -276,6 +276,8 @@ Public Class PresupuestoTests
         frm.Txtdes_cab.Text = "TRASPASO DE CREDITO"
         EligePartida(sSube) : frm.BtnBuscarPartidagas.PerformClick()
         frm.TxtValorAumento.Text = "1200" : frm.BtnAgregar.PerformClick()
+        ' Con líneas el tipo de reforma ya no cambia.
+        Assert.False(frm.Cmbincremen.Enabled)
         EligePartida(sBaja) : frm.BtnBuscarPartidagas.PerformClick()
         frm.TxtValorDisminucion.Text = "1200" : frm.BtnAgregar.PerformClick()
         frm.CmdGrabar.PerformClick()
@@ -288,6 +290,7 @@ Public Class PresupuestoTests
         Assert.Equal(2, CInt(Cabecera("RE", nRE)("estado")))
 
         frm.CmdEditar.PerformClick()
+        Assert.False(frm.Cmbincremen.Enabled)
         EditaLinea(frm, "cuenta", sSube) : frm.TxtValorAumento.Text = "300.50" : frm.BtnAgregar.PerformClick()
         EditaLinea(frm, "cuenta", sBaja) : frm.TxtValorDisminucion.Text = "300.50" : frm.BtnAgregar.PerformClick()
         frm.CmdGrabar.PerformClick()
@@ -705,6 +708,18 @@ Public Class PresupuestoTests
         Assert.Equal(750D, CDec(Fila(sP1).Cells("codificado").Value))
         Assert.Equal(100D, CDec(Fila(sP1).Cells("certificado").Value))
         Assert.Equal(250D, CDec(Fila(sP2).Cells("codificado").Value))
+        ' Su saldo: por comprometer descuenta lo certificado, por comprometer real no.
+        frm.Grid1.CurrentCell = Fila(sP1).Cells("cuenta")
+        Dim aSaldo As New List(Of String)
+        AlAbrir("Pr_Frm_Consulta_Saldo_Disponible", Sub(f)
+                                                        For Each g As DataGridViewRow In CType(f, Pr_Frm_Consulta_Saldo_Disponible).Grid1.Rows
+                                                            aSaldo.Add(g.Cells("Descripcion").Value.ToString & " " & g.Cells("monto").Value.ToString)
+                                                        Next
+                                                        f.Close()
+                                                    End Sub)
+        frm.BtnVerSaldo.PerformClick()
+        Assert.Contains("POR COMPROMETER 650.00", aSaldo)
+        Assert.Contains("POR COMPROMETER REAL 750.00", aSaldo)
         Dim nAuditoria = CInt(Valor("select count(*) from siaudito_rpt"))
         Assert.True(Imprime(frm.CmdImprimir01, "202#" & FormatoFecha(frm.DttFecha.Value) & "#0#" & frm.CmbNiveles.SelectedValue.ToString & "#5.01##1#0#0#"))
         Assert.Equal(nAuditoria + 1, CInt(Valor("select count(*) from siaudito_rpt")))
