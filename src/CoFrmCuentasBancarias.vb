@@ -73,7 +73,8 @@ Public Class CoFrmCuentasBancarias
             Dim Grid1SelectedIndex = Grid1.SelectedCells.Item(0).RowIndex
             Dim cCta As String = Grid1.Rows(Grid1SelectedIndex).DataBoundItem("cuenta")
             ' Every flag for the company is cleared before one is set, so at most one default
-            ' remains. If the chosen account has no cuentaco row, no account is left as default.
+            ' remains. An account with no cuentaco row cannot be the default, so then nothing changes.
+            If RetornaTablaParametros("select cuenta from cuentaco where codemp = @codemp and cuenta = @cuenta", New Npgsql.NpgsqlParameter("@codemp", vgEmpresa), New Npgsql.NpgsqlParameter("@cuenta", cCta.Trim)).Rows.Count = 0 Then Exit Sub
             cad = "update cuentaco set ctapag = 0 Where codemp = '" & vgEmpresa & "'"
             EjecutarCadena(cad, 0)
             cad = "update cuentaco set ctapag = 1 Where codemp = '" & vgEmpresa & "' and cuenta = '" & cCta & "' "

@@ -516,7 +516,7 @@ Public Class CoFrmPlanDeCuentas
             GrabaCuentaBancaria(sCuentaContable)
             RegistraCuentaBalance(ChkNivelMayor.Checked, sCuentaContable, TxtNom_cue.Text.ToUpper.Trim)
         Catch ex As Exception
-
+            Mensajes(ex.Message, 0)
         End Try
     End Sub
 
@@ -543,6 +543,9 @@ Public Class CoFrmPlanDeCuentas
             where " & GetEmp("", 0, 0, "") & " 
             And cuenta = '" & sCtaContable & "';"
                 Bdd.EjecutarCadena(sql, 0)
+            ElseIf RsAdd.Rows.Count > 0 Then
+                EjecutarCadenaParametros("update cuentaco set nrocuent = @nrocuent where " & GetEmp("", 1, 0, "") & " and cuenta = @cuenta",
+                    New Npgsql.NpgsqlParameter("@nrocuent", TxtCtaCorriente.Text.Trim), New Npgsql.NpgsqlParameter("@cuenta", RsAdd.Rows(0)("cuenta").ToString.Trim))
             End If
         End If
     End Sub

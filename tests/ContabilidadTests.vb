@@ -107,6 +107,9 @@ Public Class ContabilidadTests
             Ejecuta("update coplacta set ban_cue = 'S', auxiliar = @p2 where codemp = @p0 and anio = @p1 and cuenta = @p3", vgEmpresa, vgAnio, "CTA" & c, c)
             Ejecuta("insert into cuentaco (codemp, cuenta, nrocuent, ucodemp, descrip, estado) values (@p0, @p1, @p2, @p0, @p1, 1) on conflict do nothing", vgEmpresa, c, "CTA" & c)
         Next
+        ' Una cuenta bancaria listada sin fila en cuentaco.
+        Cuenta("9.3.1.03", "BANCO 9.3.1.03")
+        Ejecuta("update coplacta set ban_cue = 'S', auxiliar = 'CTA9.3.1.03' where codemp = @p0 and anio = @p1 and cuenta = '9.3.1.03'", vgEmpresa, vgAnio)
         Dim frm = CType(AbreMenu("01.002.003"), CoFrmCuentasBancarias)
         Try
             Dim sSql = "select cuenta from cuentaco where codemp = @p0 and ctapag = 1"
@@ -120,6 +123,9 @@ Public Class ContabilidadTests
             Assert.True(frm.Grid1.Rows(n).Cells("ctapag").Value)
             Assert.Equal(System.Drawing.Color.Blue, frm.Grid1.Rows(n).DefaultCellStyle.ForeColor)
             Assert.False(frm.Grid1.Rows(Fila(frm.Grid1, "cuenta", "9.3.1.01")).Cells("ctapag").Value)
+            ' La que no tiene fila en cuentaco no quita la cuenta por defecto.
+            Clic(frm.Grid1, Fila(frm.Grid1, "cuenta", "9.3.1.03"), "nom_cue", True)
+            Assert.Equal("9.3.1.02", Consulta(sSql, vgEmpresa).Rows.Cast(Of DataRow).Single()(0).ToString.Trim)
         Finally
             frm.Close()
         End Try
@@ -229,6 +235,16 @@ Public Class ContabilidadTests
             Assert.Equal("05|BANCO H11 DEL PICHINCHA CTA. CTE.|1|0", String.Join("|", r.ItemArray.Select(Function(x) x.ToString.Trim)))
             Assert.Equal("BANCO H11 DEL PICHINCHA CTA. CTE.", Valor("select trim(nom_cue) from coctabal where cuenta = '8.1.3.05'"))
             Assert.True(frm.ChkNivelMayor.Checked)
+            ' Otro número de cuenta corriente llega también a la cuenta bancaria ya creada.
+            frm.CmdEditar.PerformClick()
+            frm.TxtCtaCorriente.Text = "2100456789"
+            frm.CmdGrabar.PerformClick()
+            Assert.Equal("2100456789", Valor("select trim(nrocuent) from cuentaco where codemp = @p0 and cuenta = '8.1.3.05'", vgEmpresa))
+            ' Un porcentaje que no es número no se graba, y se dice.
+            frm.CmdEditar.PerformClick()
+            frm.TxtPorcenIVA.Text = "doce"
+            frm.CmdGrabar.PerformClick()
+            Assert.Contains("por_iva", MensajesVistos.LastOrDefault)
         Finally
             frm.Close()
         End Try
@@ -578,6 +594,8 @@ Public Class ContabilidadTests
             Assert.Equal(51, RetornaSecuencia("ZH"))
             Dim t = Consulta("select sistema, anio, acu_tip from cotipcom where sig_tip = 'ZH' order by anio desc, sistema")
             Assert.Equal({12D, 51D, 70D}, t.Rows.Cast(Of DataRow).Select(Function(r) CDec(r("acu_tip"))))
+            ' Un tipo sin fila empieza en 1.
+            Assert.Equal(1, RetornaSecuencia("ZQ"))
             ' La secuencia cerró su transacción: otra conexión puede leer y bloquear cotipcom.
             Assert.Equal(0L, Valor("select count(*) from pg_locks l join pg_class c on c.oid = l.relation where c.relname = 'cotipcom' and l.mode = 'AccessExclusiveLock'"))
         Finally
