@@ -18,9 +18,10 @@ Partial Public Class Re_Frm_Facturar
 				Mensajes("Debe Ingresar una cantidad válida", 0)
 				Exit Sub
 			End If
+			Dim sNuevoValor As String = nNuevoValor.ToString(System.Globalization.CultureInfo.InvariantCulture)
 
-			cad = "update  rerecauda_det set rdd_cantidad = " & nNuevoValor & ", rdd_valor_noobjiva = 0, rdd_valor_exentoiva = 0, rdd_total_siniva = rdd_valor_uni * " & nNuevoValor & ", 
-	        rdd_total_pagar =  case when rdd_porcen_iva = 0 then rdd_valor_uni * " & nNuevoValor & " else (rdd_valor_uni * " & nNuevoValor & ") * ((rdd_porcen_iva/100) + 1) end 
+			cad = "update  rerecauda_det set rdd_cantidad = " & sNuevoValor & ", rdd_valor_noobjiva = 0, rdd_valor_exentoiva = 0, rdd_total_siniva = rdd_valor_uni * " & sNuevoValor & ", 
+	        rdd_total_pagar =  case when rdd_porcen_iva = 0 then rdd_valor_uni * " & sNuevoValor & " else (rdd_valor_uni * " & sNuevoValor & ") * ((rdd_porcen_iva/100) + 1) end 
 	        where rcd_codemp = '" & vgEmpresa & "'
 	        and rdd_noobjiva = 0
 	        and rdd_exentoiva = 0
@@ -28,8 +29,8 @@ Partial Public Class Re_Frm_Facturar
 	        and rbr_id = " & nRbr_id & " "
 			EjecutarCadena(cad, 0)
 
-			cad = "update rerecauda_det set rdd_cantidad = " & nNuevoValor & ", rdd_total_siniva  = 0, rdd_valor_exentoiva = 0, rdd_valor_noobjiva = rdd_valor_uni * " & nNuevoValor & ", 
-	        rdd_total_pagar =  case when rdd_porcen_iva = 0 then rdd_valor_uni * " & nNuevoValor & " else (rdd_valor_uni * " & nNuevoValor & ") * ((rdd_porcen_iva/100) + 1) end 
+			cad = "update rerecauda_det set rdd_cantidad = " & sNuevoValor & ", rdd_total_siniva  = 0, rdd_valor_exentoiva = 0, rdd_valor_noobjiva = rdd_valor_uni * " & sNuevoValor & ", 
+	        rdd_total_pagar =  case when rdd_porcen_iva = 0 then rdd_valor_uni * " & sNuevoValor & " else (rdd_valor_uni * " & sNuevoValor & ") * ((rdd_porcen_iva/100) + 1) end 
 	        where rcd_codemp = '" & vgEmpresa & "'
 	        and rdd_noobjiva = 1
 	        and rdd_exentoiva = 0
@@ -38,8 +39,8 @@ Partial Public Class Re_Frm_Facturar
 			EjecutarCadena(cad, 0)
 
 
-			cad = "update rerecauda_det set rdd_cantidad = " & nNuevoValor & ", rdd_total_siniva  = 0, rdd_valor_noobjiva  = 0, rdd_valor_exentoiva = rdd_valor_uni * " & nNuevoValor & ", 
-	        rdd_total_pagar =  case when rdd_porcen_iva = 0 then rdd_valor_uni * " & nNuevoValor & " else (rdd_valor_uni * " & nNuevoValor & ") * ((rdd_porcen_iva/100) + 1) end 
+			cad = "update rerecauda_det set rdd_cantidad = " & sNuevoValor & ", rdd_total_siniva  = 0, rdd_valor_noobjiva  = 0, rdd_valor_exentoiva = rdd_valor_uni * " & sNuevoValor & ", 
+	        rdd_total_pagar =  case when rdd_porcen_iva = 0 then rdd_valor_uni * " & sNuevoValor & " else (rdd_valor_uni * " & sNuevoValor & ") * ((rdd_porcen_iva/100) + 1) end 
 	        where rcd_codemp = '" & vgEmpresa & "'
 	        and rdd_noobjiva = 0
 	        and rdd_exentoiva = 1

@@ -358,12 +358,14 @@ Public Class Re_Frm_Ingreso_Recibos
         RsAdd = Bdd.RetornaTabla(cad)
 
         If RsAdd.Rows.Count = 0 Then
-            ' A new header id is one above the highest id for this company.
+            ' A new header id is one above the highest id for this company. The table stays locked
+            ' until the header is inserted, so two users cannot take the same id and number.
+            cad = "BEGIN WORK; LOCK TABLE rerecibovarios IN EXCLUSIVE MODE;" : Call Bdd.EjecutarCadena(cad)
             cad = "Select max(rcb_id) As retorna From rerecibovarios  Where rcb_codemp = '" & vgEmpresa & "'"
             pk = Val(Bdd.RetornaUnValor(cad)) + 1
 
-            ' This takes a number from the shared counter in tablas and advances it. The read and
-            ' the update are separate statements.
+            ' This takes a number from the shared counter in tablas and advances it, under the lock
+            ' above.
             sec = RetornaSecuenciaRecibo(1)
 
             RsAdd.Rows.Add()
@@ -374,6 +376,7 @@ Public Class Re_Frm_Ingreso_Recibos
             RsAdd.Rows(0)("cod_usu") = vgCodUsu
 
             Bdd.Insertar(RsAdd, "rerecibovarios")
+            cad = "COMMIT WORK;" : Call Bdd.EjecutarCadena(cad)
         End If
 
         RsAdd.Rows(0)("rcb_fecha") = FormatoFecha(Dttrcb_fecha.Value)
