@@ -203,7 +203,7 @@ Public Class Te_Frm_Certificado_No_Adeudar
       Actualizar(RsAdd, "cocert_tesoreria", " where crt_codemp = '" & vgEmpresa & "' and crt_id = " & nCodPrin & " ")
 
     Catch ex As Exception
-
+      Mensajes(ex.Message, 0)
     End Try
   End Sub
 

@@ -321,8 +321,8 @@ Public Class Te_Frm_Comprobante_Anticipo_Viaticos
             RsMae = Bdd.RetornaTabla(cad)
             RsMae.Rows(0).Item("des_cab") = Me.TxtDescripcion.Text.Trim
             RsMae.Rows(0).Item("num_com") = 0
-            RsMae.Rows(0).Item("tot_deb") = Val(Me.TxtDebe.Text)
-            RsMae.Rows(0).Item("tot_cre") = Val(Me.TxtHaber.Text)
+            RsMae.Rows(0).Item("tot_deb") = nVal(Me.TxtDebe.Text)
+            RsMae.Rows(0).Item("tot_cre") = nVal(Me.TxtHaber.Text)
             RsMae.Rows(0).Item("fec_asi") = vgFechaServer
             RsMae.Rows(0).Item("mod_por") = vgCodUsu
             RsMae.Rows(0).Item("fec_mod") = vgFechaServer
@@ -347,8 +347,8 @@ Public Class Te_Frm_Comprobante_Anticipo_Viaticos
             RsMae.Rows(0).Item("uanio") = vgAnio
             RsMae.Rows(0).Item("des_cab") = Me.TxtDescripcion.Text.Trim
             RsMae.Rows(0).Item("num_com") = 0
-            RsMae.Rows(0).Item("tot_deb") = Val(Me.TxtDebe.Text)
-            RsMae.Rows(0).Item("tot_cre") = Val(Me.TxtHaber.Text)
+            RsMae.Rows(0).Item("tot_deb") = nVal(Me.TxtDebe.Text)
+            RsMae.Rows(0).Item("tot_cre") = nVal(Me.TxtHaber.Text)
             RsMae.Rows(0).Item("fec_asi") = vgFechaServer
             RsMae.Rows(0).Item("cre_por") = vgCodUsu
             RsMae.Rows(0).Item("fec_cre") = vgFechaServer

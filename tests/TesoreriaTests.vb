@@ -27,7 +27,7 @@ Public Class TesoreriaTests
         Ejecuta("delete from viaticos.viatico_destino where num_solicitud_autorizacion like 'H161-%'")
         Ejecuta("delete from viaticos.viatico where num_solicitud_autorizacion like 'H161-%'")
         Ejecuta("insert into viaticos.viatico (num_solicitud_autorizacion, empleado_id, fecha_registro_solicitud, descripcion_actividades, anticipo_viatico, fecha_salida, fecha_llegada) values " &
-                "('H161-1', '9916100001', @p0, 'Taller de presupuesto', 150, @p1, @p2), ('H161-2', '9916100002', @p0, 'Inspección de obra', 200, @p1, @p2)",
+                "('H161-1', '9916100001', @p0, 'Taller de presupuesto', 150, @p1, @p2), ('H161-2', '9916100002', @p0, 'Inspección de obra', 1200, @p1, @p2)",
                 CDate(vgAnio & "-03-02"), CDate(vgAnio & "-03-10"), CDate(vgAnio & "-03-12"))
         Ejecuta("insert into viaticos.viatico_destino (num_solicitud_autorizacion, ciudad_servicio_id) values ('H161-1', '01'), ('H161-1', '17'), ('H161-2', '09')")
         ' Un comprobante de pago hecho antes, sin solicitud, para reemplazarlo.
@@ -74,7 +74,7 @@ Public Class TesoreriaTests
         frm.TxtRemplazar.Text = nCpLibre
         frm.CmdAceptar.PerformClick()
         Assert.Equal(CDec(nCpLibre), CDec(Valor("select acu_tipcp from viaticos.viatico where num_solicitud_autorizacion = 'H161-2'")))
-        Assert.Equal(200D, CDec(Valor("select tot_deb from cocabmov where codemp = '0004' and anio = @p0 and sig_tip = 'CP' and acu_tip = @p1", vgAnio, nCpLibre)))
+        Assert.Equal(1200D, CDec(Valor("select tot_deb from cocabmov where codemp = '0004' and anio = @p0 and sig_tip = 'CP' and acu_tip = @p1", vgAnio, nCpLibre)))
         Assert.Equal(2, CInt(Valor("select count(*) from codetmov where codemp = '0004' and anio = @p0 and sig_tip = 'CP' and acu_tip = @p1 and trim(cuenta) <> '9.9.9'", vgAnio, nCpLibre)))
         Assert.Equal(0, CInt(Valor("select count(*) from codetmov where codemp = '0004' and anio = @p0 and sig_tip = 'CP' and acu_tip = @p1 and trim(cuenta) = '9.9.9'", vgAnio, nCpLibre)))
 
