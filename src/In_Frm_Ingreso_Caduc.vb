@@ -77,8 +77,8 @@ Public Class In_Frm_Ingreso_Caduc
         Else 'es un movimiento que se esta ACTUALIZANDO
             cad = "select * from incabmov where " & GetEmp("", 0, 0, "") & " and sig_tip = '" & Replace(sig_tip, "'", "''") & "' and acu_tip = " & acu_tip & " "
             RsCad = RetornaTabla(cad)
-            ' This expects incabmov to hold a row for this document.
-            TxtCodDepartamento.Text = RsCad.Rows(0)("bodrec02").ToString
+            ' The placeholder document of the checked box has no incabmov row.
+            If RsCad.Rows.Count > 0 Then TxtCodDepartamento.Text = RsCad.Rows(0)("bodrec02").ToString
             TxtNomDepartamento.Text = RetornaNombreTablas(19, CInt(Val(TxtCodDepartamento.Text)), "")
         End If
     End Sub
