@@ -161,7 +161,8 @@ Module Mod_Procesos_Garantias
             Mensajes(mens, 0)
             Exit Sub
         End If
-        If RetornaCuentaContableGR(cedruc, cuentacr).ToString.Trim.Length = 0 Then
+        Dim cuentaProveedorCr = RetornaCuentaContableGR(cedruc, cuentacr)
+        If cuentaProveedorCr.ToString.Trim.Length = 0 Then
             Mensajes("No existe la Cuenta Contable del Proveedor", 0)
             Exit Sub
         End If
@@ -268,7 +269,7 @@ Module Mod_Procesos_Garantias
 
             ' The credit line goes to the supplier account found under the type's credit account.
             ' The debit line above used the account found under the debit account.
-            cuentacr2 = RetornaCuentaContableGR(cedruc, cuentacr)
+            cuentacr2 = cuentaProveedorCr
             val_det = 0
             isec_det = anticipo
 
