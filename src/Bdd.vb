@@ -146,13 +146,14 @@ Module Bdd
         Dim sSigTip As String = Replace(sSigTip_Parametro.Trim.ToUpper, "'", "''")
         If nCodSistemaSecuen = 0 Then nCodSistemaSecuen = vgCodSistema
         nCodSistemaSecuen = 1
+        cad = "BEGIN WORK; LOCK TABLE cotipcom IN  ACCESS EXCLUSIVE MODE;" : Call EjecutarCadena(cad)
         cad = "Select acu_tip as retorna
 		From cotipcom
         Where codemp = '" & vgEmpresa & "' 
         And anio = " & vgAnio & "
         And sistema = " & nCodSistemaSecuen & "
     	And sig_tip = '" & sSigTip & "' "
-        nValor = RetornaUnValor(cad)
+        nValor = Val(RetornaUnValor(cad))
         nValor += 1
         cad = "update cotipcom set acu_tip = acu_tip + 1 
 		where codemp = '" & vgEmpresa & "' 
@@ -160,6 +161,7 @@ Module Bdd
         And sig_tip = '" & sSigTip & "' 
         And sistema = " & nCodSistemaSecuen & " "
         Call EjecutarCadena(cad)
+        cad = "COMMIT WORK;" : Call EjecutarCadena(cad)
         Return nValor
     End Function
 
@@ -467,7 +469,7 @@ Module Bdd
             sCadenaSql = sCadenaSql & sCampos & " " & sWhere
             oCmd = New NpgsqlCommand(sCadenaSql, cn)
             oCmd.ExecuteNonQuery()
-            Actualizar = ""
+            Actualizar = sCadenaSql
         Catch ex As Exception
             Actualizar = ""
             MessageBox.Show(Err.Description)
@@ -481,12 +483,14 @@ Module Bdd
             Case VariantType.Integer
                 GetTipoDato = IIf(IsNothing(dDato), 0, Val(dDato))
             Case VariantType.Double
-                GetTipoDato = IIf(IsNothing(dDato), 0, Val(dDato))
+                GetTipoDato = Convert.ToString(IIf(IsNothing(dDato), 0, Val(dDato)), System.Globalization.CultureInfo.InvariantCulture)
             Case VariantType.Boolean
                 Dim byKter As Integer = IIf(IsNothing(dDato) OrElse Not CBool(dDato), 0, 1)
                 GetTipoDato = IIf(byKter = 0, "false", "true")
             Case VariantType.Decimal, 131
-                GetTipoDato = IIf(IsNothing(dDato), 0, Val(dDato))
+                GetTipoDato = Convert.ToString(IIf(IsNothing(dDato), 0, Val(dDato)), System.Globalization.CultureInfo.InvariantCulture)
+            Case VariantType.Date
+                GetTipoDato = "'" & CDate(dDato).ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
             Case VariantType.String
                 GetTipoDato = "'" & Replace(dDato.ToString.Trim, "'", "''") & "'"
             Case 129
@@ -505,6 +509,8 @@ Module Bdd
                         GetTipoDato = "'" & Replace(dDato.ToString.Trim, "'", "''") & "'"
                     Case "INT16", "INT32", "DECIMAL", "DOUBLE"
                         If IsNothing(dDato) Or IsDBNull(dDato) Then GetTipoDato = 0 Else GetTipoDato = Val(dDato)
+                    Case "DATETIME"
+                        GetTipoDato = "NULL"
                 End Select
         End Select
     End Function
