@@ -647,9 +647,10 @@ Public Class Gr_Frm_Ingreso_Garantias
                 Dim sRuta As String
                 Dim onlyFileName As String
                 sRuta = file
-                onlyFileName = Path.GetFileName(sRuta)
-                ' Only the file name is stored. BtnAbrir rebuilds the full path from the documents
-                ' folder plus "Garantias\".
+                onlyFileName = Val(Me.TxtGrnId.Text) & "_" & Path.GetFileName(sRuta)
+                ' Only the file name, led by the guarantee id so that two guarantees' files of the
+                ' same name do not overwrite each other, is stored. BtnAbrir rebuilds the full path
+                ' from the documents folder plus "Garantias\".
                 Me.Txtgrn_archivo_dev.Text = onlyFileName
                 Dim sCarpeta As Object = RetornaPathDocumentos()
 

@@ -124,17 +124,24 @@ Public Class GarantiasTests
         AlBuscar("SiFrmBuscarCatalogo", "EMISOR " & u)
         frm.BtnNomEmisor.PerformClick()
         Assert.Equal("EMISOR " & u, frm.TxtNomEmisor.Text)
-        frm.TxtGrdValor.Text = "5000"
+        frm.TxtGrdValor.Text = "5000.50"
         frm.CmbPorcentajes.SelectedIndex = 4
         frm.CmbTipo.SelectedValue = nTipo
         frm.CmbClase.SelectedValue = nClase
         frm.CmbProvincia.SelectedValue = "01"
         frm.DttFechaVencimiento.Value = Today.AddYears(1)
-        frm.CmdGrabar.PerformClick()
+        ' Con coma decimal en la configuración regional los centavos se graban igual.
+        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-EC")
+        Try
+            frm.CmdGrabar.PerformClick()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Cultura
+        End Try
         r = Consulta("select * from grgaran where grn_numero = @p0", "G2-" & u).Rows(0)
         Assert.Equal(sCed, r("cedruc").ToString.Trim)
-        Assert.Equal(5000D, CDec(r("grn_valor")))
-        Assert.Equal(1000D, CDec(r("grn_anticipo")))
+        Assert.Equal(5000.5D, CDec(r("grn_valor")))
+        Assert.Equal(1000.1D, CDec(r("grn_anticipo")))
         Assert.Equal(0D, CDec(r("obr_id")))
         ' Se guarda el código propio del emisor (cedruc), con el que lo unen la forma y las listas.
         Assert.Equal(CDec("9" & nEmisor), CDec(r("grn_emisor")))
@@ -304,8 +311,9 @@ Public Class GarantiasTests
         Assert.Equal(vgFechaServer, r("grn_fecha_dev").ToString.Trim)
         Assert.Equal("OF-DEV-" & u, r("grn_nro_oficio_dev").ToString.Trim)
         Assert.Equal(7D, CDec(r("grn_ajuste_cont_fin")))
-        Assert.Equal("Oficio_" & u & ".pdf", r("grn_archivo_dev").ToString.Trim)
-        Assert.True(IO.File.Exists("documentos/Garantias/Oficio_" & u & ".pdf"))
+        ' El archivo guardado lleva el id de su garantía: otro oficio del mismo nombre no lo pisa.
+        Assert.Equal(nGrn1 & "_Oficio_" & u & ".pdf", r("grn_archivo_dev").ToString.Trim)
+        Assert.True(IO.File.Exists("documentos/Garantias/" & nGrn1 & "_Oficio_" & u & ".pdf"))
         ' La devuelta sale del listado.
         Dim aIds = frm.Grid1.Rows.Cast(Of DataGridViewRow).Select(Function(x) CDec(x.DataBoundItem("grn_id"))).ToList
         Assert.DoesNotContain(nGrn1, aIds)
