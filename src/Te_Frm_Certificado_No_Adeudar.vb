@@ -241,6 +241,8 @@ Public Class Te_Frm_Certificado_No_Adeudar
 
     If RsTmp.Rows(0)("crt_texto").ToString.Trim.Length > 0 Then
       Txtcrt_Texto.Text = (RsTmp.Rows(0)("crt_texto"))
+    Else
+      Txtcrt_Texto.Text = ""
     End If
     ValidaEstado()
   End Sub

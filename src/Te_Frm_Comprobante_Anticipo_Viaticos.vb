@@ -267,7 +267,7 @@ Public Class Te_Frm_Comprobante_Anticipo_Viaticos
         Dim sTipCp As String = "CP"
         Dim nAcuCp As Integer = 0
         Dim nReemplaza As Object = IIf(Me.ChkRemplazar.Checked = True, 1, 0)
-        Dim nPeriodo As Integer = Date.Parse(vgFecha).Day
+        Dim nPeriodo As Integer = Date.Parse(vgFecha).Month
 
         If sCedruc.Trim.Length = 10 Then
             sCedruc = sCedruc & "001"

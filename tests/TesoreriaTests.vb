@@ -57,6 +57,8 @@ Public Class TesoreriaTests
         Dim Cab = Consulta("select tot_deb, tot_cre, estado, trim(cedruc) as cedruc from cocabmov where codemp = '0004' and anio = @p0 and sig_tip = 'CP' and acu_tip = @p1", vgAnio, nCp).Rows(0)
         Assert.Equal({150D, 150D, 2D}, {CDec(Cab("tot_deb")), CDec(Cab("tot_cre")), CDec(Cab("estado"))})
         Assert.Equal("9916100001001", Cab("cedruc"))
+        ' El periodo de la cabecera y de las líneas es el mes de la fecha de trabajo.
+        Assert.Equal(0, CInt(Valor("select count(*) from (select periodo from cocabmov where codemp = '0004' and anio = @p0 and sig_tip = 'CP' and acu_tip = @p1 union all select periodo from codetmov where codemp = '0004' and anio = @p0 and sig_tip = 'CP' and acu_tip = @p1) p where periodo <> @p2", vgAnio, nCp, Month(vgFecha))))
         Dim Det = Consulta("select trim(cuenta) as cuenta, val_deb, val_cre, trim(nroctac) as nroctac from codetmov where codemp = '0004' and anio = @p0 and sig_tip = 'CP' and acu_tip = @p1 order by sec_det", vgAnio, nCp)
         ' Debe el anticipo del empleado; haber la cuenta bancaria de pagos (cuentaco.ctapag = 1) y su número.
         Assert.Equal("1.1.2.15.01.9916100001001", Det.Rows(0)("cuenta"))
@@ -312,6 +314,12 @@ Public Class TesoreriaTests
         frm.CmdEditar.PerformClick()
         frm.CmdGrabar.PerformClick()
         Assert.Equal(87.4D, CDec(Valor("select crt_saldo from cocert_tesoreria where crt_codemp = '0004' and crt_id = @p0", nId)))
+        ' Uno sin texto, abierto después, no muestra el texto del anterior.
+        Ejecuta("update cocert_tesoreria set crt_texto = '' where crt_codemp = '0004' and crt_id = @p0", nId2)
+        AlElegir("Te_Frm_Certificado_No_Adeudar_Buscar", "crt_id", nId2.ToString)
+        frm.CmdBuscar.PerformClick()
+        Assert.Equal(nId2.ToString, frm.Txtcrt_id.Text)
+        Assert.Equal("", frm.Txtcrt_Texto.Text)
         frm.Close()
     End Sub
 
