@@ -172,7 +172,7 @@ Module Funciones
 
     Function InsertaCostoDepartamento(ByVal sItem As String, ByVal nDeparta As Double, ByVal nCostoItem As Double)
         Dim RsTmp As New DataTable
-        Dim nCostoAnterior As Integer = 0
+        Dim nCostoAnterior As Double = 0
         Dim sCad As String
         Dim nSinRegistro As Integer = 1
 
@@ -720,13 +720,13 @@ Module Funciones
             If Len(Trim(sCodFiltrar)) > 0 Then sFiltro = " and telefon1 = '" & Replace(sCodFiltrar, "'", "''") & "' "
         End If
         If nOrdenarCodigo = 1 Then sOrden = " codigo "
-        If nCodtab = 67 Then sOrden = " cast(descrip as numeric) "
+        If nCodtab = 67 Then sOrden = " cast(nullif(descrip, '') as numeric) nulls first "
         If nCodtab = 65 Then
-            sOrden = " cast(telefon1 as numeric) "
+            sOrden = " cast(nullif(representa, '...') as numeric) nulls first "
             sCampo = "telefon1"
         End If
         If nNoRegBlanco = 0 Then sBlanco = " union all select trim(cast('...' as character(50))) as representa, cast(0 as numeric(8)) as codigo, trim('') as descrip  "
-        sql = "Select trim(" & sCampo & ") as representa, codigo, descrip  from tablas where codtab = " & nCodtab & " and codigo <> 0 and codemp = '" & vgEmpresa & "' and (estado = 0 or estado is null) and descrip <> ''  " & sFiltro & " " & sBlanco & " " & vbCrLf &
+        sql = "select * from (Select trim(" & sCampo & ") as representa, codigo, descrip  from tablas where codtab = " & nCodtab & " and codigo <> 0 and codemp = '" & vgEmpresa & "' and (estado = 0 or estado is null) and descrip <> ''  " & sFiltro & " " & sBlanco & ") as t " & vbCrLf &
         "        order by " & sOrden
         RsSql = Bdd.RetornaTabla(sql)
         sCombo.DataSource = RsSql
@@ -784,7 +784,7 @@ Module Funciones
             End If
             If TypeOf ObjControl Is ComboBox Then
                 ObjCombo = ObjControl
-                ObjCombo.SelectedIndex = 0
+                If ObjCombo.Items.Count > 0 Then ObjCombo.SelectedIndex = 0
             End If
         Next
     End Sub
@@ -806,7 +806,7 @@ Module Funciones
             End If
             If TypeOf ObjControl Is ComboBox Then
                 ObjCombo = ObjControl
-                ObjCombo.SelectedIndex = 0
+                If ObjCombo.Items.Count > 0 Then ObjCombo.SelectedIndex = 0
             End If
         Next
     End Sub
@@ -828,7 +828,7 @@ Module Funciones
             End If
             If TypeOf ObjControl Is ComboBox Then
                 ObjCombo = ObjControl
-                ObjCombo.SelectedIndex = 0
+                If ObjCombo.Items.Count > 0 Then ObjCombo.SelectedIndex = 0
             End If
         Next
     End Sub

@@ -203,6 +203,17 @@ Public Class SistemaTests
         Finally
             frm.Close()
         End Try
+        ' Sin grupos el combo de grupos queda vacío, y Nuevo limpia la forma igual.
+        Ejecuta("update ciu set codigo = -1 where codigo = 0")
+        Try
+            frm = CType(AbreMenu("01.002.002"), SiFrmCiu)
+            frm.CmdNuevo.PerformClick()
+            Assert.Equal(0, frm.CmbGrupos.Items.Count)
+            Assert.True(frm.TxtCedRuc.Enabled)
+        Finally
+            Ejecuta("update ciu set codigo = 0 where codigo = -1")
+            frm.Close()
+        End Try
     End Sub
 
     ''' <summary>La fila de la grilla cuyo campo sCampo es sValor pasa a ser la seleccionada.</summary>
