@@ -176,6 +176,17 @@ Public Module Entorno
         Return ""
     End Function
 
+    ''' <summary>La acción corre con la configuración regional de Ecuador (coma decimal), y luego vuelve la de antes.</summary>
+    Public Sub ConComaDecimal(accion As Action)
+        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-EC")
+        Try
+            accion()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Cultura
+        End Try
+    End Sub
+
     ''' <summary>El usuario escribe en el campo y pasa al siguiente (Leave, LostFocus).</summary>
     Public Sub Escribe(txt As Control, sTexto As String)
         txt.Focus()

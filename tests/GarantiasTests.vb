@@ -131,13 +131,7 @@ Public Class GarantiasTests
         frm.CmbProvincia.SelectedValue = "01"
         frm.DttFechaVencimiento.Value = Today.AddYears(1)
         ' Con coma decimal en la configuración regional los centavos se graban igual.
-        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-EC")
-        Try
-            frm.CmdGrabar.PerformClick()
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = Cultura
-        End Try
+        ConComaDecimal(Sub() frm.CmdGrabar.PerformClick())
         r = Consulta("select * from grgaran where grn_numero = @p0", "G2-" & u).Rows(0)
         Assert.Equal(sCed, r("cedruc").ToString.Trim)
         Assert.Equal(5000.5D, CDec(r("grn_valor")))

@@ -431,14 +431,10 @@ Public Class RecaudacionTests
         Dim nFila = frm.Grid1.Rows.Cast(Of DataGridViewRow).First(Function(g) CInt(g.DataBoundItem("rbr_id")) = nConIva).Index
         frm.Grid1.CurrentCell = frm.Grid1.Rows(nFila).Cells(2)
         ' Antes 1.5 con coma decimal en la configuración regional: se graba igual.
-        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-EC")
-        Try
-            ContestaInputBox("1.5")
-            Llama(frm, "Grid1_CellDoubleClick", frm.Grid1, New DataGridViewCellEventArgs(2, nFila))
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = Cultura
-        End Try
+        ConComaDecimal(Sub()
+                           ContestaInputBox("1.5")
+                           Llama(frm, "Grid1_CellDoubleClick", frm.Grid1, New DataGridViewCellEventArgs(2, nFila))
+                       End Sub)
         Assert.Equal(1.5D, CDec(Valor("select rdd_cantidad from rerecauda_det where rcd_id = @p0 and rbr_id = @p1", CDec(Val(frm.TxtPk.Text)), CDec(nConIva))))
         ContestaInputBox("3")
         Llama(frm, "Grid1_CellDoubleClick", frm.Grid1, New DataGridViewCellEventArgs(2, nFila))
